@@ -1,0 +1,4 @@
+Partial Class frmEGO
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmIoT
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,74 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents lblTemprum_Hum As System.Windows.Forms.Label
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents pnlTemprumTem As System.Windows.Forms.Panel
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents pcbIconaTemp As System.Windows.Forms.PictureBox
+    Friend WithEvents lblTemprum_Tem As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents lblTemprum_Pre As System.Windows.Forms.Label
+    Friend WithEvents PictureBox7 As System.Windows.Forms.PictureBox
+    Friend WithEvents pnlTemprumFia As System.Windows.Forms.Panel
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox8 As System.Windows.Forms.PictureBox
+    Friend WithEvents pnlTemprumFum As System.Windows.Forms.Panel
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox11 As System.Windows.Forms.PictureBox
+    Friend WithEvents lblTemprum_Gas As System.Windows.Forms.Label
+    Friend WithEvents PictureBox10 As System.Windows.Forms.PictureBox
+    Friend WithEvents pnlTemprumFav As System.Windows.Forms.Panel
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents lblTemprum_Fav As System.Windows.Forms.Label
+    Friend WithEvents PictureBox12 As System.Windows.Forms.PictureBox
+    Friend WithEvents pctSottoscrizione As System.Windows.Forms.PictureBox
+    Friend WithEvents lblGiorniMancantiAllaScadenza As System.Windows.Forms.Label
+    Friend WithEvents btnVaiAllaSottoscrizione As System.Windows.Forms.Button
+    Friend WithEvents TimerGraficaMain_Bis As System.Windows.Forms.Timer
+    Friend WithEvents NotifyIconNewVersion As System.Windows.Forms.NotifyIcon
+    Friend WithEvents lblPiccoVoltGiorno_Reg_1 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_cpu As System.Windows.Forms.Label
+    Friend WithEvents lbl_luc As System.Windows.Forms.Label
+    Friend WithEvents pb_LUC As System.Windows.Forms.ProgressBar
+    Friend WithEvents pb_CPU As System.Windows.Forms.ProgressBar
+
+    Friend WithEvents ShapeContainer8 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents pcbSottoscrizioneTimeOut As System.Windows.Forms.PictureBox
+    Friend WithEvents lblSottoscrizioneAlarm As System.Windows.Forms.Label
+    Friend WithEvents btnNoSottoscrizione As System.Windows.Forms.Button
+    Friend WithEvents CalmenexAncora As System.Windows.Forms.Button
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents lblInfoVersioneDaServer As System.Windows.Forms.Label
+    Friend WithEvents lblPiccoWattGiorno_Reg_1 As System.Windows.Forms.Label
+    Friend WithEvents lblDataScadenzaSottoscrizione As System.Windows.Forms.Label
+    Friend WithEvents lblEgoNome As System.Windows.Forms.Label
+    Friend WithEvents shpEGO_Abiltutto As Microsoft.VisualBasic.PowerPacks.OvalShape
+    Friend WithEvents shpEGO_InRete As Microsoft.VisualBasic.PowerPacks.OvalShape
+    Friend WithEvents shpEGO_TX As Microsoft.VisualBasic.PowerPacks.OvalShape
+    Friend WithEvents pnlEgoMain As System.Windows.Forms.Panel
+    Friend WithEvents ShapeContainer1 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents rcsEGO_Rele_1 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents lblEGO_Num1 As System.Windows.Forms.Label
+    Friend WithEvents rcsEGO_Rele_8 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents rcsEGO_Rele_7 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents rcsEGO_Rele_6 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents rcsEGO_Rele_5 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents rcsEGO_Rele_4 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents rcsEGO_Rele_3 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents rcsEGO_Rele_2 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents lblEGO_Num8 As System.Windows.Forms.Label
+    Friend WithEvents lblEGO_Num7 As System.Windows.Forms.Label
+    Friend WithEvents lblEGO_Num6 As System.Windows.Forms.Label
+    Friend WithEvents lblEGO_Num5 As System.Windows.Forms.Label
+    Friend WithEvents lblEGO_Num4 As System.Windows.Forms.Label
+    Friend WithEvents lblEGO_Num3 As System.Windows.Forms.Label
+    Friend WithEvents lblEGO_Num2 As System.Windows.Forms.Label
+    Private WithEvents LineShape8 As Microsoft.VisualBasic.PowerPacks.LineShape
+
+End Class

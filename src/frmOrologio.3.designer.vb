@@ -1,0 +1,4 @@
+Partial Class frmOrologio
+    Inherits System.Windows.Forms.Form
+
+End Class
