@@ -577,4 +577,50 @@ Partial Module Routines
 
     End Sub
 
+    Public Sub TROVA_NUMERO_SCHEDA_MADRE()
+        Try
+            Dim Schede = New ManagementObjectSearcher("select * from win32_baseboard")
+            For Each Scheda As ManagementBaseObject In Schede.Get()
+                NumeroSerialeMB = Trim(CStr(Scheda("SerialNumber")))
+                Exit For
+            Next
+        Catch ex As Exception
+            Debug.Print("trova scheda madre - " & ex.Message)
+        End Try
+    End Sub
+
+    ' Il file segnala che il controllo di licenza e' stato rifiutato troppe volte: finche' c'e' il
+    ' programma non parte. Lo cancella solo un controllo accettato.
+    Private ReadOnly FileCocomero5 As String = FolderDb & "cocomero5.dat"
+
+    Public Sub CONTROLLO_ESISTENZA_FILE_COCOMERO5()
+        If My.Computer.FileSystem.FileExists(FileCocomero5) Then
+            SCS("uscita per file cocomero5 presente")
+            pctCesare_COLORE = Rosso
+            End
+        End If
+    End Sub
+
+    Public Sub SCRIVO_FILE_COCOMERO5()
+        Try
+            My.Computer.FileSystem.WriteAllText(FileCocomero5, Now.ToString("yyyy-MM-dd HH:mm:ss"), False)
+        Catch ex As Exception
+            SCS("scrivo cocomero5 - " & ex.Message)
+        End Try
+    End Sub
+
+    Public Sub CANCELLO_FILE_COCOMERO5()
+        Try
+            If My.Computer.FileSystem.FileExists(FileCocomero5) Then My.Computer.FileSystem.DeleteFile(FileCocomero5)
+        Catch ex As Exception
+            SCS("cancello cocomero5 - " & ex.Message)
+        End Try
+    End Sub
+
+    ' Cerca il file di test dell'amministratore nella cartella del programma: se c'e' mostra il
+    ' pulsante del controllo manuale. Non salta nessun controllo.
+    Public Sub TEST_AMMINISTRATORE()
+        btnCesare_VISIBILE = My.Computer.FileSystem.FileExists(Application.StartupPath & "\amministratore.txt")
+    End Sub
+
 End Module

@@ -441,4 +441,66 @@ Partial Module Routines
 
     End Sub
 
+    ' Log dei sottosistemi: come SCS, un file per ciascuno in FolderDb; non usa il file #1 perche'
+    ' e' chiamato anche dai thread di lavoro, e non solleva mai errori.
+    Private ReadOnly BloccoLogSottosistemi As New Object
+
+    Private Sub SCS_SU_FILE(NomeFile As String, Testo As String)
+        If TipoCom = 3 Then Exit Sub
+        Try
+            SyncLock BloccoLogSottosistemi
+                System.IO.File.AppendAllText(FolderDb & NomeFile, Now().ToString("G", New CultureInfo("it-IT")) & " - " & Testo & vbCrLf)
+            End SyncLock
+        Catch
+        End Try
+    End Sub
+
+    Public Sub SCS_EGO(Testo As String)
+        SCS_SU_FILE("scs_ego.txt", Testo)
+    End Sub
+
+    Public Sub SCS_EQ(Testo As String)
+        SCS_SU_FILE("scs_eq.txt", Testo)
+    End Sub
+
+    Public Sub SCS_TEMPRUM(Testo As String)
+        SCS_SU_FILE("scs_temprum.txt", Testo)
+    End Sub
+
+    Public Sub SCS_PLURITEMP(Testo As String)
+        SCS_SU_FILE("scs_pluritemp.txt", Testo)
+    End Sub
+
+    Public Sub SCS_BMV(Testo As String)
+        SCS_SU_FILE("scs_bmv.txt", Testo)
+    End Sub
+
+    Public Sub SCS_LITIO(Testo As String)
+        SCS_SU_FILE("scs_litio.txt", Testo)
+    End Sub
+
+    ' Comandi e risposte del minuto in corso; CANCELLA_VUM svuota il file ogni minuto.
+    Public Sub VUM(Testo As String)
+        SCS_SU_FILE("vum.txt", Testo)
+    End Sub
+
+    ' Con VerboseAbilitato = 1 registra comandi e risposte nella tabella VERBOSE del database di log.
+    Public Sub VERBOSE(Testo As String)
+        Dim Connessione As SQLiteConnection = Nothing
+        Try
+            CREA_FILE_MIVOBEX_LOG()
+            Connessione = New SQLiteConnection(File_DB_LOG)
+            Connessione.Open()
+            Dim Comando As SQLiteCommand = Connessione.CreateCommand
+            Comando.CommandText = "INSERT INTO VERBOSE (Verbose_DataOra, Verbose_Testo) VALUES (@DataOra, @Testo);"
+            Comando.Parameters.AddWithValue("@DataOra", Now.ToString("yyyy-MM-dd HH:mm:ss", New CultureInfo("en-US")))
+            Comando.Parameters.AddWithValue("@Testo", Strings.Left(Testo, 200))
+            Comando.ExecuteNonQuery()
+        Catch ex As Exception
+            SCS("VERBOSE - " & ex.Message)
+        Finally
+            If Not IsNothing(Connessione) Then Connessione.Close()
+        End Try
+    End Sub
+
 End Module

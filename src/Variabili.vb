@@ -12,7 +12,7 @@ Module Variabili
     Public BottonePremuto As Boolean
     Public BottonePremuto2 As Boolean
     Public FilesDiSupporto_NON_Presenti As Integer
-    Public FormStart As frmStart_old
+    Public FormStart As frmStart
     ''' <summary>
     ''' Declared without a size, so it is Nothing until an array is assigned, and reading Length
     ''' before then throws NullReferenceException.

@@ -255,7 +255,7 @@ Partial Public Class frmMain
                 GRAFICA_BARPEPPE_PRODUZIONE()
             Else
                 GRAFICA_REGOLATORI_SPENTI()
-                pnlBarPeppeProduzione.Visible = False
+                pnlBarTalvezaProduzione.Visible = False
                 lblPercentoProduzione.Visible = False
             End If
 

@@ -367,6 +367,10 @@ Partial Public Class frmMain
     End Sub
 #End Region
 #Region "ALLARMI_QPIWS_EVENTUALE_INVIO_LUCIAPP"
+    Private Async Sub GinoStart_ALL_LAPP()
+        Await Gino_Async_ALL_LAPP()
+    End Sub
+
     ''' <summary>
     ''' Task.Run calls PRINCIPALE_ALL_LAPP on a thread-pool thread. It reads and writes the same
     ''' flag arrays and globals as DECODIFICA_QPIWS, so the two must not run at the same time.

@@ -222,9 +222,9 @@ Partial Public Class frmMain
         lblQPGS_1_a_per_par.Visible = False
         lblQPGS_1_a.Visible = False
 
-        btnCalmenex.Visible = False
-        lblCalmenex.Visible = False
-        pctCalmenex_COLORE = GrigioChiaro
+        btnCesare.Visible = False
+        lblCesare.Visible = False
+        pctCesare_COLORE = GrigioChiaro
 
 
         ' *** BARRA CONSUMI

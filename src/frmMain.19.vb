@@ -16,54 +16,53 @@ Partial Public Class frmMain
 
     Public Sub CONTROLLO_SCADENZA_SOTTOSCRIZIONE()
 
-        With Variabili
 
             ' The expiry check is skipped entirely while no serial number is set.
-            If .SerialNumber.Length > 0 Then
+            If SerialNumber.Length > 0 Then
 
                 ' An empty expiry date is computed by the setup form before it is shown. That step
                 ' also fills GiorniMancantiAllaScadenza, which is read below.
-                If .DataScadenzaSottoscrizione.Length = 0 Then frmSetup.SCADENZA_SOTTOSCRIZIONE()
+                If DataScadenzaSottoscrizione.Length = 0 Then frmSetup.SCADENZA_SOTTOSCRIZIONE()
 
                 lblDataScadenzaSottoscrizione.Visible = True
-                lblDataScadenzaSottoscrizione.Text = .DataScadenzaSottoscrizione
-                lblGiorniMancantiAllaScadenza.Text = .GiorniMancantiAllaScadenza
+                lblDataScadenzaSottoscrizione.Text = DataScadenzaSottoscrizione
+                lblGiorniMancantiAllaScadenza.Text = GiorniMancantiAllaScadenza
 
                 ' 999 marks a VIP subscription. It also falls into Case Else below, so it gets the
                 ' light green colour as well.
-                If .GiorniMancantiAllaScadenza = 999 Then
+                If GiorniMancantiAllaScadenza = 999 Then
                     lblGiorniMancantiAllaScadenza.Text = "VIP"
-                    lblGiorniMancantiAllaScadenza.ForeColor = .Verde
+                    lblGiorniMancantiAllaScadenza.ForeColor = Verde
                     lblDataScadenzaSottoscrizione.Visible = False
                 End If
 
                 ' Only the Case Else band paints pctSottoscrizione immediately. The 1 to 30 bands
                 ' only store ColoreScadenza, and LAMPEGGIO_SCADENZA_SOTTOSCRIZIONE applies it on
                 ' alternate ticks.
-                Select Case .GiorniMancantiAllaScadenza
+                Select Case GiorniMancantiAllaScadenza
                     ' Zero or negative days act only when the internet is reachable. Without it,
                     ' nothing in this branch runs, and the icon and the days label keep their
                     ' earlier visibility.
                     Case Is = 0, Is < 0
                         'internet
-                        If .Rete_INTERNET_Disponibile Then
+                        If Rete_INTERNET_Disponibile Then
                             ' Clearing STARTandGO, hiding the loading panel and hiding gpbSitGen
                             ' all happen together, so the expiry message takes the place of the
                             ' general status box.
-                            .STARTandGO = False
+                            STARTandGO = False
 
                             pnlCaricamentoDati.Visible = False
                             ' The buttons and the timeout picture are positioned from the label's
                             ' new Top and Left, so the label must be moved first.
                             lblSottoscrizioneAlarm.Top = gpbSitGen.Top + 20
                             lblSottoscrizioneAlarm.Left = gpbSitGen.Left
-                            lblSottoscrizioneAlarm.ForeColor = .Rosso
-                            lblSottoscrizioneAlarm.Text = .EticSottoscrizione(18).ToUpper
+                            lblSottoscrizioneAlarm.ForeColor = Rosso
+                            lblSottoscrizioneAlarm.Text = EticSottoscrizione(18).ToUpper
                             lblSottoscrizioneAlarm.Visible = True
 
                             btnVaiAllaSottoscrizione.Top = lblSottoscrizioneAlarm.Top + 80
                             btnVaiAllaSottoscrizione.Left = lblSottoscrizioneAlarm.Left + 250
-                            btnVaiAllaSottoscrizione.Text = .EticSottoscrizione(19).ToUpper
+                            btnVaiAllaSottoscrizione.Text = EticSottoscrizione(19).ToUpper
 
                             btnNoSottoscrizione.Top = lblSottoscrizioneAlarm.Top + 200
                             btnNoSottoscrizione.Left = lblSottoscrizioneAlarm.Left + 250
@@ -78,33 +77,32 @@ Partial Public Class frmMain
                     Case Is = 1
                         pctSottoscrizione.Visible = True
                         lblGiorniMancantiAllaScadenza.Visible = True
-                        .ColoreScadenza = .Nero
+                        ColoreScadenza = Nero
                     Case 2 To 3
                         pctSottoscrizione.Visible = True
                         lblGiorniMancantiAllaScadenza.Visible = True
-                        .ColoreScadenza = .Rosso
+                        ColoreScadenza = Rosso
                     Case 4 To 15
                         pctSottoscrizione.Visible = True
                         lblGiorniMancantiAllaScadenza.Visible = True
-                        .ColoreScadenza = .Giallo
+                        ColoreScadenza = Giallo
                     Case 16 To 30
                         pctSottoscrizione.Visible = True
                         lblGiorniMancantiAllaScadenza.Visible = True
-                        .ColoreScadenza = .ViolaMedio
+                        ColoreScadenza = ViolaMedio
                     Case Else
                         pctSottoscrizione.Visible = True
                         lblGiorniMancantiAllaScadenza.Visible = True
-                        .ColoreScadenza = .VerdeChiaro
-                        pctSottoscrizione.BackColor = .ColoreScadenza
+                        ColoreScadenza = VerdeChiaro
+                        pctSottoscrizione.BackColor = ColoreScadenza
                 End Select
 
                 ' This reapplies light green for the VIP value after the Select. The string "999"
                 ' is compared to the day count through implicit conversion.
-                If .GiorniMancantiAllaScadenza = "999" Then pctSottoscrizione.BackColor = .VerdeChiaro
+                If GiorniMancantiAllaScadenza = "999" Then pctSottoscrizione.BackColor = VerdeChiaro
 
             End If
 
-        End With
 
     End Sub
 
@@ -113,44 +111,42 @@ Partial Public Class frmMain
     ''' </summary>
     Public Sub LAMPEGGIO_SCADENZA_SOTTOSCRIZIONE()
 
-        With Variabili
 
             ' Exactly 30 days is in the violet band but does not blink, and 999 never blinks.
-            If .GiorniMancantiAllaScadenza < 30 Then
+            If GiorniMancantiAllaScadenza < 30 Then
                 ' An even Secondo shows the band colour and an odd one shows silver, so the icon
                 ' flashes whenever Secondo changes parity.
-                If .Secondo Mod 2 = 0 Then
-                    pctSottoscrizione.BackColor = .ColoreScadenza
-                    If .ColoreScadenza = .Rosso Then
+                If Secondo Mod 2 = 0 Then
+                    pctSottoscrizione.BackColor = ColoreScadenza
+                    If ColoreScadenza = Rosso Then
                         ' The red and black warnings sit just below gpbSitGen. The
                         ' expired-subscription message is placed at its top instead.
                         lblSottoscrizioneAlarm.Top = gpbSitGen.Top + gpbSitGen.Height
                         lblSottoscrizioneAlarm.Left = gpbSitGen.Left
-                        lblSottoscrizioneAlarm.ForeColor = .Rosso
+                        lblSottoscrizioneAlarm.ForeColor = Rosso
                         lblSottoscrizioneAlarm.BackColor = Color.LightBlue
-                        lblSottoscrizioneAlarm.Text = .EticSottoscrizione(16).ToUpper
+                        lblSottoscrizioneAlarm.Text = EticSottoscrizione(16).ToUpper
                         lblSottoscrizioneAlarm.Visible = True
 
                     End If
-                    If .ColoreScadenza = .Nero Then
+                    If ColoreScadenza = Nero Then
                         lblSottoscrizioneAlarm.Top = gpbSitGen.Top + gpbSitGen.Height
                         lblSottoscrizioneAlarm.Left = gpbSitGen.Left
-                        lblSottoscrizioneAlarm.ForeColor = .Rosso
-                        lblSottoscrizioneAlarm.BackColor = .Nero
-                        lblSottoscrizioneAlarm.Text = .EticSottoscrizione(17).ToUpper
+                        lblSottoscrizioneAlarm.ForeColor = Rosso
+                        lblSottoscrizioneAlarm.BackColor = Nero
+                        lblSottoscrizioneAlarm.Text = EticSottoscrizione(17).ToUpper
                         lblSottoscrizioneAlarm.Visible = True
                     End If
                 Else
                     pctSottoscrizione.BackColor = Color.Silver
                     ' On odd ticks only the red and black warnings are hidden, so those two
                     ' messages blink together with the icon.
-                    If .ColoreScadenza = .Rosso Or .ColoreScadenza = .Nero Then
+                    If ColoreScadenza = Rosso Or ColoreScadenza = Nero Then
                         lblSottoscrizioneAlarm.Visible = False
                     End If
                 End If
             End If
 
-        End With
 
     End Sub
 
@@ -505,13 +501,11 @@ Partial Public Class frmMain
 #Region "MAIN IMMAGINI"
 
     Private Sub pctBusRed_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pctBusRed.Click
-        With Variabili
             ' Both values are cleared before the redraw, so AGGIORNA_GRAFICA_QPIGS draws the bus
             ' as normal.
-            .BusAlert = 0
-            .QPIGS_9 = 0 'azzeramento serve su pctVentola_Click
+            BusAlert = 0
+            QPIGS_9 = 0 'azzeramento serve su pctVentola_Click
             AGGIORNA_GRAFICA_QPIGS()
-        End With
     End Sub
 
     Private Sub cmdLitio_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLitio.Click

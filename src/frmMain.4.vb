@@ -24,6 +24,11 @@ Partial Public Class frmMain
         TimerGraficaMain_Bis.Enabled = STARTandGO
     End Sub
 
+    Private Async Sub GinoStart_EGO()
+        TASK_RELE_EGO = Gino_Async_EGO()
+        Await TASK_RELE_EGO
+    End Sub
+
     Private Function Gino_Async_EGO() As Task(Of String)
 
         ' Runs PRINCIPALE_EGO on a thread-pool thread.
@@ -152,6 +157,10 @@ Partial Public Class frmMain
 
         GC.Collect()
 
+    End Sub
+
+    Private Async Sub GinoStart_PROCON_CLOUD()
+        Await Gino_Async_PROCON_CLOUD()
     End Sub
 
     Private Function Gino_Async_PROCON_CLOUD() As Task(Of String)
@@ -295,8 +304,8 @@ Partial Public Class frmMain
             lblInfo.Text = " " & SerialNumber.Substring(0, 4) & " " & SerialNumber.Substring(4, 6) & " " + SerialNumber.Substring(10, 4) & "  -  "
             ' The first 5 characters are read as a number to drop leading zeros, then the last 2
             ' are appended: "00072.70" shows as "72.70".
-            lblInfo.Text &= Trim(Str(Int(FirmwareMAIN.Substring(0, 5)))) & "." & FirmwareMAIN.Substring(FirmwareMAIN.Length - 2) & " - "
-            lblInfo.Text &= Trim(Str(Int(FirmwareSEC.Substring(0, 5)))) & "." & FirmwareSEC.Substring(FirmwareSEC.Length - 2) & "  -  "
+            lblInfo.Text &= Strings.Trim(Str(Int(FirmwareMAIN.Substring(0, 5)))) & "." & FirmwareMAIN.Substring(FirmwareMAIN.Length - 2) & " - "
+            lblInfo.Text &= Strings.Trim(Str(Int(FirmwareSEC.Substring(0, 5)))) & "." & FirmwareSEC.Substring(FirmwareSEC.Length - 2) & "  -  "
             lblInfo.Text &= TxRx & " "
             lblInfo.Visible = True
         Catch ex As Exception
@@ -330,6 +339,27 @@ Partial Public Class frmMain
             txtDatiInOut_VARIABILE = TmpStrInput.Substring(11, Len(TmpStrInput) - 11)
         End If
 
+    End Sub
+
+    ' Avvia il ciclo di interrogazione dell'inverter e torna subito al thread della grafica.
+    Private Async Sub GinoStart_ESEGUI()
+        TASK_AskESEGUI = Gino_Async_ESEGUI()
+        Await TASK_AskESEGUI
+    End Sub
+
+    ' Scrive nel log lo stato dei thread e dei task avviati dal programma.
+    Public Sub STATO_DEI_THREADS()
+        Dim Stato As String = ""
+        For Each Voce In New Object()() {New Object() {"ESEGUI", TASK_AskESEGUI}, New Object() {"EGO", TASK_RELE_EGO}, New Object() {"MEZZANOTTE", TH_MEZZANOTTE}, New Object() {"GIORNALE", TH_GIORNALE}, New Object() {"TEMPRUM", TH_TEMPRUM_RICHIESTA}, New Object() {"PLURITEMP", TH_PLURITEMP_RICHIESTA}, New Object() {"LITIO", TH_LITIO}, New Object() {"BMV", TH_BMV_SERIALE}, New Object() {"PYL", TH_PYL_SERIALE}, New Object() {"IOT_SONOFF", TH_IOT_SONOFF}, New Object() {"IOT_VIATOR", TH_IOT_VIATOR}}
+            If Voce(1) Is Nothing Then
+                Stato &= Voce(0) & "=-- "
+            ElseIf TypeOf Voce(1) Is Thread Then
+                Stato &= Voce(0) & "=" & CType(Voce(1), Thread).ThreadState.ToString & " "
+            Else
+                Stato &= Voce(0) & "=" & CType(Voce(1), Task).Status.ToString & " "
+            End If
+        Next
+        SCS("Stato thread: " & Stato)
     End Sub
 
     Private Function Gino_Async_ESEGUI() As Task(Of String)
@@ -540,14 +570,14 @@ Partial Public Class frmMain
                                 ' Trim removes: POP_Stato 2 gives "POP02".
                                 If SogliaC_BatteriaRossa = 0 And TempoDentroEnelPerSogliaC = 600 Then
                                     ValoreOraPOP = POP_Stato(OraCorrente)
-                                    NEW_PREPARA_INVIO_DATI_A_INVERTER("POP0" & Trim(Str(ValoreOraPOP)))
+                                    NEW_PREPARA_INVIO_DATI_A_INVERTER("POP0" & Strings.Trim(Str(ValoreOraPOP)))
                                 End If
 
                                 ' While Timer10MinSogliaC runs, POP is not restored.
                                 If SogliaC_BatteriaRossa = 1 And TempoDentroEnelPerSogliaC < 600 Then
                                     If Not Timer10MinSogliaC.Enabled Then
                                         ValoreOraPOP = POP_Stato(OraCorrente)
-                                        NEW_PREPARA_INVIO_DATI_A_INVERTER("POP0" & Trim(Str(ValoreOraPOP)))
+                                        NEW_PREPARA_INVIO_DATI_A_INVERTER("POP0" & Strings.Trim(Str(ValoreOraPOP)))
                                     End If
                                 End If
 

@@ -14,9 +14,9 @@ Partial Class frmMain
     Friend WithEvents lblQPIGS_3_Hz As System.Windows.Forms.Label
     Friend WithEvents lblQPIGS_2_V As System.Windows.Forms.Label
     Friend WithEvents lblVoltBus As System.Windows.Forms.Label
-    Friend WithEvents btnCalmenex As System.Windows.Forms.Button
-    Friend WithEvents pctCalmenex As System.Windows.Forms.PictureBox
-    Friend WithEvents lblCalmenex As System.Windows.Forms.Label
+    Friend WithEvents btnCesare As System.Windows.Forms.Button
+    Friend WithEvents pctCesare As System.Windows.Forms.PictureBox
+    Friend WithEvents lblCesare As System.Windows.Forms.Label
     Friend WithEvents chkS_0 As System.Windows.Forms.CheckBox
     Friend WithEvents PictureBox5_Capodanno As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBox5_Natale As System.Windows.Forms.PictureBox

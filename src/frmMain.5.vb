@@ -179,6 +179,8 @@ Partial Public Class frmMain
         RECEIVED_TEXT(MSComm1.ReadExisting())
     End Sub
 
+    Delegate Sub SetTextCallback(ByVal [text] As String)
+
     Private Sub RECEIVED_TEXT(ByVal [text] As [String])
         Try
             ' Se l'invoke richiesto è true , lo facciamo , perchè siamo in un thread differente . E' uno schema sincrone (Application.Current.Dispatcher.Invoke)

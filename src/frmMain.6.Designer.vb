@@ -42,7 +42,7 @@ Partial Class frmMain
     Friend WithEvents pcbSottoscrizioneTimeOut As System.Windows.Forms.PictureBox
     Friend WithEvents lblSottoscrizioneAlarm As System.Windows.Forms.Label
     Friend WithEvents btnNoSottoscrizione As System.Windows.Forms.Button
-    Friend WithEvents CalmenexAncora As System.Windows.Forms.Button
+    Friend WithEvents CesareAncora As System.Windows.Forms.Button
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents lblInfoVersioneDaServer As System.Windows.Forms.Label
     Friend WithEvents lblPiccoWattGiorno_Reg_1 As System.Windows.Forms.Label

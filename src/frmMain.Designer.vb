@@ -29,10 +29,10 @@ Partial Class frmMain
         Me.lbl_luc = New System.Windows.Forms.Label()
         Me.pb_LUC = New System.Windows.Forms.ProgressBar()
         Me.pb_CPU = New System.Windows.Forms.ProgressBar()
-        Me.lblCalmenex = New System.Windows.Forms.Label()
+        Me.lblCesare = New System.Windows.Forms.Label()
         Me.pctNetworkLocal = New System.Windows.Forms.PictureBox()
         Me.pctNetworkInternet = New System.Windows.Forms.PictureBox()
-        Me.pctCalmenex = New System.Windows.Forms.PictureBox()
+        Me.pctCesare = New System.Windows.Forms.PictureBox()
         Me.pctCloud = New System.Windows.Forms.PictureBox()
         Me.txtComando = New System.Windows.Forms.TextBox()
         Me.pctCOM = New System.Windows.Forms.PictureBox()
@@ -324,7 +324,7 @@ Partial Class frmMain
         Me.pctForum = New System.Windows.Forms.PictureBox()
         Me.pctInfo = New System.Windows.Forms.PictureBox()
         Me.TimerSuonoOverload = New System.Windows.Forms.Timer(Me.components)
-        Me.btnCalmenex = New System.Windows.Forms.Button()
+        Me.btnCesare = New System.Windows.Forms.Button()
         Me.chkS_0 = New System.Windows.Forms.CheckBox()
         Me.PictureBox5_Natale = New System.Windows.Forms.PictureBox()
         Me.PictureBox5_Capodanno = New System.Windows.Forms.PictureBox()
@@ -409,7 +409,7 @@ Partial Class frmMain
         Me.pcbSottoscrizioneTimeOut = New System.Windows.Forms.PictureBox()
         Me.lblSottoscrizioneAlarm = New System.Windows.Forms.Label()
         Me.btnNoSottoscrizione = New System.Windows.Forms.Button()
-        Me.CalmenexAncora = New System.Windows.Forms.Button()
+        Me.CesareAncora = New System.Windows.Forms.Button()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.lblInfoVersioneDaServer = New System.Windows.Forms.Label()
         Me.PictureBox4 = New System.Windows.Forms.PictureBox()
@@ -459,7 +459,7 @@ Partial Class frmMain
         CType(Me.pctSottoscrizione, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.pctNetworkLocal, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.pctNetworkInternet, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.pctCalmenex, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.pctCesare, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.pctCloud, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.pctCOM, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.pctUSB, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -625,10 +625,10 @@ Partial Class frmMain
         Me.gpbInfo.Controls.Add(Me.lbl_luc)
         Me.gpbInfo.Controls.Add(Me.pb_LUC)
         Me.gpbInfo.Controls.Add(Me.pb_CPU)
-        Me.gpbInfo.Controls.Add(Me.lblCalmenex)
+        Me.gpbInfo.Controls.Add(Me.lblCesare)
         Me.gpbInfo.Controls.Add(Me.pctNetworkLocal)
         Me.gpbInfo.Controls.Add(Me.pctNetworkInternet)
-        Me.gpbInfo.Controls.Add(Me.pctCalmenex)
+        Me.gpbInfo.Controls.Add(Me.pctCesare)
         Me.gpbInfo.Controls.Add(Me.pctCloud)
         Me.gpbInfo.Controls.Add(Me.txtComando)
         Me.gpbInfo.Controls.Add(Me.pctCOM)
@@ -697,10 +697,10 @@ Partial Class frmMain
         resources.ApplyResources(Me.pb_CPU, "pb_CPU")
         Me.pb_CPU.Name = "pb_CPU"
         '
-        'lblCalmenex
+        'lblCesare
         '
-        resources.ApplyResources(Me.lblCalmenex, "lblCalmenex")
-        Me.lblCalmenex.Name = "lblCalmenex"
+        resources.ApplyResources(Me.lblCesare, "lblCesare")
+        Me.lblCesare.Name = "lblCesare"
         '
         'pctNetworkLocal
         '
@@ -716,12 +716,12 @@ Partial Class frmMain
         Me.pctNetworkInternet.Name = "pctNetworkInternet"
         Me.pctNetworkInternet.TabStop = False
         '
-        'pctCalmenex
+        'pctCesare
         '
-        Me.pctCalmenex.BackColor = System.Drawing.Color.Silver
-        resources.ApplyResources(Me.pctCalmenex, "pctCalmenex")
-        Me.pctCalmenex.Name = "pctCalmenex"
-        Me.pctCalmenex.TabStop = False
+        Me.pctCesare.BackColor = System.Drawing.Color.Silver
+        resources.ApplyResources(Me.pctCesare, "pctCesare")
+        Me.pctCesare.Name = "pctCesare"
+        Me.pctCesare.TabStop = False
         '
         'pctCloud
         '
@@ -2567,11 +2567,11 @@ Partial Class frmMain
         Me.pctInfo.Name = "pctInfo"
         Me.pctInfo.TabStop = False
         '
-        'btnCalmenex
+        'btnCesare
         '
-        resources.ApplyResources(Me.btnCalmenex, "btnCalmenex")
-        Me.btnCalmenex.Name = "btnCalmenex"
-        Me.btnCalmenex.UseVisualStyleBackColor = True
+        resources.ApplyResources(Me.btnCesare, "btnCesare")
+        Me.btnCesare.Name = "btnCesare"
+        Me.btnCesare.UseVisualStyleBackColor = True
         '
         'chkS_0
         '
@@ -3140,11 +3140,11 @@ Partial Class frmMain
         Me.btnNoSottoscrizione.Name = "btnNoSottoscrizione"
         Me.btnNoSottoscrizione.UseVisualStyleBackColor = True
         '
-        'CalmenexAncora
+        'CesareAncora
         '
-        resources.ApplyResources(Me.CalmenexAncora, "CalmenexAncora")
-        Me.CalmenexAncora.Name = "CalmenexAncora"
-        Me.CalmenexAncora.UseVisualStyleBackColor = True
+        resources.ApplyResources(Me.CesareAncora, "CesareAncora")
+        Me.CesareAncora.Name = "CesareAncora"
+        Me.CesareAncora.UseVisualStyleBackColor = True
         '
         'Label7
         '
@@ -3454,7 +3454,7 @@ Partial Class frmMain
         Me.Controls.Add(Me.PictureBox5_Natale)
         Me.Controls.Add(Me.lblInfoVersioneDaServer)
         Me.Controls.Add(Me.Label7)
-        Me.Controls.Add(Me.CalmenexAncora)
+        Me.Controls.Add(Me.CesareAncora)
         Me.Controls.Add(Me.btnNoSottoscrizione)
         Me.Controls.Add(Me.lblSottoscrizioneAlarm)
         Me.Controls.Add(Me.pcbSottoscrizioneTimeOut)
@@ -3472,7 +3472,7 @@ Partial Class frmMain
         Me.Controls.Add(Me.btnGraph)
         Me.Controls.Add(Me.PictureBox5_PreNatale)
         Me.Controls.Add(Me.chkS_0)
-        Me.Controls.Add(Me.btnCalmenex)
+        Me.Controls.Add(Me.btnCesare)
         Me.Controls.Add(Me.lblGiroDiEsegui)
         Me.Controls.Add(Me.cmdVentolaBloccata)
         Me.Controls.Add(Me.lblBanner)
@@ -3513,7 +3513,7 @@ Partial Class frmMain
         CType(Me.pctSottoscrizione, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.pctNetworkLocal, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.pctNetworkInternet, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.pctCalmenex, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.pctCesare, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.pctCloud, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.pctCOM, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.pctUSB, System.ComponentModel.ISupportInitialize).EndInit()

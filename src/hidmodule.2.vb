@@ -9,6 +9,53 @@ Partial Module hidmodule
 
     '  Fill an exchange packet and exchange reports with the HID.
 
+    ''' <summary>
+    ''' Sends ComandoDaInviareConCRC in 8-byte output reports (each report keeps the previous one's
+    ''' tail after the frame's end) and reads input reports until the reply's CR or 3 seconds.
+    ''' The reply is left in txtDatiInOut_USB_ConIlCRC, and without "(", CRC and CR in
+    ''' txtDatiInOut_VARIABILE; no reply leaves it empty.
+    ''' </summary>
+    Public Sub ExchangeInputAndOutputReports()
+
+        Dim Risposta As String = ""
+        txtDatiInOut_USB = ""
+        txtDatiInOut_VARIABILE = ""
+
+        Try
+            Dim outputReportBuffer(MyHid.Capabilities.OutputReportByteLength - 1) As Byte
+            Dim Ho As New Hid.OutputReportViaInterruptTransfer
+            For Inizio As Int32 = 0 To ComandoDaInviareConCRC.Length - 1 Step 8
+                For index As Int32 = 0 To 7
+                    If Inizio + index < ComandoDaInviareConCRC.Length Then outputReportBuffer(index + 1) = CByte(Asc(ComandoDaInviareConCRC.Chars(Inizio + index)))
+                Next
+                If Not Ho.Write(outputReportBuffer, writeHandle) Then
+                    SCS("HID_M - ExchangeInputAndOutputReports - report non inviato : " & ComandoDaInviare)
+                    Exit Sub
+                End If
+            Next
+
+            Dim Hi As New Hid.InputReportViaInterruptTransfer
+            Dim Scadenza As Date = Now.AddSeconds(3)
+            Do
+                Dim inputReportBuffer(MyHid.Capabilities.InputReportByteLength - 1) As Byte
+                Hi.Read(hidHandle, readHandle, writeHandle, myDeviceDetected, inputReportBuffer, success)
+                For index As Int32 = 1 To UBound(inputReportBuffer)
+                    If inputReportBuffer(index) <> 0 Then Risposta &= Chr(inputReportBuffer(index))
+                Next
+            Loop Until InStr(Risposta, vbCr) > 0 Or Now > Scadenza
+
+            txtDatiInOut_USB_ConIlCRC = Risposta
+            If InStr(Risposta, vbCr) > 4 Then
+                txtDatiInOut_USB = Risposta.Substring(0, InStr(Risposta, vbCr) - 1)
+                txtDatiInOut_VARIABILE = txtDatiInOut_USB.Substring(1, txtDatiInOut_USB.Length - 3)
+            End If
+
+        Catch ex As Exception
+            SCS("HID_M - ExchangeInputAndOutputReports - " & ex.Message)
+        End Try
+
+    End Sub
+
     Public Sub ExchangeInputAndOutputReports2(ByVal t As Thread)
 
 
