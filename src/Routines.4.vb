@@ -147,7 +147,7 @@ Partial Module Routines
         FlagAllarmi(53) = InvioAllarmeQPIWSAbilitato(53)
         FlagAllarmi(54) = InvioAllarmeQPIWSAbilitato(54)
         FlagAllarmi(55) = InvioAllarmeQPIWSAbilitato(55)
-        FlagAllarmi(100) = InvioAllarmeQPIWSAbilitato(100)
+        FlagAllarmi(99) = InvioAllarmeQPIWSAbilitato(99)
 
         For b = 1 To 100
             FlagAllarmiTesto = FlagAllarmiTesto & FlagAllarmi(b)

@@ -234,6 +234,9 @@ Partial Module Routines
         QCONS_3_Min = 0
         QPIGS_PAR_W_Min = 0
         QPIGS_PAR_V_Min = 0
+        QPIGS_PAR_C_Min = 0
+        QPIGS_PAR_AC_Min = 0
+        QPIGS_PAR_AS_Min = 0
 
         ' With the QPIGS count at zero, later calls return early until new readings are counted.
         NumeroDelleLettureQPIGS = 0

@@ -57,10 +57,9 @@ Partial Public Class frmBMV702
     Dim TEST As Integer
 
     ''' <summary>
-    ''' This is Nothing until an array is assigned. Reading Length or an element before then throws
-    ''' NullReferenceException.
+    ''' The eight bytes of the hex test frame that Button2 fills.
     ''' </summary>
-    Dim bytes() As Byte
+    Dim bytes(7) As Byte
 
     ''' <summary>
     ''' Holds DateTime.MinValue until assigned. A difference taken against the default value gives a

@@ -208,7 +208,7 @@ Public Class frmEQ
         SQ_CON_CONF = New SQLiteConnection(File_DB_CONF)
         SQ_CON_CONF.Open()
 
-        SQ_CMD_CONF = New SQLiteCommand("SELECT CONF FROM CONF" & " WHERE Id = 1", SQ_CON_CONF)
+        SQ_CMD_CONF = New SQLiteCommand("SELECT EqGestione FROM CONF" & " WHERE Id = 1", SQ_CON_CONF)
 
         SQ_READ_CONF = SQ_CMD_CONF.ExecuteReader
 

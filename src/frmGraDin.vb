@@ -260,7 +260,7 @@ Public Class frmGraDin
 
             Try
                 'a nastro da calcoli volt
-                Dim ValoreAttuale As Integer = CInt(Double.Parse(QPIRI_10, New System.Globalization.CultureInfo("en-US")))
+                Dim ValoreAttuale As Integer = CInt(Double.Parse(QPIRI_10, New System.Globalization.CultureInfo("en-US")) * 10)
                 ValoreAttuale = picGD_Batteria.Height - (VGraf(ValoreAttuale) * 2)
                 ' A marker is drawn only when the clock second ends in 2. Each tick takes one
                 ' second of sleep plus the drawing time, so a tick can skip a matching second and

@@ -504,7 +504,7 @@ Public Class frmLitio
                 gpbLITIO_ContenitoreBatterie.Visible = True
 
                 If TH_LITIO Is Nothing Then
-                    SCS_LITIO(TH_LITIO.ToString)
+                    SCS_LITIO("TH_LITIO Nothing")
                     Exit Sub
                 Else
                     SCS_LITIO(TH_LITIO.ToString)

@@ -234,7 +234,7 @@ Partial Public Class frmMain
             lblS1_W.Visible = lblS1_W_VISIBILE
             lblS1_V.Visible = lblS1_V_VISIBILE
             lblS2_W.Visible = lblS2_W_VISIBILE
-            lblS2_V.Visible = lblS1_V_VISIBILE
+            lblS2_V.Visible = lblS2_V_VISIBILE
 
             lblS1_W.Left = 85
             lblS1_V.Left = 85

@@ -527,7 +527,7 @@ Partial Public Class frmMain
                 End If
 
                 If ImpiantoVoltInverter = 12 Then
-                    xINT = xINT * 3
+                    xINT = xINT * 4
                 End If
 
                 ' ******************************************  Visualizzazione Tacche

@@ -21,7 +21,7 @@ Partial Public Class frmMain
         Dim modalita_carica As String = ""
 
         '-moderna udc dove cazzo è sta carica della parziale mo ve la calcolo
-        Dim carica_parziale As Integer = QPIGS2_6_b24 + QPIGS2_6_b24
+        Dim carica_parziale As Integer = QPIGS2_6_b24 + QPIGS2_6_b25
 
         modalita_carica = Mid(QPIGS_18, 6, 1) & Mid(QPIGS_18, 7, 1) & Mid(QPIGS_18, 8, 1)
         Dim pctSole_Top As Integer = 225

@@ -138,7 +138,7 @@ Partial Public Class frmMain
                 TestoQPIRIdaCorreggere = TestoQPIRIdaCorreggere.Substring(0, 66) & " " & "0" & TestoQPIRIdaCorreggere.Substring(67, numero - 67)
                 ' This adds " 0 0" to the end, so the length grows by five in total.
                 TestoQPIRIdaCorreggere = TestoQPIRIdaCorreggere & " " & "0" & " " & "0"
-            Case "00071.61", "00071.80", "71.86", "71.90", "71.92", "71.97"              'mancano diversi bit
+            Case "00071.61", "00071.80", "00071.86", "00071.90", "00071.92", "00071.97"              'mancano diversi bit
                 TestoQPIRIdaCorreggere = TestoQPIRIdaCorreggere.Substring(0, 98)
             Case "00045.01", "00045.04", "00045.06", "00046.02"
                 TestoQPIRIdaCorreggere = TestoQPIRIdaCorreggere.Substring(0, 98)
