@@ -6,7 +6,7 @@ Partial Public Class frmBMV702
     Private WithEvents LineShape16 As Microsoft.VisualBasic.PowerPacks.LineShape
 
 
-    Private Sub frmBMV702_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmBMV702_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = VersioneCompleta & " - BMV-702 - " & WebNome
 
         Me.Width = 260

@@ -10,7 +10,7 @@ Partial Public Class frmEGO
     Private WithEvents lsp4 As Microsoft.VisualBasic.PowerPacks.LineShape
     Private WithEvents lsp3 As Microsoft.VisualBasic.PowerPacks.LineShape
 
-    Private Sub frmEGO_Load(sender As Object, e As EventArgs)
+    Private Sub frmEGO_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Text = VersioneCompleta & " - EGO"
         ' The size is set before CenterToScreen so that centering uses the final window size.

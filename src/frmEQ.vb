@@ -229,7 +229,7 @@ Public Class frmEQ
         End Try
 
     End Sub
-    Private Sub txtEQ_Time_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtEQ_Time_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEQ_Time.LostFocus
         Dim strTime As String
         Dim numUltimo As Integer
 

@@ -467,7 +467,7 @@ Partial Public Class frmIoT
     ''' <summary>
     ''' This runs on TimerIOT_Esegui ticks.
     ''' </summary>
-    Private Sub TimerIOT_Grafica_Tick(sender As Object, e As EventArgs) Handles TimerIOT_Esegui.Tick
+    Private Sub TimerIOT_Grafica_Tick(sender As Object, e As EventArgs) Handles TimerIOT_Grafica.Tick
 
         Try
 

@@ -4,7 +4,7 @@ Partial Public Class frmIoT
 
     Private WithEvents LineShape2 As Microsoft.VisualBasic.PowerPacks.LineShape
 
-    Private Sub frmIoT_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub frmIoT_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         CenterToScreen()
         Me.Text = VersioneCompleta & " - " & EticIOT(1)
 

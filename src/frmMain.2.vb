@@ -3,6 +3,12 @@ Imports System.Threading
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    ' Passa i messaggi della finestra al modulo HID, che vede inserimento e rimozione dell'inverter USB.
+    Protected Overrides Sub WndProc(ByRef m As Message)
+        hidmodule.WndProc(m)
+        MyBase.WndProc(m)
+    End Sub
+
     Public Sub SUB_DI_COMODO()
 
 

@@ -647,6 +647,7 @@ Partial Public Class frmMain
                 If LITIO_Partito = True Then
                     If PassatoDaLITIOPartito = False Then
                         PassatoDaLITIOPartito = True
+                        If LITIO_Abilitato <> 0 Then frmLitio.Show()
                     End If
                 End If
 

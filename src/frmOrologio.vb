@@ -4,7 +4,7 @@ Imports System.Management
 Partial Public Class frmOrologio
     Inherits System.Windows.Forms.Form
 
-    Private Sub frmOrologio_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmOrologio_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.CenterToScreen()                          'form al centro dello schermo
         Me.Text = VersioneCompleta + " - " + EticOrologio(1)

@@ -49,36 +49,36 @@ Partial Public Class frmSetup
         End Try
     End Sub
 
-    Private Sub btnProconAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnProconAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProconAdd.Click
         Opacity = 0.7
         Enabled = False
         frmProConAdd.ShowDialog()
     End Sub
 
-    Private Sub btnImpianto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnImpianto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImpianto.Click
         Opacity = 0.7
         Enabled = False
         frmImpianto.Show()
     End Sub
 
-    Private Sub btnEqual_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnEqual_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEqual.Click
         Opacity = 0.7
         Enabled = False
         frmEQ.Show()
     End Sub
 
-    Private Sub chkBMV_Abilitato_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub chkBMV_Abilitato_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkBMV_Abilitato.CheckedChanged
         BMV_Abilitato = chkBMV_Abilitato.CheckState
         REGISTRA_CONFIGURAZIONE_BMV_SERIALE()
     End Sub
 
-    Private Sub chkLITIO_Abilitato_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub chkLITIO_Abilitato_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkLITIO_Abilitato.CheckedChanged
         LITIO_Abilitato = chkLITIO_Abilitato.CheckState
         REGISTRA_CONFIGURAZIONE_LITIO_SERIALE()
     End Sub
 
 
-    Private Sub chkPYL_Abilitato_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub chkPYL_Abilitato_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkPYL_Abilitato.CheckedChanged
         PYL_Abilitato = chkPYL_Abilitato.CheckState
         REGISTRA_CONFIGURAZIONE_PYL_SERIALE()
     End Sub
@@ -221,16 +221,16 @@ Partial Public Class frmSetup
         End If
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBMV_Ricerca.Click
         BMV_CERCA_SERIALE()
     End Sub
 
-    Private Sub btnBMW_Esci_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBMW_Esci_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBMW_Esci.Click
         pnlBMV_Cerca.Visible = False
         Me.Width = 740
         Me.Height = 640
     End Sub
-    Private Sub cmdResetPosizioneForm_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdResetPosizioneForm_Click(sender As System.Object, e As System.EventArgs) Handles cmdResetPosizioneForm.Click
         frmMain.Top = 0
         frmMain.Left = 0
         frmProCon.Top = 0
@@ -248,7 +248,7 @@ Partial Public Class frmSetup
         Me.Close()
     End Sub
 
-    Private Sub chkTemprumAbilitato_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub chkTemprumAbilitato_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkTemprumAbilitato.CheckedChanged, txtTemprumIP.LostFocus
         If Provenienza = "LEGGI_CONFIGURAZIONE_TEMPRUM" Then
             Provenienza = ""
         Else
@@ -263,7 +263,7 @@ Partial Public Class frmSetup
         End If
     End Sub
 
-    Private Sub chkPluriTempAbilitato_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub chkPluriTempAbilitato_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkPluriTempAbilitato.CheckedChanged, txtPluriTempIP.LostFocus
         If Provenienza = "LEGGI_CONFIGURAZIONE_PLURITEMP" Then
             Provenienza = ""
         Else
@@ -352,20 +352,20 @@ Partial Public Class frmSetup
         End Try
     End Sub
 
-    Private Sub btnRinnovoSottoscrizione_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnRinnovoSottoscrizione_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRinnovoSottoscrizione.Click
         'PROCEDURA RINNOVO SOTTOSCRIZIONE
         Opacity = 0.7
         Enabled = False
         frmSottoscrizione.Show()
     End Sub
 
-    Private Sub BtnUpdate_Click_1(sender As System.Object, e As System.EventArgs)
+    Private Sub BtnUpdate_Click_1(sender As System.Object, e As System.EventArgs) Handles btnUpdate.Click
         'PROCEDURA UPDATE
         Opacity = 0.7
         Enabled = False
         frmUpdate.Show()
     End Sub
-    Private Sub Button2_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
         Opacity = 0.7
         Enabled = False
         frmSottoscrizione.Show()
@@ -381,7 +381,7 @@ Partial Public Class frmSetup
         cmbTimeZone.Items.Add("Africa/Johannesburg  > GMT+2:00 (South Africa Stnd Time)")
     End Sub
 
-    Private Sub cmdBackUpPath_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdBackUpPath_Click(sender As System.Object, e As System.EventArgs) Handles cmdBackUpPath.Click
         FolderBrowserDialogBackUp.RootFolder = Environment.SpecialFolder.MyComputer
         FolderBrowserDialogBackUp.SelectedPath = lblBackUpPath.Text
         FolderBrowserDialogBackUp.ShowDialog()
@@ -390,7 +390,7 @@ Partial Public Class frmSetup
         REGISTRA_BACKUP_PATH()
     End Sub
 
-    Private Sub chkBackUpAbilitato_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub chkBackUpAbilitato_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkBackUpAbilitato.CheckedChanged
         If Provenienza = "LEGGI_CONFIGURAZIONE_BACKUP" Then
             Exit Sub
         End If
@@ -398,7 +398,7 @@ Partial Public Class frmSetup
         REGISTRA_BACKUP_ABILITATO()
     End Sub
 
-    Private Sub rdbPagina_1_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub rdbPagina_1_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles rdbPagina_1.CheckedChanged
         pnlPagina_1.Visible = True
         pnlPagina_2.Visible = False
         pnlPagina_3.Visible = False
@@ -406,7 +406,7 @@ Partial Public Class frmSetup
         pnlPagina_1.Left = 15
     End Sub
 
-    Private Sub rdbPagina_2_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub rdbPagina_2_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles rdbPagina_2.CheckedChanged
         pnlPagina_1.Visible = False
         pnlPagina_2.Visible = True
         pnlPagina_3.Visible = False
@@ -414,7 +414,7 @@ Partial Public Class frmSetup
         pnlPagina_2.Left = 15
     End Sub
 
-    Private Sub rdbPagina_3_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub rdbPagina_3_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles rdbPagina_3.CheckedChanged
         pnlPagina_1.Visible = False
         pnlPagina_2.Visible = False
         pnlPagina_3.Visible = True
@@ -422,7 +422,7 @@ Partial Public Class frmSetup
         pnlPagina_3.Left = 15
     End Sub
 
-    Private Sub txtOrarioRestartRilascioMemoria_LostFocus(sender As Object, e As System.EventArgs)
+    Private Sub txtOrarioRestartRilascioMemoria_LostFocus(sender As Object, e As System.EventArgs) Handles txtOrarioRestartRilascioMemoria.LostFocus, chkRRM_Abilitato.CheckedChanged
         If txtOrarioRestartRilascioMemoria.Text.Length <> 5 Then
             MsgBox("restart date error")
             OrarioRestartRilascioMemoria = "01:00"

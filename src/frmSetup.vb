@@ -8,7 +8,7 @@ Imports System.Math
 Partial Public Class frmSetup
     Inherits System.Windows.Forms.Form
 
-    Private Sub frmSetup_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub frmSetup_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
         Me.Text = VersioneCompleta & " - Setup"
         Me.Width = 740

@@ -209,7 +209,7 @@ Public Class frmStart
         Me.Close()
     End Sub
 
-    Private Sub rdbCOM_CheckedChanged(sender As Object, e As EventArgs) Handles rdbUSB.CheckedChanged
+    Private Sub rdbCOM_CheckedChanged(sender As Object, e As EventArgs) Handles rdbCOM.CheckedChanged
         If rdbCOM.Checked = True Then
             If QtySeriali <> 0 Then
                 cmbSerialiDisponibili.Visible = True
