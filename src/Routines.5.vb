@@ -77,9 +77,9 @@ Partial Module Routines
         'IL CODICE ARRIVA DA UN RAMO ANOMALO DI MICROSOFT.COM
         Try
             FrameworkInstallato = String.Empty
-            ' An empty machine name opens the local registry. If the NDP key is absent, OpenSubKey
-            ' returns Nothing, the loop throws, and the message box below is shown.
-            Using NdpKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.RegistryKey.OpenRemoteBaseKey(Microsoft.Win32.RegistryHive.LocalMachine, "").OpenSubKey("SOFTWARE\Microsoft\NET Framework Setup\NDP\")
+            ' If the NDP key is absent, OpenSubKey returns Nothing, the loop throws, and the message
+            ' box below is shown.
+            Using NdpKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\NET Framework Setup\NDP\")
                 For Each VersioneDotNet As String In NdpKey.GetSubKeyNames()
                     ' Only subkeys whose names start with "v" are read as versions.
                     If (VersioneDotNet.StartsWith("v")) Then

@@ -326,9 +326,9 @@ Partial Module Routines
         NTPflaggato = String.Empty
         Dim NtpNonConfigurato As Integer = 0
 
-        ' An empty machine name opens the local registry. If the W32time key is absent, OpenSubKey
-        ' returns Nothing and GetSubKeyNames throws, with no handler in this routine.
-        Using localKey As RegistryKey = RegistryKey.OpenRemoteBaseKey(RegistryHive.LocalMachine, "").OpenSubKey("SYSTEM\Currentcontrolset\Services\W32time\")
+        ' If the W32time key is absent, OpenSubKey returns Nothing and GetSubKeyNames throws, with
+        ' no handler in this routine.
+        Using localKey As RegistryKey = Registry.LocalMachine.OpenSubKey("SYSTEM\Currentcontrolset\Services\W32time\")
 
             For Each subKeyName As String In localKey.GetSubKeyNames()
 

@@ -15,7 +15,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Public Sub Main_Load(sender As Object, e As EventArgs)
+    Public Sub Main_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Load blocks here until the modal start form is closed.
         frmStart.ShowDialog()

@@ -1,5 +1,8 @@
 Imports System.Collections.Generic
 
+' The tests share the program's module globals and forms: they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 Public Class InverterTests
 
     ' USB mode: a QMOD command goes through the HID stand-in and its reply reaches the decoder.

@@ -1,0 +1,14 @@
+#!/usr/bin/env bash
+# Settings of this machine that the program reads and Mono lacks, written only where missing:
+# the Windows registry keys that the start and Setup read (Mono keeps the registry as folders
+# with a values.xml each, key names in lower case).
+reg=/etc/mono/registry/LocalMachine
+[ -w /etc/mono/registry ] || reg="$HOME/.mono/registry/LocalMachine"
+chiave() {
+  [ -e "$reg/$1/values.xml" ] && return
+  mkdir -p "$reg/$1"
+  printf '<values>\n%b</values>\n' "$2" > "$reg/$1/values.xml"
+}
+chiave "system/currentcontrolset/services/w32time/parameters" '<value name="Type"\ntype="string">NTP</value>\n'
+chiave "software/microsoft/net framework setup/ndp/v4/full" '<value name="Install"\ntype="int">1</value>\n<value name="Version"\ntype="string">4.8.04084</value>\n'
+chiave "software/microsoft/windows/currentversion/run" ''
