@@ -581,247 +581,49 @@ Partial Module Routines
 
     '*** Server dei grafici (frmStatistiche): uno solo per tutto il programma
     Private WebAscoltatore As System.Net.HttpListener
-    Private WebPortaAvviata As Integer
-    Private WebCartellaRadice As String = String.Empty
 
     ''' <summary>
-    ''' Avvia una sola volta il server HTTP su 127.0.0.1:PortaWeb che serve i file di FolderGraph.
-    ''' Chiamata a ogni apertura di frmStatistiche: se il server gira gia' sulla stessa porta non fa
-    ''' nulla. WebPartito resta False se l'avvio fallisce.
+    ''' Avvia una sola volta (frmStatistiche la chiama a ogni apertura) il server HTTP su
+    ''' 127.0.0.1:PortaWeb che serve i file di FolderGraph. WebPartito resta False se l'avvio fallisce.
     ''' </summary>
     Public Sub WEB_PARTENZA(sender As Object, e As EventArgs)
-
-        Dim Ascoltatore As System.Net.HttpListener = Nothing
-
+        If WebPartito = True Then Exit Sub
         Try
-            ' Porta: CONF, se 0 la 8090 (la stessa scelta dal Setup)
-            If PortaWeb <= 0 Then PortaWeb = LEGGI_PORTAWEB_DA_CONF()
-            If PortaWeb <= 0 Or PortaWeb > 65535 Then PortaWeb = 8090
-
-            ' Gia' partito sulla stessa porta
-            If WebPartito = True AndAlso WebAscoltatore IsNot Nothing AndAlso WebAscoltatore.IsListening AndAlso WebPortaAvviata = PortaWeb Then
-                Exit Sub
-            End If
-
-            ' Porta cambiata dal Setup: fermo il vecchio server
-            WEB_FERMA()
-
-            If System.Net.HttpListener.IsSupported = False Then
-                SCS("WEB_PARTENZA - HttpListener non supportato")
-                Exit Sub
-            End If
-
-            ' Cartella reale (sotto Mono "\" diventa "/")
-            WebCartellaRadice = System.IO.Path.GetFullPath(FolderGraph.Replace("\", System.IO.Path.DirectorySeparatorChar))
-            WebCartellaRadice = WebCartellaRadice.TrimEnd(System.IO.Path.DirectorySeparatorChar)
-            If System.IO.Directory.Exists(WebCartellaRadice) = False Then
-                SCS("WEB_PARTENZA - cartella grafici mancante: " & WebCartellaRadice)
-            End If
-
-            Ascoltatore = New System.Net.HttpListener()
-            Ascoltatore.Prefixes.Add("http://127.0.0.1:" & PortaWeb.ToString(CultureInfo.InvariantCulture) & "/")
-            Ascoltatore.Start()
-
-            WebAscoltatore = Ascoltatore
-            WebPortaAvviata = PortaWeb
-
+            WebAscoltatore = New System.Net.HttpListener()
+            WebAscoltatore.Prefixes.Add("http://127.0.0.1:" & PortaWeb & "/")
+            WebAscoltatore.Start()
             Dim Filo As New System.Threading.Thread(AddressOf WEB_ASCOLTA)
             Filo.IsBackground = True
-            Filo.Name = "WEB_SERVER"
-            Filo.Start(Ascoltatore)
-
+            Filo.Start()
             WebPartito = True
-            WEB_LOG("WEB_PARTENZA - server avviato su 127.0.0.1:" & PortaWeb & " - " & WebCartellaRadice)
-
         Catch ex As Exception
-            ' Avvio fallito (porta occupata, permessi...): niente server
-            If Ascoltatore IsNot Nothing AndAlso Ascoltatore IsNot WebAscoltatore Then
-                Try
-                    Ascoltatore.Close()
-                Catch
-                    ' gia' chiuso
-                End Try
-            End If
-            WEB_FERMA()
-            WebPartito = False
             SCS("WEB_PARTENZA - " & ex.Message)
         End Try
-
     End Sub
 
-    ''' <summary>
-    ''' Ferma il server, se c'e'. Il thread esce da solo quando GetContext fallisce.
-    ''' </summary>
-    Private Sub WEB_FERMA()
-        Try
-            If WebAscoltatore IsNot Nothing Then
-                ' Stop prima di Close: sotto Mono il solo Close lascia IsListening a True
-                WebAscoltatore.Stop()
-                WebAscoltatore.Close()
-            End If
-        Catch ex As Exception
-            SCS("WEB_FERMA - " & ex.Message)
-        Finally
-            WebAscoltatore = Nothing
-            WebPortaAvviata = 0
-            WebPartito = False
-        End Try
-    End Sub
-
-    ''' <summary>
-    ''' Legge Portaweb dalla tabella CONF con una connessione propria (0 se manca o errore).
-    ''' </summary>
-    Private Function LEGGI_PORTAWEB_DA_CONF() As Integer
-        Dim Porta As Integer = 0
-        Dim Connessione As SQLiteConnection = Nothing
-        Try
-            Connessione = New SQLiteConnection(File_DB_CONF)
-            Connessione.Open()
-            Dim Comando As SQLiteCommand = Connessione.CreateCommand()
-            Comando.CommandText = "SELECT Portaweb FROM CONF WHERE Id = 1;"
-            Dim Lettore As SQLiteDataReader = Comando.ExecuteReader()
-            If Lettore.Read() Then
-                If Not IsDBNull(Lettore.Item("Portaweb")) Then Porta = CInt(Val(Lettore.Item("Portaweb")))
-            End If
-            Lettore.Close()
-        Catch ex As Exception
-            SCS("LEGGI_PORTAWEB_DA_CONF - " & ex.Message)
-        Finally
-            If Connessione IsNot Nothing Then Connessione.Close()
-        End Try
-        Return Porta
-    End Function
-
-    ''' <summary>
-    ''' Thread del server: una richiesta alla volta finche' l'ascoltatore e' aperto.
-    ''' </summary>
-    Private Sub WEB_ASCOLTA(Stato As Object)
-        Dim Ascoltatore As System.Net.HttpListener = CType(Stato, System.Net.HttpListener)
-
-        Do While Ascoltatore.IsListening
-            Dim Contesto As System.Net.HttpListenerContext = Nothing
+    ' Thread del server: una richiesta alla volta, il file chiesto sotto FolderGraph o 404
+    Private Sub WEB_ASCOLTA()
+        Do
+            Dim Contesto As System.Net.HttpListenerContext = WebAscoltatore.GetContext()
             Try
-                Contesto = Ascoltatore.GetContext()
-            Catch exChiuso As ObjectDisposedException
-                ' Server chiuso: esco senza log
-                Exit Do
-            Catch ex As Exception
-                ' Server fermato o sostituito: esco senza log
-                If Ascoltatore.IsListening = False OrElse Ascoltatore IsNot WebAscoltatore Then Exit Do
-                WEB_LOG("WEB_ASCOLTA - " & ex.Message)
-                System.Threading.Thread.Sleep(200)
-                Continue Do
+                Dim NomeFile As String = FolderGraph & Contesto.Request.Url.AbsolutePath.Replace("/", "\")
+                If System.IO.File.Exists(NomeFile) Then
+                    Select Case LCase(System.IO.Path.GetExtension(NomeFile))
+                        Case ".html" : Contesto.Response.ContentType = "text/html; charset=utf-8"
+                        Case ".css" : Contesto.Response.ContentType = "text/css"
+                        Case ".js" : Contesto.Response.ContentType = "application/javascript"
+                        Case ".png" : Contesto.Response.ContentType = "image/png"
+                    End Select
+                    Dim Dati As Byte() = System.IO.File.ReadAllBytes(NomeFile)
+                    Contesto.Response.OutputStream.Write(Dati, 0, Dati.Length)
+                Else
+                    Contesto.Response.StatusCode = 404
+                End If
+                Contesto.Response.Close()
+            Catch
+                ' Browser chiuso a meta' risposta: il server continua (SCS no da questo thread)
             End Try
-
-            WEB_RISPONDI(Contesto)
         Loop
-    End Sub
-
-    ''' <summary>
-    ''' Risponde a una richiesta: GET/HEAD di un file sotto la cartella dei grafici, altrimenti
-    ''' 404 (405 per gli altri metodi). Mai file fuori dalla cartella.
-    ''' </summary>
-    Private Sub WEB_RISPONDI(Contesto As System.Net.HttpListenerContext)
-        Dim Risposta As System.Net.HttpListenerResponse = Contesto.Response
-        Try
-            Dim Metodo As String = Contesto.Request.HttpMethod
-            If Metodo <> "GET" And Metodo <> "HEAD" Then
-                Risposta.StatusCode = 405
-                Exit Sub
-            End If
-
-            Dim FileRichiesto As String = WEB_PERCORSO_FILE(Contesto.Request.Url.AbsolutePath)
-            Dim TipoContenuto As String = String.Empty
-            If FileRichiesto <> String.Empty Then TipoContenuto = WEB_TIPO_CONTENUTO(System.IO.Path.GetExtension(FileRichiesto))
-
-            If FileRichiesto = String.Empty OrElse TipoContenuto = String.Empty OrElse System.IO.File.Exists(FileRichiesto) = False Then
-                Risposta.StatusCode = 404
-                Exit Sub
-            End If
-
-            Dim Dati As Byte() = System.IO.File.ReadAllBytes(FileRichiesto)
-            Risposta.StatusCode = 200
-            Risposta.ContentType = TipoContenuto
-            ' generale.html viene riscritto a ogni grafico: niente cache
-            Risposta.AddHeader("Cache-Control", "no-cache, no-store")
-            Risposta.ContentLength64 = Dati.Length
-            If Metodo = "GET" Then Risposta.OutputStream.Write(Dati, 0, Dati.Length)
-
-        Catch ex As Exception
-            Try
-                Risposta.StatusCode = 500
-            Catch
-                ' intestazioni gia' inviate
-            End Try
-            WEB_LOG("WEB_RISPONDI - " & ex.Message)
-        Finally
-            Try
-                Risposta.Close()
-            Catch
-                ' il browser ha gia' chiuso
-            End Try
-        End Try
-    End Sub
-
-    ''' <summary>
-    ''' Dal percorso dell'URL al file reale sotto WebCartellaRadice ("" se non valido o fuori
-    ''' cartella). "/" diventa index.html.
-    ''' </summary>
-    Private Function WEB_PERCORSO_FILE(PercorsoUrl As String) As String
-        Try
-            Dim Relativo As String = Uri.UnescapeDataString(PercorsoUrl)
-            Relativo = Relativo.Replace("\", "/").Trim("/"c)
-            If Relativo = String.Empty Then Relativo = "index.html"
-            If Relativo.Contains(":") Or Relativo.Contains(vbNullChar) Then Return String.Empty
-
-            Dim Radice As String = WebCartellaRadice
-            If Radice = String.Empty Then Return String.Empty
-
-            Dim Percorso As String = Radice
-            For Each Pezzo As String In Relativo.Split("/"c)
-                ' Niente "..", "." o segmenti vuoti
-                If Pezzo = String.Empty Or Pezzo = "." Or Pezzo = ".." Then Return String.Empty
-                Percorso = System.IO.Path.Combine(Percorso, Pezzo)
-            Next
-
-            Dim Completo As String = System.IO.Path.GetFullPath(Percorso)
-            Dim Confronto As StringComparison = StringComparison.Ordinal
-            If Environment.OSVersion.Platform = PlatformID.Win32NT Then Confronto = StringComparison.OrdinalIgnoreCase
-            If Completo.StartsWith(Radice & System.IO.Path.DirectorySeparatorChar, Confronto) = False Then Return String.Empty
-
-            Return Completo
-        Catch ex As Exception
-            Return String.Empty
-        End Try
-    End Function
-
-    ''' <summary>
-    ''' Tipo del contenuto dall'estensione; "" = tipo non servito (404).
-    ''' </summary>
-    Private Function WEB_TIPO_CONTENUTO(Estensione As String) As String
-        Select Case LCase(Estensione)
-            Case ".html", ".htm" : Return "text/html"
-            Case ".css" : Return "text/css"
-            Case ".js" : Return "application/javascript"
-            Case ".png" : Return "image/png"
-            Case ".jpg", ".jpeg" : Return "image/jpeg"
-            Case ".gif" : Return "image/gif"
-            Case ".ico" : Return "image/x-icon"
-            Case ".json" : Return "application/json"
-            Case ".txt" : Return "text/plain"
-            Case Else : Return String.Empty
-        End Select
-    End Function
-
-    ''' <summary>
-    ''' SCS dal thread del server: un errore del log non deve fermare il server.
-    ''' </summary>
-    Private Sub WEB_LOG(Testo As String)
-        Try
-            SCS(Testo)
-        Catch
-            ' file di log occupato da un altro thread
-        End Try
     End Sub
 
     ''' <summary>
@@ -829,18 +631,11 @@ Partial Module Routines
     ''' Sotto Mono non fa nulla.
     ''' </summary>
     Public Sub REGEDIT_PER_BROWSER()
+        If Environment.OSVersion.Platform <> PlatformID.Win32NT Then Exit Sub
         Try
-            If Environment.OSVersion.Platform <> PlatformID.Win32NT Then Exit Sub
-
-            Dim NomeExe As String = System.IO.Path.GetFileName(Application.ExecutablePath)
-            If String.IsNullOrEmpty(NomeExe) Then Exit Sub
-
             Using Chiave As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Internet Explorer\Main\FeatureControl\FEATURE_BROWSER_EMULATION")
-                If Chiave IsNot Nothing Then
-                    Chiave.SetValue(NomeExe, 11001, Microsoft.Win32.RegistryValueKind.DWord)
-                End If
+                Chiave.SetValue(System.IO.Path.GetFileName(Application.ExecutablePath), 11001, Microsoft.Win32.RegistryValueKind.DWord)
             End Using
-
         Catch ex As Exception
             SCS("REGEDIT_PER_BROWSER - " & ex.Message)
         End Try
