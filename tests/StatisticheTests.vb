@@ -1,9 +1,5 @@
 Imports System.Net
 
-' The program's code shares module fields (SQ_CON_DATI, SQ_CMD_DATI...) among all its callers: test
-' classes run one after another, not side by side.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 Public Class StatisticheTests
 
     ' Opening Statistics as frmMain's button does (frmStatistiche.Show()): generale.html is built from
