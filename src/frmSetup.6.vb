@@ -101,7 +101,7 @@ Partial Public Class frmSetup
         Me.Height = 575
         pnlBMV_Cerca.Left = (Me.Width / 2) - (pnlBMV_Cerca.Width / 2)
         pnlBMV_Cerca.Top = (Me.Height / 2) - (pnlBMV_Cerca.Height / 2)
-        pnlBMV_Cerca.Visible = True
+        pnlBMV_Cerca.Visible = True : pnlBMV_Cerca.BringToFront()
         Dim NumeroCom As String
         Dim ok_MSComSeriale As Boolean = False
         '-------------------------------------------------------------STRINGA COM PER RICERCA FW e BMV ( )-------------------------------------------------------------------
