@@ -67,7 +67,7 @@ Partial Class frmProConTotali
         Me.Label3.Location = New System.Drawing.Point(10, 25)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(150, 20)
-        Me.Label3.Text = "CONSUMO GENERALE"
+        Me.Label3.Text = "RICARICA DA RETE"
         Me.gpbConsumi.Controls.Add(Me.Label3)
         '
         'lblConGeneraleWdE
