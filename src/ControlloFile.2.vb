@@ -318,6 +318,12 @@ Partial Module ControlloFile
         End Try
 
         If Errore_Letto = False Then
+            ' Tables made before LITIO_IP get it, with the proxy's former fixed address.
+            Try
+                Variabili.SQ_CMD_CONF.CommandText = "ALTER TABLE LITIO ADD COLUMN LITIO_IP varchar(15) DEFAULT '192.168.1.88'"
+                Variabili.SQ_CMD_CONF.ExecuteNonQuery()
+            Catch ex As Exception
+            End Try
             If IsNothing(Variabili.SQ_CON_CONF) = False Then Variabili.SQ_CON_CONF.Close()
         Else
             Try
@@ -327,6 +333,7 @@ Partial Module ControlloFile
 
                 Variabili.SQ_CMD_CONF.CommandText = "CREATE TABLE IF NOT EXISTS LITIO (Id integer primary key, "
                 Variabili.SQ_CMD_CONF.CommandText += "LITIO_Abilitato integer, "
+                Variabili.SQ_CMD_CONF.CommandText += "LITIO_IP varchar(15) DEFAULT '192.168.1.88', "
                 Variabili.SQ_CMD_CONF.CommandText += "LITIO_NumeroComStringa varchar(6) "
                 Variabili.SQ_CMD_CONF.CommandText += ");"
                 Variabili.SQ_CMD_CONF.ExecuteNonQuery()

@@ -99,7 +99,6 @@ Public Class frmLitio
         ' The decode that follows then redraws the last values.
         If Not Rete_LOCALE_Disponibile Then Exit Sub
         'ip del raspberry
-        LitioLucIP = "192.168.1.88"
         Try
             ' One-second ping timeout. A miss adds to LitioLucPing and skips the request; a reply
             ' resets it to zero.

@@ -193,7 +193,7 @@ Partial Public Class frmSetup
         SQ_CON_CONF = New SQLiteConnection(File_DB_CONF)
         SQ_CON_CONF.Open()
 
-        SQ_CMD_CONF = New SQLiteCommand("SELECT LITIO_Abilitato, LITIO_NumeroComStringa FROM LITIO WHERE Id = 1", SQ_CON_CONF)
+        SQ_CMD_CONF = New SQLiteCommand("SELECT LITIO_Abilitato, LITIO_NumeroComStringa, LITIO_IP FROM LITIO WHERE Id = 1", SQ_CON_CONF)
         SQ_READ_CONF = SQ_CMD_CONF.ExecuteReader
 
         Try
@@ -201,6 +201,7 @@ Partial Public Class frmSetup
             Do While SQ_READ_CONF.Read()
                 LITIO_Abilitato = SQ_READ_CONF.Item("LITIO_Abilitato")
                 LITIO_NumeroComStringa = SQ_READ_CONF.Item("LITIO_NumeroComStringa")
+                LitioLucIP = SQ_READ_CONF.Item("LITIO_IP")
             Loop
 
             cmbLITIO_SerialiDisponibili.Visible = False
