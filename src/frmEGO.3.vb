@@ -178,7 +178,11 @@ Partial Public Class frmEGO
     End Sub
     Private Sub EGOWriteCallBack(ByVal ar As IAsyncResult)
         Dim Stream As NetworkStream = DirectCast(ar.AsyncState, NetworkStream)
-        Stream.EndWrite(ar)
+        Try
+            Stream.EndWrite(ar)
+        Catch ex As ObjectDisposedException
+            ' The reply was already read and the stream closed.
+        End Try
     End Sub
     Private Sub btnEnd_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEnd.Click
         ' The configuration is saved before the form closes and frmIoT is re-enabled.

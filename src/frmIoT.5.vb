@@ -85,7 +85,11 @@ Partial Public Class frmIoT
 
     Private Sub ViatorWriteCallBack(ByVal ar As IAsyncResult)
         Dim n As NetworkStream = CType(ar.AsyncState, NetworkStream)
-        n.EndWrite(ar)
+        Try
+            n.EndWrite(ar)
+        Catch ex As ObjectDisposedException
+            ' The reply was already read and the stream closed.
+        End Try
     End Sub
     Public Sub INVIA_WEB_INFO_SONOFF(Index4 As Integer, AccesoSpento As Integer)
 
@@ -238,7 +242,11 @@ Partial Public Class frmIoT
     ''' </summary>
     Private Sub SonoffWriteCallBack(ByVal ar As IAsyncResult)
         Dim n As NetworkStream = CType(ar.AsyncState, NetworkStream)
-        n.EndWrite(ar)
+        Try
+            n.EndWrite(ar)
+        Catch ex As ObjectDisposedException
+            ' The reply was already read and the stream closed.
+        End Try
     End Sub
     Public Sub STATO_RELE_ON(ByVal Index5 As Integer)
         Try

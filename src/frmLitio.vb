@@ -163,7 +163,11 @@ Public Class frmLitio
     End Sub
     Private Sub LitioLucWriteCallBack(ByVal ar As IAsyncResult)
         Dim tempStream As NetworkStream = DirectCast(ar.AsyncState, NetworkStream)
-        tempStream.EndWrite(ar)
+        Try
+            tempStream.EndWrite(ar)
+        Catch ex As ObjectDisposedException
+            ' The reply was already read and the stream closed.
+        End Try
     End Sub
 
     Public Sub LITIO_DECODIFICA()

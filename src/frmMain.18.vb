@@ -566,7 +566,11 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub TemprumWriteCallBack(ByVal ar As IAsyncResult)
         Dim stream As NetworkStream = CType(ar.AsyncState, NetworkStream)
-        stream.EndWrite(ar)
+        Try
+            stream.EndWrite(ar)
+        Catch ex As ObjectDisposedException
+            ' The reply was already read and the stream closed.
+        End Try
     End Sub
 
 #End Region
@@ -608,7 +612,11 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub PluriTempWriteCallBack(ByVal ar As IAsyncResult)
         Dim stream As NetworkStream = CType(ar.AsyncState, NetworkStream)
-        stream.EndWrite(ar)
+        Try
+            stream.EndWrite(ar)
+        Catch ex As ObjectDisposedException
+            ' The reply was already read and the stream closed.
+        End Try
     End Sub
 
 #End Region
