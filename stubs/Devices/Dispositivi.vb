@@ -21,6 +21,7 @@
 '     pluritemp.1 ... pluritemp.4, pluritemp.segnale
 '     litio.volt, .ampere, .residua, .nominale (Ah), .cicli, .data (yyyy-MM-dd), .soc (%),
 '     litio.celle (cell mV, comma list), litio.ntc (degrees C, comma list), litio.seriale
+'   (stubs/Devices/example_values.txt is a sample.)
 '   The Litio proxy wraps them in the BMS frames (DD cmd 00 len data checksum 77) of commands
 '   03, 04 and 05 as comma lists of decimal bytes: risposta_1=<..>risposta_2=<..>risposta_3=<..>>>
 ' Relay states, the Viator codes and the Litio led_rele are kept in the state file (default
