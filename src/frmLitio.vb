@@ -99,7 +99,6 @@ Public Class frmLitio
         ' The decode that follows then redraws the last values.
         If Not Rete_LOCALE_Disponibile Then Exit Sub
         'ip del raspberry
-        LitioLucIP = "192.168.1.88"
         Try
             ' One-second ping timeout. A miss adds to LitioLucPing and skips the request; a reply
             ' resets it to zero.
@@ -164,7 +163,11 @@ Public Class frmLitio
     End Sub
     Private Sub LitioLucWriteCallBack(ByVal ar As IAsyncResult)
         Dim tempStream As NetworkStream = DirectCast(ar.AsyncState, NetworkStream)
-        tempStream.EndWrite(ar)
+        Try
+            tempStream.EndWrite(ar)
+        Catch ex As ObjectDisposedException
+            ' The reply was already read and the stream closed.
+        End Try
     End Sub
 
     Public Sub LITIO_DECODIFICA()
