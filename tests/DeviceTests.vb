@@ -2,10 +2,6 @@ Imports System.Collections.Generic
 Imports System.Reflection
 Imports System.Windows.Forms
 
-' The program keeps its state in module globals and one shared connection: test classes run one
-' after the other.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ' The network jobs against the device stand-in (stubs/Devices), each device on its own 127.0.0.x.
 Public Class DeviceTests
 
