@@ -305,8 +305,8 @@ Partial Module Routines
             FolderDbaseTemp2 = Variabili.BackUpPath + "\mivobex_backup\" + GiornodellaSettimana + "\" + Variabili.FileDbMivobex_DATI
             FolderDbaseDestination = Variabili.BackUpPath + "\mivobex_backup\" + GiornodellaSettimana
             My.Computer.FileSystem.CreateDirectory(FolderDbaseDestination)
-            My.Computer.FileSystem.CopyFile(Variabili.FileDbMivobex_CONF_ConPath, FolderDbaseTemp1, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.DoNothing)
-            My.Computer.FileSystem.CopyFile(Variabili.FileDbMivobex_DATI_ConPath, FolderDbaseTemp2, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.DoNothing)
+            My.Computer.FileSystem.CopyFile(Variabili.FileDbMivobex_CONF_ConPath, FolderDbaseTemp1, True)
+            My.Computer.FileSystem.CopyFile(Variabili.FileDbMivobex_DATI_ConPath, FolderDbaseTemp2, True)
             SCS("backup -" + GiornodellaSettimana.ToUpper + "- effettuato nella cartella " + Variabili.BackUpPath)
         Catch ex As Exception
             SCS("ERRORE BACKUP " + ex.Message)
