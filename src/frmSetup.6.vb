@@ -390,6 +390,10 @@ Partial Public Class frmSetup
         REGISTRA_BACKUP_PATH()
     End Sub
 
+    Private Sub cmdBackup_Click(sender As System.Object, e As System.EventArgs) Handles cmdBackup.Click
+        BACKUP_DBASE()
+    End Sub
+
     Private Sub chkBackUpAbilitato_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkBackUpAbilitato.CheckedChanged
         If Provenienza = "LEGGI_CONFIGURAZIONE_BACKUP" Then
             Exit Sub
