@@ -199,14 +199,15 @@ Public Class frmOrologioSlot
         End If
     End Sub
     ''' <summary>
-    ''' Only the slot 1 hour labels are wired to this handler. A click writes the same state into
-    ''' both the slot 1 and slot 2 arrays for that hour.
+    ''' The hour labels of both slots: each takes the colour of its own slot's button and writes
+    ''' that slot's state for the hour.
     ''' </summary>
-    Private Sub Commandlick(sender As Object, e As EventArgs) Handles lblPOP_SLOT_1_00.Click, lblPOP_SLOT_1_01.Click, lblPOP_SLOT_1_02.Click, lblPOP_SLOT_1_03.Click, lblPOP_SLOT_1_04.Click, lblPOP_SLOT_1_05.Click, lblPOP_SLOT_1_06.Click, lblPOP_SLOT_1_07.Click, lblPOP_SLOT_1_08.Click, lblPOP_SLOT_1_09.Click, lblPOP_SLOT_1_10.Click, lblPOP_SLOT_1_11.Click, lblPOP_SLOT_1_12.Click, lblPOP_SLOT_1_13.Click, lblPOP_SLOT_1_14.Click, lblPOP_SLOT_1_15.Click, lblPOP_SLOT_1_16.Click, lblPOP_SLOT_1_17.Click, lblPOP_SLOT_1_18.Click, lblPOP_SLOT_1_19.Click, lblPOP_SLOT_1_20.Click, lblPOP_SLOT_1_21.Click, lblPOP_SLOT_1_22.Click, lblPOP_SLOT_1_23.Click
+    Private Sub Commandlick(sender As Object, e As EventArgs) Handles lblPOP_SLOT_1_00.Click, lblPOP_SLOT_1_01.Click, lblPOP_SLOT_1_02.Click, lblPOP_SLOT_1_03.Click, lblPOP_SLOT_1_04.Click, lblPOP_SLOT_1_05.Click, lblPOP_SLOT_1_06.Click, lblPOP_SLOT_1_07.Click, lblPOP_SLOT_1_08.Click, lblPOP_SLOT_1_09.Click, lblPOP_SLOT_1_10.Click, lblPOP_SLOT_1_11.Click, lblPOP_SLOT_1_12.Click, lblPOP_SLOT_1_13.Click, lblPOP_SLOT_1_14.Click, lblPOP_SLOT_1_15.Click, lblPOP_SLOT_1_16.Click, lblPOP_SLOT_1_17.Click, lblPOP_SLOT_1_18.Click, lblPOP_SLOT_1_19.Click, lblPOP_SLOT_1_20.Click, lblPOP_SLOT_1_21.Click, lblPOP_SLOT_1_22.Click, lblPOP_SLOT_1_23.Click, lblPOP_SLOT_2_00.Click, lblPOP_SLOT_2_01.Click, lblPOP_SLOT_2_02.Click, lblPOP_SLOT_2_03.Click, lblPOP_SLOT_2_04.Click, lblPOP_SLOT_2_05.Click, lblPOP_SLOT_2_06.Click, lblPOP_SLOT_2_07.Click, lblPOP_SLOT_2_08.Click, lblPOP_SLOT_2_09.Click, lblPOP_SLOT_2_10.Click, lblPOP_SLOT_2_11.Click, lblPOP_SLOT_2_12.Click, lblPOP_SLOT_2_13.Click, lblPOP_SLOT_2_14.Click, lblPOP_SLOT_2_15.Click, lblPOP_SLOT_2_16.Click, lblPOP_SLOT_2_17.Click, lblPOP_SLOT_2_18.Click, lblPOP_SLOT_2_19.Click, lblPOP_SLOT_2_20.Click, lblPOP_SLOT_2_21.Click, lblPOP_SLOT_2_22.Click, lblPOP_SLOT_2_23.Click
         Dim Stringa As String = CType(sender, Control).Name
         ' The last two characters of the control name give the hour, and they are converted
         ' implicitly to an integer. For example, "lblPOP_SLOT_1_07" gives 7.
         Dim x As Integer = Stringa.Substring(Stringa.Length - 2, 2)
+        Dim Slot2 As Boolean = Stringa.StartsWith("lblPOP_SLOT_2_")
 
         ' An hour whose PCP_Stato is 0 cannot be changed. The label keeps its colour and nothing
         ' is saved.
@@ -216,19 +217,16 @@ Public Class frmOrologioSlot
         End If
         ' The label copies the button's colour, and that colour is mapped back to 0, 1 or 2. This
         ' relies on Rosso, VerdeChiaro and Giallo being distinct values.
-        CType(sender, Control).BackColor = cmdPOP_SLOT_1.BackColor
+        CType(sender, Control).BackColor = If(Slot2, cmdPOP_SLOT_2, cmdPOP_SLOT_1).BackColor
 
         If CType(sender, Control).BackColor = Rosso Then
-            POP_SLOT_1_Stato(x) = 0
-            POP_SLOT_2_Stato(x) = 0
+            If Slot2 Then POP_SLOT_2_Stato(x) = 0 Else POP_SLOT_1_Stato(x) = 0
         End If
         If CType(sender, Control).BackColor = VerdeChiaro Then
-            POP_SLOT_1_Stato(x) = 1
-            POP_SLOT_2_Stato(x) = 1
+            If Slot2 Then POP_SLOT_2_Stato(x) = 1 Else POP_SLOT_1_Stato(x) = 1
         End If
         If CType(sender, Control).BackColor = Giallo Then
-            POP_SLOT_1_Stato(x) = 2
-            POP_SLOT_2_Stato(x) = 2
+            If Slot2 Then POP_SLOT_2_Stato(x) = 2 Else POP_SLOT_1_Stato(x) = 2
         End If
         REGISTRA_CONFIGURAZIONE_POP_SLOT_STATO(x)
     End Sub
