@@ -384,7 +384,7 @@ Partial Public Class frmMain
                 End If
 
                 If lblBanner_VISIBILE = True Then
-                    If lblBanner.Visible = False Then
+                    If frmBannerRightDown.Visible = False Then
                         frmBannerRightDown.lblTitolo.Text = EticBannerRD(1).ToUpper
                         frmBannerRightDown.lblTesto.Text = TestoBanner
                         frmBannerRightDown.lblTitolo.Font = New Drawing.Font("Raleway Light", 10, FontStyle.Bold)
@@ -425,6 +425,8 @@ Partial Public Class frmMain
                     txtComando.Text = ControlloDelComandoInviato
                 End If
                 txtDatiInOut.Text = txtDatiInOut_VARIABILE ' Entra in gioco dopo la prima lettura qpigs
+                ' A reply has arrived since the last tick: the command lamp flashes once.
+                If rcsFlashComando_VISIBILE Then rcsFlashComando_VISIBILE = False : rcsFlashComando.Visible = True : TimerFlashComando.Enabled = True
 
                 ' Readings are drawn only after at least one QPIGS and one QMOD answer have
                 ' arrived.
