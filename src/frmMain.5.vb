@@ -235,8 +235,8 @@ Partial Public Class frmMain
             Variabili.txtDatiInOut_USB = ""
             Variabili.txtDatiInOut_SER = ""
             Debug.Print("Provenienza ------------------ " & Variabili.Provenienza)
-            ' A reply containing "NAK" anywhere counts as a rejection and stops before any
-            ' source-specific handling.
+            ' A reply containing "NAK" anywhere counts as a rejection and stops before the command
+            ' decoders.
             If InStr(Variabili.txtDatiInOut_VARIABILE, "NAK") <> 0 Then
                 If Variabili.Provenienza = "RiconoscimentoInverterEqualizzazione" Then
                     Variabili.TDI_Equalizzazione = 0
@@ -245,7 +245,8 @@ Partial Public Class frmMain
                 Variabili.ErroriNAK = Variabili.ErroriNAK + 1
                 Variabili.lblErroriNAK_VISIBILE = True
                 SCS("errore NAK su comando : COM --> " & ComandoDaInviare & " ||||| USB --> " & ControlloDelComandoInviato)
-                Exit Sub
+                ' The tool, EQ and parameter windows handle the NAK in their own branches below.
+                If Variabili.Provenienza <> "TOOL" And Variabili.Provenienza <> "EQ" And Variabili.Provenienza <> "PARAMETRI_VOLT_LOAD" And Variabili.Provenienza <> "PARAMETRI_FLAG_LOAD" Then Exit Sub
             End If
             ' An empty reply is fatal during START: the program shows the message and ends.
             If Variabili.txtDatiInOut_VARIABILE.Length = 0 Then
