@@ -108,7 +108,6 @@ Public Class InverterTests
     ' USB mode: a QMOD command goes through the HID stand-in and its reply reaches the decoder.
     <Fact>
     Public Sub QMOD_via_USB_arriva_al_decoder()
-        Dim FileRisposte As String = Path.Combine(Path.GetTempPath(), "hid_risposte_test.txt")
         File.WriteAllText(FileRisposte, "QMOD" & vbTab & "B" & vbLf)
         Environment.SetEnvironmentVariable("HID_REPLY_FILE", FileRisposte)
 
