@@ -256,279 +256,81 @@ Partial Module Routines
 
 #Region "LuciApp e invii al cloud"
 
-    '*** Server del cloud: lo stesso di LUCICLOUD (frmMain.15.vb)
-    Private Const ServerCloud As String = "www.mivobex.example"
-    Private Const PortaCloud As Integer = 80
-    Private Const TempoMassimoCloud As Integer = 10000   'ms per connessione, scrittura e prima lettura
-    Private Const MassimoRispostaCloud As Integer = 65536
-
     ''' <summary>
-    ''' Invia una notifica a LuciApp (allarmi ON/OFF, test "060"/"061", "998" mail, "999" app).
-    ''' Gira sul thread del chiamante, anche thread del pool: ogni errore viene loggato e ingoiato.
+    ''' Notifica a LuciApp (allarmi ON/OFF, test "060"/"061", "998" mail, "999" app). Chiamata anche
+    ''' da thread del pool: ogni errore viene loggato e ingoiato. e non usato.
     ''' </summary>
     Public Sub LUCIAPP(Codice As String, Info As String, Messaggio As String, e As EventArgs)
-        ' e non usato: arriva dai pulsanti di test
         Try
-            If Rete_INTERNET_Disponibile = False Then
-                SCS("LUCIAPP - rete non disponibile, notifica " & Codice & " non inviata")
-                Exit Sub
-            End If
-
-            Dim Percorso As String = "/luciapp/notifica.php?"
-            Percorso &= "qid=" & CODIFICA_PER_URL(SerialNumber)
-            Percorso &= "&pwd_inv=" & CODIFICA_PER_URL(Trim(LuciCloudPwd))
-            Percorso &= "&ver_num=" & CODIFICA_PER_URL(NumeroVersione)
-            Percorso &= "&codice=" & CODIFICA_PER_URL(Codice)
-            Percorso &= "&info=" & CODIFICA_PER_URL(Info)
-            Percorso &= "&messaggio=" & CODIFICA_PER_URL(Messaggio)
-            Percorso &= "&mail=" & CODIFICA_PER_URL(Trim(MailNormale))
-            Percorso &= "&invio_mail=" & CODIFICA_PER_URL(InvioAllarmeQPIWS_EMail)
-            Percorso &= "&invio_app=" & CODIFICA_PER_URL(InvioAllarmeQPIWS_Luciapp)
-
-            ' Scrittura asincrona con LuciAppWriteCallBack, poi una risposta
-            Dim Risposta As String = INVIA_RICHIESTA_CLOUD(Percorso, True)
-            SCS("LUCIAPP - " & Codice & " - risposta: " & RIASSUNTO_RISPOSTA_CLOUD(Risposta))
-
+            If Rete_INTERNET_Disponibile = False Then Exit Sub
+            SCS("LUCIAPP - " & Codice & " - " & INVIA_AL_CLOUD("luciapp/notifica.php", "&code=" & Codice & "&info=" & Uri.EscapeDataString(Info & "") &
+                "&messaggio=" & Uri.EscapeDataString(Messaggio & "") & "&mail=" & Uri.EscapeDataString(Trim(MailNormale)) &
+                "&invio_mail=" & InvioAllarmeQPIWS_EMail & "&invio_app=" & InvioAllarmeQPIWS_Luciapp))
         Catch ex As Exception
             SCS("LUCIAPP - " & Codice & " - " & ex.Message)
         End Try
     End Sub
 
     ''' <summary>
-    ''' Invia al cloud i dati del sistema (SO, framework, NTP, fuso, lingua, firmware).
-    ''' La risposta puo' contenere "qtyusers=n", che aggiorna QtyUsers.
+    ''' Dati del sistema al cloud; la risposta puo' portare "qtyusers=n".
     ''' </summary>
     Public Sub INVIA_AL_CLOUD_INFO_SISTEMA()
         Try
-            If LuciCloudAbilitato = 0 Then Exit Sub
-            If Rete_INTERNET_Disponibile = False Then Exit Sub
-
-            Dim Percorso As String = "/lucicloud/info_sistema.php?"
-            Percorso &= "qid=" & CODIFICA_PER_URL(SerialNumber)
-            Percorso &= "&pwd_inv=" & CODIFICA_PER_URL(Trim(LuciCloudPwd))
-            Percorso &= "&ver_num=" & CODIFICA_PER_URL(NumeroVersione)
-            Percorso &= "&so=" & CODIFICA_PER_URL(SysOperativo)
-            Percorso &= "&framework=" & CODIFICA_PER_URL(FrameworkInstallato)
-            Percorso &= "&ntp=" & CODIFICA_PER_URL(NTPflaggato)
-            Percorso &= "&utc_offset=" & CODIFICA_PER_URL(UTC_Offset_TotMin)
-            Percorso &= "&timezone=" & CODIFICA_PER_URL(TimeZoneStringa)
-            Percorso &= "&lingua=" & CODIFICA_PER_URL(LinguaPerCloud)
-            Percorso &= "&qvfw=" & CODIFICA_PER_URL(FirmwareMAIN)
-            Percorso &= "&qvfw2=" & CODIFICA_PER_URL(FirmwareSEC)
-
-            INVIA_AL_CLOUD_IN_BACKGROUND("INVIA_AL_CLOUD_INFO_SISTEMA", Percorso, True)
-
+            If LuciCloudAbilitato = 0 Or Rete_INTERNET_Disponibile = False Then Exit Sub
+            Dim Risposta As String = INVIA_AL_CLOUD("lucicloud/info_sistema.php", "&so=" & Uri.EscapeDataString(SysOperativo) &
+                "&framework=" & Uri.EscapeDataString(FrameworkInstallato) & "&ntp=" & Uri.EscapeDataString(NTPflaggato) & "&utc_offset=" & UTC_Offset_TotMin &
+                "&timezone=" & Uri.EscapeDataString(TimeZoneStringa) & "&lingua=" & LinguaPerCloud & "&qvfw=" & FirmwareMAIN & "&qvfw2=" & FirmwareSEC)
+            If InStr(Risposta, "qtyusers=") > 0 Then QtyUsers = Val(Mid(Risposta, InStr(Risposta, "qtyusers=") + 9))
+            SCS("INVIA_AL_CLOUD_INFO_SISTEMA - " & Risposta)
         Catch ex As Exception
             SCS("INVIA_AL_CLOUD_INFO_SISTEMA - " & ex.Message)
         End Try
     End Sub
 
     ''' <summary>
-    ''' Invia al cloud le impostazioni di ALLARME_INVIO (stringa flag, triangoli, soglia, mail).
-    ''' Va chiamata dopo REGISTRA_CONFIGURAZIONE_CHKINVIOABILITATO, che ricostruisce FlagAllarmiTesto.
+    ''' Impostazioni di ALLARME_INVIO al cloud, dopo REGISTRA_CONFIGURAZIONE_CHKINVIOABILITATO.
     ''' </summary>
     Public Sub INVIA_AL_CLOUD_CONFIGURAZIONE_CHKINVIOABILITATO()
         Try
-            If LuciCloudAbilitato = 0 Then Exit Sub
-            If Rete_INTERNET_Disponibile = False Then Exit Sub
-
-            Dim Percorso As String = "/lucicloud/config_chk.php?"
-            Percorso &= "qid=" & CODIFICA_PER_URL(SerialNumber)
-            Percorso &= "&pwd_inv=" & CODIFICA_PER_URL(Trim(LuciCloudPwd))
-            Percorso &= "&ver_num=" & CODIFICA_PER_URL(NumeroVersione)
-            Percorso &= "&flag=" & CODIFICA_PER_URL(FlagAllarmiTesto)
-            Percorso &= "&all_6_t=" & CODIFICA_PER_URL(InvioAllarmeQPIWSAbilitato_Triangolo(6))
-            Percorso &= "&all_50_t=" & CODIFICA_PER_URL(InvioAllarmeQPIWSAbilitato_Triangolo(50))
-            Percorso &= "&all_51_t=" & CODIFICA_PER_URL(InvioAllarmeQPIWSAbilitato_Triangolo(51))
-            Percorso &= "&all_52_t=" & CODIFICA_PER_URL(InvioAllarmeQPIWSAbilitato_Triangolo(52))
-            Percorso &= "&all_54_t=" & CODIFICA_PER_URL(InvioAllarmeQPIWSAbilitato_Triangolo(54))
-            ' Soglia con il punto, come nel DB
-            Percorso &= "&soglia_54=" & CODIFICA_PER_URL(InvioAllarmeQPIWS_54_SogliaBatteria.ToString(New CultureInfo("en-US")))
-            ' Il 99 non sta nella stringa flag
-            Percorso &= "&all_99=" & CODIFICA_PER_URL(InvioAllarmeQPIWSAbilitato(99))
-            Percorso &= "&invio_mail=" & CODIFICA_PER_URL(InvioAllarmeQPIWS_EMail)
-            Percorso &= "&invio_app=" & CODIFICA_PER_URL(InvioAllarmeQPIWS_Luciapp)
-            Percorso &= "&mail=" & CODIFICA_PER_URL(Trim(MailNormale))
-
-            INVIA_AL_CLOUD_IN_BACKGROUND("INVIA_AL_CLOUD_CONFIGURAZIONE_CHKINVIOABILITATO", Percorso, False)
-
+            If LuciCloudAbilitato = 0 Or Rete_INTERNET_Disponibile = False Then Exit Sub
+            Dim Triangoli As String = ""
+            For Each n In {6, 50, 51, 52, 54}
+                Triangoli &= "&all_" & n & "_t=" & InvioAllarmeQPIWSAbilitato_Triangolo(n)
+            Next
+            SCS("INVIA_AL_CLOUD_CONFIGURAZIONE_CHKINVIOABILITATO - " & INVIA_AL_CLOUD("lucicloud/config_chk.php", "&flag=" & FlagAllarmiTesto & Triangoli &
+                "&soglia_54=" & InvioAllarmeQPIWS_54_SogliaBatteria.ToString(New CultureInfo("en-US")) & "&invio_mail=" & InvioAllarmeQPIWS_EMail &
+                "&invio_app=" & InvioAllarmeQPIWS_Luciapp & "&mail=" & Uri.EscapeDataString(Trim(MailNormale))))
         Catch ex As Exception
             SCS("INVIA_AL_CLOUD_CONFIGURAZIONE_CHKINVIOABILITATO - " & ex.Message)
         End Try
     End Sub
 
-    ''' <summary>
-    ''' Invia al cloud il nome web dell'impianto e la lingua.
-    ''' </summary>
     Public Sub INVIA_AL_CLOUD_CONFIGURAZIONE_WEBNOME_E_LINGUAGGIO()
         Try
-            If LuciCloudAbilitato = 0 Then Exit Sub
-            If Rete_INTERNET_Disponibile = False Then Exit Sub
-
-            ' Spazi come "_", come fa LUCICLOUD (qui senza toccare WebNome)
-            Dim NomeWeb As String = Replace(Trim(WebNome), " ", "_")
-
-            Dim Percorso As String = "/lucicloud/config_webnome.php?"
-            Percorso &= "qid=" & CODIFICA_PER_URL(SerialNumber)
-            Percorso &= "&pwd_inv=" & CODIFICA_PER_URL(Trim(LuciCloudPwd))
-            Percorso &= "&ver_num=" & CODIFICA_PER_URL(NumeroVersione)
-            Percorso &= "&webnome=" & CODIFICA_PER_URL(NomeWeb)
-            Percorso &= "&lingua=" & CODIFICA_PER_URL(LinguaPerCloud)
-
-            INVIA_AL_CLOUD_IN_BACKGROUND("INVIA_AL_CLOUD_CONFIGURAZIONE_WEBNOME_E_LINGUAGGIO", Percorso, False)
-
+            If LuciCloudAbilitato = 0 Or Rete_INTERNET_Disponibile = False Then Exit Sub
+            SCS("INVIA_AL_CLOUD_CONFIGURAZIONE_WEBNOME_E_LINGUAGGIO - " & INVIA_AL_CLOUD("lucicloud/config_webnome.php",
+                "&webnome=" & Uri.EscapeDataString(Replace(Trim(WebNome), " ", "_") & "") & "&lingua=" & LinguaPerCloud))
         Catch ex As Exception
             SCS("INVIA_AL_CLOUD_CONFIGURAZIONE_WEBNOME_E_LINGUAGGIO - " & ex.Message)
         End Try
     End Sub
 
     ''' <summary>
-    ''' I valori sono letti sul thread del chiamante; connessione e risposta vanno su un thread
-    ''' del pool, cosi' il timer e i form non restano bloccati se il cloud non risponde.
+    ''' Come LUCICLOUD: TCP diretto a www.mivobex.example:80, GET con qid, password e versione, poi
+    ''' una lettura. Restituisce la risposta su una riga; gli errori vanno al chiamante.
     ''' </summary>
-    Private Sub INVIA_AL_CLOUD_IN_BACKGROUND(NomeRoutine As String, Percorso As String, LeggiQtyUsers As Boolean)
-        System.Threading.ThreadPool.QueueUserWorkItem(
-            Sub(Stato As Object)
-                Try
-                    Dim Risposta As String = INVIA_RICHIESTA_CLOUD(Percorso, False)
-                    SCS(NomeRoutine & " - risposta: " & RIASSUNTO_RISPOSTA_CLOUD(Risposta))
-                    If LeggiQtyUsers Then LEGGI_QTYUSERS_DA_RISPOSTA(Risposta)
-                Catch ex As Exception
-                    Try
-                        SCS(NomeRoutine & " - " & ex.Message)
-                    Catch
-                        ' il log non deve mai far cadere il thread
-                    End Try
-                End Try
-            End Sub)
-    End Sub
-
-    ''' <summary>
-    ''' Connessione TCP diretta al cloud (porta 80, senza proxy, come LUCICLOUD), una GET con la
-    ''' stessa chiusura di LUCICLOUD, poi la risposta. Restituisce il testo ASCII ricevuto.
-    ''' Gli errori salgono al chiamante, che li logga. Il socket viene sempre chiuso.
-    ''' </summary>
-    Private Function INVIA_RICHIESTA_CLOUD(Percorso As String, Optional ScritturaAsincrona As Boolean = False) As String
-        Dim Client As New TcpClient()
-        Dim Risposta As String = String.Empty
-
-        Try
-            Client.SendTimeout = TempoMassimoCloud
-            Client.ReceiveTimeout = TempoMassimoCloud
-
-            ' Connessione con tempo massimo (Connect da solo puo' restare appeso)
-            Dim Connessione As IAsyncResult = Client.BeginConnect(ServerCloud, PortaCloud, Nothing, Nothing)
-            If Connessione.AsyncWaitHandle.WaitOne(TempoMassimoCloud) = False Then
-                Throw New TimeoutException("connessione a " & ServerCloud & " scaduta")
-            End If
-            Client.EndConnect(Connessione)
-
-            ' Stessa chiusura della richiesta di LUCICLOUD
-            Dim Richiesta As String = "GET " & Percorso & vbCrLf
-            Richiesta &= " HTTP/1.0" & vbCrLf
-            Richiesta &= "User-Agent: " & VersioneCompleta & vbCrLf
-            Richiesta &= "Host: " & ServerCloud & vbCrLf
-            Richiesta &= vbCrLf
-
-            Dim Flusso As NetworkStream = Client.GetStream()
-            Dim DatiDaInviare As Byte() = System.Text.Encoding.ASCII.GetBytes(Richiesta)
-
-            If Flusso.CanWrite = False Then Throw New IOException("impossibile trasmettere")
-
-            If ScritturaAsincrona Then
-                ' Lo stream e' lo stato letto da LuciAppWriteCallBack
-                Dim Scrittura As IAsyncResult = Flusso.BeginWrite(DatiDaInviare, 0, DatiDaInviare.Length, AddressOf LuciAppWriteCallBackProtetto, Flusso)
-                Scrittura.AsyncWaitHandle.WaitOne(TempoMassimoCloud)
-            Else
-                Flusso.Write(DatiDaInviare, 0, DatiDaInviare.Length)
-            End If
-
-            ' Prima lettura: attende la risposta
-            Dim Ricevuti(Client.ReceiveBufferSize - 1) As Byte
-            Dim Letti As Integer = Flusso.Read(Ricevuti, 0, Ricevuti.Length)
-            Dim Testo As New System.Text.StringBuilder()
-            If Letti > 0 Then Testo.Append(System.Text.Encoding.ASCII.GetString(Ricevuti, 0, Letti))
-
-            ' Il resto della stessa risposta, se arriva entro poco (HTTP/1.0: il server chiude)
-            If Letti > 0 Then
-                Client.ReceiveTimeout = 1000
-                Try
-                    Do While Testo.Length < MassimoRispostaCloud
-                        Letti = Flusso.Read(Ricevuti, 0, Ricevuti.Length)
-                        If Letti <= 0 Then Exit Do
-                        Testo.Append(System.Text.Encoding.ASCII.GetString(Ricevuti, 0, Letti))
-                    Loop
-                Catch exFine As IOException
-                    ' niente altro entro il tempo: la risposta e' quella gia' letta
-                End Try
-            End If
-
-            Risposta = Testo.ToString()
-
-        Finally
-            Client.Close()
-        End Try
-
-        Return Risposta
+    Private Function INVIA_AL_CLOUD(Pagina As String, Dati As String) As String
+        Using client As New TcpClient("www.mivobex.example", 80)
+            client.ReceiveTimeout = 10000
+            Dim ns As NetworkStream = client.GetStream()
+            Dim Richiesta As Byte() = System.Text.Encoding.ASCII.GetBytes("GET /" & Pagina & "?qid=" & SerialNumber & "&pwd_inv=" & Trim(LuciCloudPwd) &
+                "&ver_num=" & NumeroVersione & Dati & vbCrLf & " HTTP/1.0" & vbCrLf & "User-Agent: " & VersioneCompleta & vbCrLf &
+                "Host: www.mivobex.example" & vbCrLf & vbCrLf)
+            ns.Write(Richiesta, 0, Richiesta.Length)
+            Dim Risposta(client.ReceiveBufferSize) As Byte
+            Return Replace(System.Text.Encoding.ASCII.GetString(Risposta, 0, ns.Read(Risposta, 0, Risposta.Length)), vbCrLf, " ")
+        End Using
     End Function
-
-    ''' <summary>
-    ''' Chiama LuciAppWriteCallBack dentro un Try: un errore di EndWrite su un thread del pool
-    ''' chiuderebbe il programma.
-    ''' </summary>
-    Private Sub LuciAppWriteCallBackProtetto(ar As IAsyncResult)
-        Try
-            LuciAppWriteCallBack(ar)
-        Catch ex As Exception
-            Try
-                SCS("LuciAppWriteCallBack - " & ex.Message)
-            Catch
-                ' il log non deve mai far cadere il thread
-            End Try
-        End Try
-    End Sub
-
-    ''' <summary>
-    ''' Valore per la query string: Nothing diventa vuoto, i numeri hanno il punto decimale.
-    ''' </summary>
-    Private Function CODIFICA_PER_URL(Valore As Object) As String
-        If Valore Is Nothing Then Return String.Empty
-        Dim Testo As String = Convert.ToString(Valore, CultureInfo.InvariantCulture)
-        If String.IsNullOrEmpty(Testo) Then Return String.Empty
-        Return Uri.EscapeDataString(Testo)
-    End Function
-
-    ''' <summary>
-    ''' Risposta del cloud su una riga sola e accorciata, per SCS.
-    ''' </summary>
-    Private Function RIASSUNTO_RISPOSTA_CLOUD(Risposta As String) As String
-        If String.IsNullOrEmpty(Risposta) Then Return "(vuota)"
-        Dim Testo As String = Risposta.Replace(vbNullChar, "").Replace(vbCr, " ").Replace(vbLf, " ").Trim()
-        If Testo.Length > 300 Then Testo = Testo.Substring(0, 300) & "..."
-        Return Testo
-    End Function
-
-    ''' <summary>
-    ''' Cerca "qtyusers=n" nella risposta e mette n in QtyUsers; senza numero non cambia nulla.
-    ''' </summary>
-    Private Sub LEGGI_QTYUSERS_DA_RISPOSTA(Risposta As String)
-        If String.IsNullOrEmpty(Risposta) Then Exit Sub
-
-        Dim Posizione As Integer = Risposta.IndexOf("qtyusers=", StringComparison.OrdinalIgnoreCase)
-        If Posizione < 0 Then Exit Sub
-        Posizione += "qtyusers=".Length
-
-        Dim Cifre As String = String.Empty
-        Do While Posizione < Risposta.Length AndAlso Risposta(Posizione) >= "0"c AndAlso Risposta(Posizione) <= "9"c
-            Cifre &= Risposta(Posizione)
-            Posizione += 1
-        Loop
-
-        Dim Numero As Integer
-        If Cifre <> String.Empty AndAlso Integer.TryParse(Cifre, Numero) Then
-            QtyUsers = Numero
-        End If
-    End Sub
 
 #End Region
 
