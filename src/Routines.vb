@@ -451,7 +451,9 @@ Partial Module Routines
             Try
                 ' Waits up to 1000 ms. Ping returns False on no reply without throwing; the Catch
                 ' handles only errors such as a failed name lookup.
-                Rete_INTERNET_Disponibile = My.Computer.Network.Ping("www.google.com", 1000)
+                ' A name pointed at this machine (the servers' stand-in) answers the ping even with
+                ' the stand-in stopped, so only the download counts for it.
+                Rete_INTERNET_Disponibile = Not IPAddress.IsLoopback(Dns.GetHostAddresses("www.google.com")(0)) AndAlso My.Computer.Network.Ping("www.google.com", 1000)
 
                 If Now.Minute = 0 Or Now.Minute = 30 Then
                     SCS("check 30 min internet disponibile - TEST_B")
