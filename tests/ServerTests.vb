@@ -1,6 +1,3 @@
-' The program's state is module-wide, shared by every test class: the classes run one at a time.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 Public Class ServerTests
 
     ' The servers' stand-in (stubs/Servers) runs in this process on 127.0.0.1:80, once for these

@@ -18,8 +18,6 @@ Public Class SetupTests
         Dim Avvio As New frmStart()
         Avvio.Show()
         Avvio.Close()
-        ' The start's tray icon and balloon go with it, before the display does.
-        Global.mivobex.My.MyProject.Forms.frmMain.NotifyIconStart.Visible = False
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
