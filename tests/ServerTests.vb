@@ -121,6 +121,8 @@ Public Class ServerTests
         Assert.Equal("99.1.0", NumeroVersioneRisposta)
         Assert.True(lblBanner_VISIBILE)
         Assert.Equal("Avviso di prova", TestoBanner)
+        ' The tray icon and its balloon go before the display does.
+        Principale.NotifyIconNewVersion.Visible = False
     End Sub
 
     <Fact>

@@ -18,6 +18,8 @@ Public Class SetupTests
         Dim Avvio As New frmStart()
         Avvio.Show()
         Avvio.Close()
+        ' The tray icon and its balloon go before the display does.
+        Global.mivobex.My.MyProject.Forms.frmMain.NotifyIconStart.Visible = False
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

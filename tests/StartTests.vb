@@ -21,6 +21,8 @@ Public Class StartTests
         Dim PrimaInstallazione = New SQLiteCommand("SELECT PrimaInstallazione FROM CONF WHERE Id = 1", Connessione).ExecuteScalar()
         Connessione.Close()
         Avvio.Close()
+        ' The tray icon and its balloon go before the display does.
+        Global.mivobex.My.MyProject.Forms.frmMain.NotifyIconStart.Visible = False
 
         For Each Tabella In {"CONF", "ALLARME_INVIO", "BACKUP", "CLOUD_LOGIN", "WEATHER_LOGIN", "PCP_CONF", "POP_CONF", "POP_SLOT_CONF", "SONOFF", "VIATOR", "IMPIANTO", "TEMPRUM", "PLURITEMP", "EGO"}
             Assert.Contains(Tabella, Tabelle)
