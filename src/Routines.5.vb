@@ -647,54 +647,28 @@ Partial Module Routines
     ''' </summary>
     Public Sub POPOLA_INFO_SISTEMA()
 
-        'SISTEMA OPERATIVO (azzerato: frmInfo lo allunga a ogni apertura)
-        Try
-            SysOperativo = Trim(My.Computer.Info.OSFullName)
-        Catch ex As Exception
-            SysOperativo = Environment.OSVersion.VersionString
-            SCS("POPOLA_INFO_SISTEMA - OSFullName - " & ex.Message)
-        End Try
+        SysOperativo = Trim(My.Computer.Info.OSFullName)
+        NumTecnicoSO = Environment.OSVersion.VersionString
+        InfoProcessore = Environment.ProcessorCount & " CPU"
 
-        'VERSIONE TECNICA
+        'PROCESSORE: WMI su Windows, /proc/cpuinfo altrove
         Try
-            NumTecnicoSO = Environment.OSVersion.VersionString
-        Catch ex As Exception
-            NumTecnicoSO = String.Empty
-            SCS("POPOLA_INFO_SISTEMA - versione - " & ex.Message)
-        End Try
-
-        'PROCESSORE
-        InfoProcessore = String.Empty
-        If Environment.OSVersion.Platform = PlatformID.Win32NT Then
-            Try
-                Using Cerca As New ManagementObjectSearcher("SELECT Name FROM Win32_Processor")
-                    For Each Processore As ManagementObject In Cerca.Get()
-                        InfoProcessore = Trim(Convert.ToString(Processore("Name")))
+            If Environment.OSVersion.Platform = PlatformID.Win32NT Then
+                For Each Processore As ManagementObject In New ManagementObjectSearcher("SELECT Name FROM Win32_Processor").Get()
+                    InfoProcessore = Trim(CStr(Processore("Name")))
+                    Exit For
+                Next
+            ElseIf System.IO.File.Exists("/proc/cpuinfo") Then
+                For Each Riga As String In System.IO.File.ReadAllLines("/proc/cpuinfo")
+                    If Riga.StartsWith("model name") Then
+                        InfoProcessore = Trim(Mid(Riga, InStr(Riga, ":") + 1))
                         Exit For
-                    Next
-                End Using
-            Catch ex As Exception
-                SCS("POPOLA_INFO_SISTEMA - WMI processore - " & ex.Message)
-            End Try
-        Else
-            Try
-                If System.IO.File.Exists("/proc/cpuinfo") Then
-                    For Each Riga As String In System.IO.File.ReadAllLines("/proc/cpuinfo")
-                        Dim DuePunti As Integer = Riga.IndexOf(":"c)
-                        If DuePunti > 0 AndAlso String.Equals(Riga.Substring(0, DuePunti).Trim(), "model name", StringComparison.OrdinalIgnoreCase) Then
-                            InfoProcessore = Riga.Substring(DuePunti + 1).Trim()
-                            Exit For
-                        End If
-                    Next
-                End If
-            Catch ex As Exception
-                SCS("POPOLA_INFO_SISTEMA - cpuinfo - " & ex.Message)
-            End Try
-        End If
-
-        If InfoProcessore = String.Empty Then
-            InfoProcessore = Environment.ProcessorCount & " CPU"
-        End If
+                    End If
+                Next
+            End If
+        Catch ex As Exception
+            SCS("POPOLA_INFO_SISTEMA - " & ex.Message)
+        End Try
 
     End Sub
 
