@@ -371,11 +371,25 @@ Partial Module Routines
         If NtpNonConfigurato = 1 Then
             Dim answer As DialogResult = MessageBox.Show(EticMain(84) & vbCrLf & vbCrLf & EticMain(85) & vbCrLf & EticMain(86) & vbCrLf & vbCrLf & EticMain(87) & vbCrLf & EticMain(88), VersioneCompleta, MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
             If answer = DialogResult.Yes Then
-                Process.Start("http://www.produttore.example/infoNTP")
+                APRI_CON_SISTEMA("http://www.produttore.example/infoNTP")
             End If
 
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Opens an address or a file with the system's handler: on Windows through the shell, or with
+    ''' ProgrammaWindows when one is given; elsewhere through xdg-open.
+    ''' </summary>
+    Public Sub APRI_CON_SISTEMA(ByVal Destinazione As String, Optional ByVal ProgrammaWindows As String = "")
+        If Environment.OSVersion.Platform <> PlatformID.Win32NT Then
+            Process.Start("xdg-open", Chr(34) & Destinazione & Chr(34))
+        ElseIf ProgrammaWindows <> "" Then
+            Process.Start(ProgrammaWindows, Destinazione)
+        Else
+            Process.Start(Destinazione)
+        End If
     End Sub
 
     Public Sub SYSTEM_DIR()

@@ -501,7 +501,7 @@ Partial Public Class frmBMV702
     Private Sub pctVictron_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pctVictron.Click
         '--------------------------------------------------------
         Dim p_LocalFile As String = "https://www.victronenergy.it/upload/documents/Datasheet-BMV-700-series-IT.pdf"
-        Process.Start(p_LocalFile)
+        APRI_CON_SISTEMA(p_LocalFile)
 
     End Sub
 

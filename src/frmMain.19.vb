@@ -330,7 +330,7 @@ Partial Public Class frmMain
 
     Private Sub NotifyIconNewVersion_BalloonTipClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles NotifyIconNewVersion.BalloonTipClicked
         ' Clicking the new-version balloon opens the forum in the default browser.
-        System.Diagnostics.Process.Start("http://www.solar-monitor.example/forum")
+        APRI_CON_SISTEMA("http://www.solar-monitor.example/forum")
     End Sub
 
     Private Sub PictureBox4_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pctPicchi.Click
@@ -547,12 +547,12 @@ Partial Public Class frmMain
         ' InverterCloud is appended to the query string as it is, without URL encoding, so it must
         ' already be in URL-safe form.
         Dim Indirizzo As String = "http://www.solar-monitor.example/cloud/tuttigrafici.php?utente=" & Variabili.InverterCloud
-        System.Diagnostics.Process.Start(Indirizzo)
+        APRI_CON_SISTEMA(Indirizzo)
     End Sub
 
     Private Sub pctForum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pctForum.Click
         Dim Indirizzo As String = "http://www.forum-community.example/forum"
-        System.Diagnostics.Process.Start(Indirizzo)
+        APRI_CON_SISTEMA(Indirizzo)
     End Sub
 
     Private Sub pctForum_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles pctForum.MouseHover
@@ -588,7 +588,7 @@ Partial Public Class frmMain
         ' The path is plain concatenation, so FolderDb must already end with a directory
         ' separator.
         Dim FileLog As String = Variabili.FolderDb & "scs.txt"
-        System.Diagnostics.Process.Start("notepad.exe", FileLog)
+        APRI_CON_SISTEMA(FileLog, "notepad.exe")
     End Sub
 
     Private Sub pctOrologioSlot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pctOrologioSlot.Click

@@ -127,7 +127,7 @@ rdbMesi_04.CheckedChanged, rdbMesi_06.CheckedChanged, rdbMesi_08.CheckedChanged,
         ' The amount in the link is the label text, formatted with the current culture's
         ' separators.
         Dim IndirizzoPayPal As String = "http://www.paypal.me/examplevendor/" & lblTotaleDaPagarePayPal.Text
-        System.Diagnostics.Process.Start(IndirizzoPayPal)
+        APRI_CON_SISTEMA(IndirizzoPayPal)
     End Sub
 
 

@@ -30,4 +30,25 @@ Public Class StartTests
         Assert.Equal(0L, PrimaInstallazione)
     End Sub
 
+    ' A link on the main window goes to the system's handler (xdg-open here, which hands a URL to
+    ' the command in BROWSER).
+    <Fact>
+    Public Sub Il_forum_si_apre_col_gestore_del_sistema()
+        Dim Principale As frmMain = Global.mivobex.My.MyProject.Forms.frmMain
+        Dim Ricevuto As String = Path.Combine(Path.GetTempPath(), "mivobex_browser.txt")
+        Dim Browser As String = Path.Combine(Path.GetTempPath(), "mivobex_browser.sh")
+        File.Delete(Ricevuto)
+        File.WriteAllText(Browser, "#!/bin/sh" & vbLf & "echo ""$1"" >> " & Ricevuto & vbLf)
+        Process.Start("chmod", "+x " & Browser).WaitForExit()
+        Environment.SetEnvironmentVariable("BROWSER", Browser)
+
+        GetType(Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Principale.pctForum, {EventArgs.Empty})
+
+        Dim Attesa = Stopwatch.StartNew()
+        While Not File.Exists(Ricevuto) AndAlso Attesa.ElapsedMilliseconds < 10000
+            Threading.Thread.Sleep(100)
+        End While
+        Assert.Equal("http://www.forum-community.example/forum", File.ReadAllText(Ricevuto).Trim())
+    End Sub
+
 End Class
