@@ -13,6 +13,6 @@ chiave() {
 chiave "system/currentcontrolset/services/w32time/parameters" '<value name="Type"\ntype="string">NTP</value>\n'
 chiave "software/microsoft/net framework setup/ndp/v4/full" '<value name="Install"\ntype="int">1</value>\n<value name="Version"\ntype="string">4.8.04084</value>\n'
 chiave "software/microsoft/windows/currentversion/run" ''
-for h in www.google.com www.mivobex.example www.stagecloud.example www.server.example www.subscriptions.example www.updates.example; do
+for h in www.google.com www.mivobex.example www.stagecloud.example www.server.example www.subscriptions.example www.updates.example www.lighting-help.example; do
   grep -qwF "$h" /etc/hosts || echo "127.0.0.1 $h" >> /etc/hosts
 done

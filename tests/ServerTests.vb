@@ -93,9 +93,13 @@ Public Class ServerTests
     <Fact>
     Public Sub Sottoscrizione_non_pagata_ferma_il_polling()
         Dim Principale As frmMain = Global.mivobex.My.MyProject.Forms.frmMain
-        InRete("11112222333344")
+        InRete("")
         Servers.Serventi.ScadenzaDiProva = Nothing
         DataScadenzaSottoscrizione = ""
+        ' Setup opened before Start, with no serial yet, takes no expiry.
+        Global.mivobex.My.MyProject.Forms.frmSetup.SCADENZA_SOTTOSCRIZIONE()
+        Assert.Equal("", DataScadenzaSottoscrizione)
+        SerialNumber = "11112222333344"
         STARTandGO = True
 
         Principale.CONTROLLO_SCADENZA_SOTTOSCRIZIONE()

@@ -8,7 +8,8 @@
 '                                checks the hash against its own on the same connection
 '   /lucicloud/5535_2.php        licence check: always refused
 '   /scadenza/<serial>.txt       subscription: "<serial> <expiry> <server date>", unpaid
-'                                (expiry the day before the server date)
+'                                (expiry the day before the server date); no serial: 404
+'   /istruzioni/index.php        help: an HTML page naming the Pagina and Lingua asked
 '   /download/<name>             version and banner texts: the file FOLDER/<name>, else 404
 '   /weather                     current weather XML from FOLDER/meteo.txt (lines key=value:
 '                                citta, temperatura, umidita, pressione, codice, icona)
@@ -93,7 +94,7 @@ Public Module Serventi
                 Dim Corpo = Encoding.UTF8.GetBytes(Risposta)
                 If Versione <> "" Then
                     Dim Intestazione = Versione & " " & Codice & If(Codice = 200, " OK", " Not Found") & vbCrLf &
-                        "Content-Type: " & If(Pagina = "/weather", "text/xml", "text/plain") & "; charset=utf-8" & vbCrLf &
+                        "Content-Type: " & If(Pagina = "/weather", "text/xml", If(Pagina = "/istruzioni/index.php", "text/html", "text/plain")) & "; charset=utf-8" & vbCrLf &
                         "Content-Length: " & Corpo.Length & vbCrLf & If(Pagina.EndsWith("givemeh.php"), "", "Connection: close" & vbCrLf) & vbCrLf
                     Corpo = Encoding.ASCII.GetBytes(Intestazione).Concat(Corpo).ToArray()
                 End If
@@ -170,8 +171,11 @@ Public Module Serventi
                 Return If(Valore(Valori, "hash") = Atteso, "check_hash ok " & Valore(Valori, "email"), "check_hash errato, atteso " & Atteso)
             Case "/weather"
                 Return Meteo(Valori, Codice)
+            Case "/istruzioni/index.php"
+                Dim Richiesta = "Pagina: " & WebUtility.HtmlEncode(Valore(Valori, "Pagina")) & " - Lingua: " & WebUtility.HtmlEncode(Valore(Valori, "Lingua"))
+                Return "<!DOCTYPE html><html><head><meta charset=""utf-8""><title>" & Richiesta & "</title></head><body><h1>" & Richiesta & "</h1></body></html>"
         End Select
-        If Pagina.StartsWith("/scadenza/") AndAlso Pagina.EndsWith(".txt") Then
+        If Pagina.StartsWith("/scadenza/") AndAlso Pagina.EndsWith(".txt") AndAlso Pagina <> "/scadenza/.txt" Then
             Dim Seriale = Path.GetFileNameWithoutExtension(Pagina)
             Dim Oggi = Date.Today
             Return (Seriale & New String(" "c, 14)).Substring(0, 14) & " " & If(ScadenzaDiProva, Oggi.AddDays(-1).ToString("yyyy-MM-dd", CultureInfo.InvariantCulture)) & " " & Oggi.ToString("yyyy-MM-dd", CultureInfo.InvariantCulture)
