@@ -241,7 +241,7 @@ Partial Public Class frmMain
 
             'pressione
             IndiceSottoStringa = InStr(StringaPulita, "pressure value")
-            If IndiceSottoStringa > 0 Then WeatherPressure = Mid(StringaPulita, IndiceSottoStringa + 16, 4)
+            If IndiceSottoStringa > 0 Then WeatherPressure = Mid(StringaPulita, IndiceSottoStringa + 16, InStr(IndiceSottoStringa + 16, StringaPulita, Chr(34)) - IndiceSottoStringa - 16)
 
             'estrae l'icona
             IndiceSottoStringa = InStr(StringaPulita, "icon")

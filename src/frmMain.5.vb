@@ -236,7 +236,7 @@ Partial Public Class frmMain
             Variabili.txtDatiInOut_SER = ""
             Debug.Print("Provenienza ------------------ " & Variabili.Provenienza)
             ' A reply containing "NAK" anywhere counts as a rejection and stops before the command
-            ' decoders.
+            ' decoders, but for QID and POP, whose decoders handle the refusal.
             If InStr(Variabili.txtDatiInOut_VARIABILE, "NAK") <> 0 Then
                 If Variabili.Provenienza = "RiconoscimentoInverterEqualizzazione" Then
                     Variabili.TDI_Equalizzazione = 0
@@ -246,7 +246,7 @@ Partial Public Class frmMain
                 Variabili.lblErroriNAK_VISIBILE = True
                 SCS("errore NAK su comando : COM --> " & ComandoDaInviare & " ||||| USB --> " & ControlloDelComandoInviato)
                 ' The tool, EQ and parameter windows handle the NAK in their own branches below.
-                If Variabili.Provenienza <> "TOOL" And Variabili.Provenienza <> "EQ" And Variabili.Provenienza <> "PARAMETRI_VOLT_LOAD" And Variabili.Provenienza <> "PARAMETRI_FLAG_LOAD" Then Exit Sub
+                If Variabili.Provenienza <> "TOOL" And Variabili.Provenienza <> "EQ" And Variabili.Provenienza <> "PARAMETRI_VOLT_LOAD" And Variabili.Provenienza <> "PARAMETRI_FLAG_LOAD" And Variabili.ComandoDaInviare <> "QID" And Mid(Variabili.ComandoDaInviare, 1, 3) <> "POP" Then Exit Sub
             End If
             ' An empty reply is fatal during START: the program shows the message and ends.
             If Variabili.txtDatiInOut_VARIABILE.Length = 0 Then

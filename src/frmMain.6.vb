@@ -350,7 +350,6 @@ Partial Public Class frmMain
                     Routines.SCS("passato In Soglia C")
                 End If
             Case "NAK"
-                Variabili.ErroriNAK = Variabili.ErroriNAK + 1
                 If Variabili.Provenienza = "RICHIESTA_SOGLIA_C" Then
                     Variabili.SogliaC_BatteriaRossa = 0
                     Variabili.Provenienza = ""

@@ -228,7 +228,7 @@ Partial Public Class frmSetup
     Private Sub btnBMW_Esci_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBMW_Esci.Click
         pnlBMV_Cerca.Visible = False
         Me.Width = 740
-        Me.Height = 640
+        Me.Height = 770
     End Sub
     Private Sub cmdResetPosizioneForm_Click(sender As System.Object, e As System.EventArgs) Handles cmdResetPosizioneForm.Click
         frmMain.Top = 0

@@ -134,8 +134,8 @@ Public Class frmTool
 
     Sub ETICHETTE_TOOL()
 
-        gpbComandoPreimpostato.Text = EticTool(1)
-        gpbComandoDiretto.Text = EticTool(2)
+        gpbComandoPreimpostato.Text = EticTool(2)
+        gpbComandoDiretto.Text = EticTool(1)
         cmdInviaDiretto.Text = EticTool(3)
         cmdComandoPreimpostato.Text = EticTool(3)
 

@@ -37,4 +37,37 @@ Public Class SlipTests
         Assert.Equal("1", FlagAllarmiTesto.Substring(98, 1))
     End Sub
 
+    ' Replies mended in place: a pressure under 1000 hPa is read up to its closing quote; a refused
+    ' POP00 in threshold C ends the threshold request, counted once, and a refused QID counts
+    ' towards the serial-number error.
+    <Fact>
+    Public Sub Regole_delle_risposte()
+        Dim Principale As frmMain = Global.mivobex.My.MyProject.Forms.frmMain
+        Dim Meteo As String = Path.Combine(Path.GetTempPath(), "mivobex_meteo.xml")
+        File.WriteAllText(Meteo, "<current><pressure value=""998"" unit=""hPa""></pressure><weather number=""800"" icon=""01d""></weather></current>")
+        LuciWeatherServer = New Uri(Meteo).AbsoluteUri
+        LuciWeatherAbilitato = 1
+        QPIGS_21_TOT = 500
+        Rete_INTERNET_Disponibile = True
+        PrimoPassaggioLuciWeather = 0
+        Principale.LUCIWEATHER()
+        Assert.Equal("998", WeatherPressure)
+
+        ErroriNAK = 0
+        Provenienza = "RICHIESTA_SOGLIA_C"
+        SogliaC_BatteriaRossa = 1
+        ComandoDaInviare = "POP00"
+        txtDatiInOut_VARIABILE = "NAK"
+        Principale.NEW_DECODIFICA_MESSAGGIO()
+        Assert.Equal("", Provenienza)
+        Assert.Equal(0, SogliaC_BatteriaRossa)
+        Assert.Equal(1, ErroriNAK)
+
+        PassatoPerChiedereSerialNumber = 0
+        ComandoDaInviare = "QID"
+        txtDatiInOut_VARIABILE = "NAK"
+        Principale.NEW_DECODIFICA_MESSAGGIO()
+        Assert.Equal(1, PassatoPerChiedereSerialNumber)
+    End Sub
+
 End Class
