@@ -1247,6 +1247,7 @@ Partial Class frmSetup
         Me.gpbBackup.Controls.Add(Me.cmdBackUpPath)
         Me.gpbBackup.Controls.Add(Me.lblBackUpPath)
         Me.gpbBackup.Controls.Add(Me.chkBackUpAbilitato)
+        Me.gpbBackup.Controls.Add(Me.cmdBackup)
         resources.ApplyResources(Me.gpbBackup, "gpbBackup")
         Me.gpbBackup.ForeColor = System.Drawing.Color.Navy
         Me.gpbBackup.Name = "gpbBackup"
@@ -1533,7 +1534,6 @@ Partial Class frmSetup
         Me.Controls.Add(Me.gpbUpdate)
         Me.Controls.Add(Me.chkWebAutorun)
         Me.Controls.Add(Me.gpbGraph)
-        Me.Controls.Add(Me.cmdBackup)
         Me.Controls.Add(Me.gpbQtyBatterie)
         Me.Controls.Add(Me.gpbTempoRiabilitaIOT)
         Me.Controls.Add(Me.gpbVoltInverter)
