@@ -636,6 +636,8 @@ Partial Class frmMain
         Me.gpbInfo.Controls.Add(Me.pctUSB)
         Me.gpbInfo.Controls.Add(Me.lblInfo)
         Me.gpbInfo.Controls.Add(Me.lblGiorniMancantiAllaScadenza)
+        Me.gpbInfo.Controls.Add(Me.Button5)
+        Me.gpbInfo.Controls.Add(Me.cmdTestMail)
         resources.ApplyResources(Me.gpbInfo, "gpbInfo")
         Me.gpbInfo.ForeColor = System.Drawing.Color.Navy
         Me.gpbInfo.Name = "gpbInfo"
@@ -3487,10 +3489,8 @@ Partial Class frmMain
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.gpbInfo)
         Me.Controls.Add(Me.pnlCaricamentoDati)
-        Me.Controls.Add(Me.Button5)
         Me.Controls.Add(Me.pnlCountDown)
         Me.Controls.Add(Me.cmdGhost)
-        Me.Controls.Add(Me.cmdTestMail)
         Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.pcbIconizza)
         Me.Controls.Add(Me.cmdGraficoDinamico)
