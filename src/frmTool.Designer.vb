@@ -365,7 +365,7 @@ Partial Class frmTool
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.LightBlue
-        Me.ClientSize = New System.Drawing.Size(1105, 362)
+        Me.ClientSize = New System.Drawing.Size(1109, 385)
         Me.ControlBox = False
         Me.Controls.Add(Me.lblAvviso)
         Me.Controls.Add(Me.lblLogCopiato)

@@ -68,7 +68,7 @@ Partial Class frmUpdate
         '
         'frmUpdate
         '
-        Me.ClientSize = New System.Drawing.Size(345, 125)
+        Me.ClientSize = New System.Drawing.Size(349, 148)
         Me.ControlBox = False
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Name = "frmUpdate"
