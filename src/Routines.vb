@@ -384,7 +384,8 @@ Partial Module Routines
     ''' </summary>
     Public Sub APRI_CON_SISTEMA(ByVal Destinazione As String, Optional ByVal ProgrammaWindows As String = "")
         If Environment.OSVersion.Platform <> PlatformID.Win32NT Then
-            Process.Start("xdg-open", Chr(34) & Destinazione & Chr(34))
+            ' The program's paths use backslashes, which only Windows reads as separators.
+            Process.Start("xdg-open", Chr(34) & Destinazione.Replace("\", "/") & Chr(34))
         ElseIf ProgrammaWindows <> "" Then
             Process.Start(ProgrammaWindows, Destinazione)
         Else

@@ -41,6 +41,10 @@ Public Class StartTests
         File.WriteAllText(Browser, "#!/bin/sh" & vbLf & "echo ""$1"" >> " & Ricevuto & vbLf)
         Process.Start("chmod", "+x " & Browser).WaitForExit()
         Environment.SetEnvironmentVariable("BROWSER", Browser)
+        ' No desktop's handlers: xdg-open then hands the URL to BROWSER.
+        For Each Cartella In {"XDG_DATA_HOME", "XDG_DATA_DIRS", "XDG_CONFIG_HOME", "XDG_CONFIG_DIRS"}
+            Environment.SetEnvironmentVariable(Cartella, Path.GetTempPath())
+        Next
 
         GetType(Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Principale.pctForum, {EventArgs.Empty})
 
