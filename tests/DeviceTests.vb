@@ -48,7 +48,7 @@ Public Class DeviceTests
     End Sub
 
     ' Raises Click (or another event) as the user does; PerformClick needs a shown form.
-    Private Shared Sub Premi(Controllo As Control, Optional Evento As String = "OnClick")
+    Friend Shared Sub Premi(Controllo As Control, Optional Evento As String = "OnClick")
         GetType(Control).GetMethod(Evento, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Controllo, {EventArgs.Empty})
     End Sub
 

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports Finisar.SQLite
 
@@ -26,13 +25,9 @@ Public Class SetupTests
         Net.WebRequest.DefaultWebProxy = ProxyPrima
     End Sub
 
-    Private Shared Sub Evento(Controllo As Control, Nome As String)
-        GetType(Control).GetMethod(Nome, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Controllo, {EventArgs.Empty})
-    End Sub
-
     ' pctSetup on the main window opens Setup.
     Private Function ApriSetup() As frmSetup
-        Evento(Principale.pctSetup, "OnClick")
+        DeviceTests.Premi(Principale.pctSetup)
         Return Global.mivobex.My.MyProject.Forms.frmSetup
     End Function
 
@@ -48,7 +43,7 @@ Public Class SetupTests
     Public Sub Impostazioni_registrate_e_mostrate_alla_riapertura()
         Dim Setup = ApriSetup()
         Setup.txtWebNome.Text = "Casa mia"
-        Evento(Setup.txtWebNome, "OnLostFocus")
+        DeviceTests.Premi(Setup.txtWebNome, "OnLostFocus")
         Setup.chkVerboseAbilitato.Checked = True
         Setup.rdbPagina_2.Checked = True
         Setup.txtOrarioRestartRilascioMemoria.Text = "03:15"
@@ -125,12 +120,12 @@ Public Class SetupTests
     ' An hour of slot 2 takes slot 2's button state and leaves slot 1's hour as it was.
     <Fact>
     Public Sub Ora_dello_slot_2_registra_lo_stato_dello_slot_2()
-        Evento(Principale.pctOrologioSlot, "OnClick")
+        DeviceTests.Premi(Principale.pctOrologioSlot)
         Dim Slot = Global.mivobex.My.MyProject.Forms.frmOrologioSlot
         Dim Slot1Prima = Leggi("SELECT POP_SLOT_1_Stato FROM POP_SLOT_CONF WHERE Id = 5")
         PCP_Stato(5) = 1
         Slot.cmdPOP_SLOT_2.PerformClick()
-        Evento(Slot.lblPOP_SLOT_2_05, "OnClick")
+        DeviceTests.Premi(Slot.lblPOP_SLOT_2_05)
         Slot.Close()
 
         Assert.Equal(2L, Leggi("SELECT POP_SLOT_2_Stato FROM POP_SLOT_CONF WHERE Id = 5"))

@@ -46,7 +46,7 @@ Public Class StartTests
             Environment.SetEnvironmentVariable(Cartella, Path.GetTempPath())
         Next
 
-        GetType(Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Principale.pctForum, {EventArgs.Empty})
+        DeviceTests.Premi(Principale.pctForum)
 
         Dim Attesa = Stopwatch.StartNew()
         While Not File.Exists(Ricevuto) AndAlso Attesa.ElapsedMilliseconds < 10000
