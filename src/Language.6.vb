@@ -748,8 +748,8 @@ Partial Module Language
 
         EticIOT(50) = "ON daca este sub"
         EticIOT(51) = "VENTILATOR"
-        EticIOT(52) = "OFF daca este peste"
-        EticIOT(53) = "ON daca este sub"
+        EticIOT(52) = "OFF daca este sub"
+        EticIOT(53) = "ON daca este peste"
 
         EticIOT(54) = "Nu se poate conecta"
         EticIOT(55) = "Conectat"
