@@ -215,6 +215,7 @@ Partial Public Class frmMain
             Dim myReader As New StreamReader(myData)
 
             Dim StringaWeather As String = myReader.ReadToEnd()
+            myData.Close()
 
             Dim StringaPulita As String
             StringaPulita = Replace(StringaWeather, "<SPAN class=t>", "")

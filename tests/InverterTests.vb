@@ -41,9 +41,6 @@ Public Class InverterTests
         CARICA_LINGUA()
         TipoCom = 2
         STARTandGO = False
-        ' No weather request: the server tests' unclosed weather replies hold both connections
-        ' to 127.0.0.1, so a third would wait for the 100 s timeout.
-        LuciWeatherAbilitato = 0
         Provenienza = ""
         ProvenienzaRoutine = ""
         FirmwareMAIN = "00074.20"

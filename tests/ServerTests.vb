@@ -133,13 +133,15 @@ Public Class ServerTests
     Public Sub Meteo_mostra_i_valori_dell_utente()
         Dim Principale As frmMain = Global.mivobex.My.MyProject.Forms.frmMain
         InRete("11112222333344")
-        File.WriteAllLines(Path.Combine(Cartella, "meteo.txt"), {"citta=Roma", "temperatura=21.5", "umidita=55", "pressione=1013", "codice=800", "icona=01d"})
         Global.mivobex.My.MyProject.Forms.frmSetup.LEGGI_CONFIGURAZIONE_WEATHER_LOGIN()
         LuciWeatherAbilitato = 1
         QPIGS_21_TOT = 500
-        PrimoPassaggioLuciWeather = 0
-
-        Principale.LUCIWEATHER()
+        ' Three fetches in a row, as at three program hours: each reply's connection must be freed.
+        For Each Temperatura As String In {"19.5", "20.5", "21.5"}
+            File.WriteAllLines(Path.Combine(Cartella, "meteo.txt"), {"citta=Roma", "temperatura=" & Temperatura, "umidita=55", "pressione=1013", "codice=800", "icona=01d"})
+            PrimoPassaggioLuciWeather = 0
+            Principale.LUCIWEATHER()
+        Next
         QPIGS_21_TOT = 0
         Principale.AGGIORNA_GRAFICA_ICONA_METEO()
 
