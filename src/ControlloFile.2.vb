@@ -145,6 +145,8 @@ Partial Module ControlloFile
                 Variabili.SQ_CMD_DATI.ExecuteNonQuery()
             Catch ex As Exception
                 Debug.Print("cancello tabella procon_old - " & ex.Message)
+            Finally
+                If IsNothing(Variabili.SQ_CON_DATI) = False Then Variabili.SQ_CON_DATI.Close()
             End Try
         End If
 
@@ -162,7 +164,7 @@ Partial Module ControlloFile
         Dim Adesso As DateTime = DateTime.Now()
         Dim DataStringa As String
 
-        DataStringa = Format(Adesso.ToString("yyyy-MM-dd", New CultureInfo("en-US")), "")
+        DataStringa = Format(Adesso.ToString("yyyy-MM-dd HH:mm:ss", New CultureInfo("en-US")), "")
 
         If Directory.Exists(Variabili.FolderDb) = False Then Directory.CreateDirectory(Variabili.FolderDb)
         ' -------------------------------------------------------------------------------------
@@ -203,9 +205,8 @@ Partial Module ControlloFile
                 Variabili.SQ_CMD_DATI.CommandText += "DataOra,"
                 Variabili.SQ_CMD_DATI.CommandText += "B1_V_Num_Minuto"
                 Variabili.SQ_CMD_DATI.CommandText += ") VALUES ("
-                ' AdessoPerDbase is not set in this routine. The text written is whatever the last
-                ' caller stored there.
-                Variabili.SQ_CMD_DATI.CommandText += "'" & Variabili.AdessoPerDbase & "',"
+                ' The text written is the timestamp computed at the start of this routine.
+                Variabili.SQ_CMD_DATI.CommandText += "'" & DataStringa & "',"
                 Variabili.SQ_CMD_DATI.CommandText += "0"
                 Variabili.SQ_CMD_DATI.CommandText += ");"
                 Variabili.SQ_CMD_DATI.ExecuteNonQuery()
