@@ -111,6 +111,8 @@ Partial Module ControlloFile
         If Errore Then
             Try
                 'CREAZIONE DELLE TABELLE
+                SQ_CMD_CONF.CommandText = "BEGIN TRANSACTION;"
+                SQ_CMD_CONF.ExecuteNonQuery()
                 SQ_CMD_CONF.CommandText = "CREATE TABLE IF NOT EXISTS EGO ("
                 ' On a freshly created table this rowid alias gives Ids 1 to 24 in loop order, so
                 ' each Id matches the number in its relay name.
@@ -124,8 +126,8 @@ Partial Module ControlloFile
                 SQ_CMD_CONF.CommandText &= "EGO_Ritardo Integer"
                 SQ_CMD_CONF.CommandText &= ");"
                 SQ_CMD_CONF.ExecuteNonQuery()
-                ' Each insert runs on its own, with no transaction. If one fails, the Catch stops
-                ' the loop and the rows already added stay in the table.
+                ' The table and all inserts share one transaction. If one fails, the Catch stops
+                ' the loop and rolls back, so no partial table is left.
                 For I As Integer = 1 To 24
                     SQ_CMD_CONF.CommandText = "INSERT INTO EGO "
                     SQ_CMD_CONF.CommandText &= "("
@@ -151,8 +153,16 @@ Partial Module ControlloFile
                     SQ_CMD_CONF.CommandText &= ");"
                     SQ_CMD_CONF.ExecuteNonQuery()
                 Next
+                SQ_CMD_CONF.CommandText = "COMMIT;"
+                SQ_CMD_CONF.ExecuteNonQuery()
             Catch ex As Exception
                 Debug.Print("CREAZIONE TABELLA EGO " & ex.Message)
+                Try
+                    SQ_CMD_CONF.CommandText = "ROLLBACK;"
+                    SQ_CMD_CONF.ExecuteNonQuery()
+                Catch exRb As Exception
+                    Debug.Print("CREAZIONE TABELLA EGO " & exRb.Message)
+                End Try
             Finally
                 If IsNothing(SQ_CON_CONF) = False Then SQ_CON_CONF.Close()
             End Try
