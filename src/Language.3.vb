@@ -378,7 +378,7 @@ Partial Module Language
         ' InverterOwner and NumeroVersione are copied into the test-mail body when this runs, so
         ' both must be set first. Slot 11 repeats the pattern for push notifications.
         EticNotifiche(10) = "Hi " & InverterOwner & " !!" & vbCrLf & vbCrLf
-        EticNotifiche(10) = EticNotifiche(10) & "If you receive this mail means that the"
+        EticNotifiche(10) = EticNotifiche(10) & "If you receive this mail means that the "
         EticNotifiche(10) = EticNotifiche(10) & "MAIL parameters configuration was correctly performed." & vbCrLf & vbCrLf
         EticNotifiche(10) = EticNotifiche(10) & "Have a nice work with MIVOBEX " & NumeroVersione
         EticNotifiche(11) = "Hi " & InverterOwner & " !!" & vbCrLf & vbCrLf
