@@ -411,7 +411,7 @@ Partial Module Language
         ' InverterOwner and NumeroVersione are joined in when this sub runs. The test mail text
         ' reflects their values at that moment. Entry 11 below does the same.
         EticNotifiche(10) = "Bonjour " & InverterOwner & " !!" & vbNewLine & vbNewLine
-        EticNotifiche(10) &= "Si vous recevez ce mail cela veut dire que"
+        EticNotifiche(10) &= "Si vous recevez ce mail cela veut dire que "
         EticNotifiche(10) &= "la configuration des param" & ChrW(143) & "tères MAIL a été effectuée correctement." & vbNewLine & vbNewLine
         EticNotifiche(10) &= "Bon travail avec MIVOBEX " & NumeroVersione
 
