@@ -80,7 +80,7 @@ Partial Module Language
         EticMain(56) = "Невъзможно свързване с инвертора" + CrLf + CrLf + "Моля провери COM порта"
         EticMain(57) = "SCT грешка  -  MIVOBEX остаряла версия  -  Моля свържете се с автора"
         EticMain(58) = "Ако чукнете ОК , ще се покаже меню Настройки" + CrLf
-        EticMain(58) = "за да зададете сериен или USB порт за комуникация с инвертора" + CrLf
+        EticMain(58) += "за да зададете сериен или USB порт за комуникация с инвертора" + CrLf
         EticMain(59) = " ПЪРВОНАЧАЛНА ИНСТАЛАЦИЯ"
         ' NumeroVersione is read at call time, so this sub has to run after it is set. It is
         ' joined with + here and with & at EticMain(71). & turns any type into text, while + only
