@@ -162,6 +162,9 @@ Partial Module Routines
         Catch ex As Exception
             MessageBox.Show("Errore lettura VisualizzaArrivoStringa" & ex.Message)
         Finally
+            If IsNothing(SQ_READ_CONF) = False Then
+                SQ_READ_CONF.Close()
+            End If
             If IsNothing(SQ_CON_CONF) = False Then
                 SQ_CON_CONF.Close()
             End If
@@ -471,6 +474,7 @@ Partial Module Routines
         ConsumiExtraAtmp = QPIGS_7 + QPGS_1_K + (QPIGS_7 + QPGS_1_K) / 100 * FineTuning
 
         'SE CARICA DALLA RETE
+        Dim ConsumoCaricaDaReteLettura As Double = 0
 
         If CaricaDaRete = True Then
             'Offset di consumo di corrente di carica da rete
@@ -488,6 +492,7 @@ Partial Module Routines
             ConsumoCaricaDaReteMoltiplicatoPerBatterieTmp = Math.Round(ConsumoCaricaDaReteMoltiplicatoPerBatterieTmp, 1)
             'e poi sommo all'amper del consumo degli alri dispositivi dell'impianto
             QCONS_0_Min = QCONS_0_Min + ConsumoCaricaDaReteMoltiplicatoPerBatterieTmp
+            ConsumoCaricaDaReteLettura = ConsumoCaricaDaReteMoltiplicatoPerBatterieTmp
             ' This counter grows only while charging from the grid, so the QCONS_0 average covers
             ' only those readings.
             NumeroDelleLettureConsumoWdE = NumeroDelleLettureConsumoWdE + 1
@@ -516,7 +521,7 @@ Partial Module Routines
         'Sommatorie AD OGNI LETTURA QPIGS
         '-------------------------------------------------------------------------
 
-        QPIGS_7_Min += QPIGS_7 + QPGS_1_K + QCONS_0_Min
+        QPIGS_7_Min += QPIGS_7 + QPGS_1_K + ConsumoCaricaDaReteLettura
 
         QPIGS_8_Min = QPIGS_8_Min + QPIGS_8
 
