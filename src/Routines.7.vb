@@ -201,6 +201,7 @@ Partial Module Routines
 
 
             SQ_READ_DATI = SQ_CMD_DATI.ExecuteReader()
+            SQ_READ_DATI.Close()
 
             RecCount = SQ_CMD_DATI.ExecuteScalar
 
@@ -294,6 +295,9 @@ Partial Module Routines
         Catch ex As Exception
             SCS("Errore lettura LEGGO_PROCOM_GENERALE " & ex.Message)
         Finally
+            If Not IsNothing(SQ_READ_DATI) Then
+                SQ_READ_DATI.Close()
+            End If
             If Not IsNothing(SQ_CON_DATI) Then
                 SQ_CON_DATI.Close()
             End If
@@ -331,10 +335,17 @@ Partial Module Routines
 
 
             SQ_READ_DATI = SQ_CMD_DATI.ExecuteReader()
+            SQ_READ_DATI.Close()
 
             RecCount = SQ_CMD_DATI.ExecuteScalar
 
             If RecCount = 0 Then
+                QCONS_0_Gio = 0
+                QCONS_1_Gio = 0
+                QCONS_2_Gio = 0
+                QCONS_3_Gio = 0
+                QCONS_TotGio = 0
+                QPROD_TotGio = 0
                 SQ_CON_DATI.Close()
                 Exit Sub
             End If
@@ -388,10 +399,10 @@ Partial Module Routines
             QPROD_3 = Math.Round(QPROD_3, 1, MidpointRounding.AwayFromZero)
 
 
-            QCONS_0 = Math.Round(QCONS_0, 1, MidpointRounding.AwayFromZero)
-            QCONS_1 = Math.Round(QCONS_1, 1, MidpointRounding.AwayFromZero)
-            QCONS_2 = Math.Round(QCONS_2, 1, MidpointRounding.AwayFromZero)
-            QCONS_3 = Math.Round(QCONS_3, 1, MidpointRounding.AwayFromZero)
+            QCONS_0_Gio = Math.Round(QCONS_0_Gio, 1, MidpointRounding.AwayFromZero)
+            QCONS_1_Gio = Math.Round(QCONS_1_Gio, 1, MidpointRounding.AwayFromZero)
+            QCONS_2_Gio = Math.Round(QCONS_2_Gio, 1, MidpointRounding.AwayFromZero)
+            QCONS_3_Gio = Math.Round(QCONS_3_Gio, 1, MidpointRounding.AwayFromZero)
 
             QPROD_TotGio = QPROD_0 + QPROD_1 + QPROD_2 + QPROD_3
 
@@ -414,6 +425,9 @@ Partial Module Routines
         Catch ex As Exception
             SCS("Errore lettura LEGGO_PROCON_GIORNALIERO " & ex.Message)
         Finally
+            If Not IsNothing(SQ_READ_DATI) Then
+                SQ_READ_DATI.Close()
+            End If
             If Not IsNothing(SQ_CON_DATI) Then
                 SQ_CON_DATI.Close()
             End If
