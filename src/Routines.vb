@@ -122,6 +122,8 @@ Partial Module Routines
             SCS("CONTROLLO_ESISTENZA_RECORD_GIORNO_CORRENTE_NEI_PICCHI_GIORNALIERI - " & ex.Message)
         End Try
 
+        If Not IsNothing(SQ_CON_DATI) Then SQ_CON_DATI.Close()
+
     End Sub
 
     ''' <summary>
@@ -145,7 +147,12 @@ Partial Module Routines
         ' the message box below.
         SQ_CON_DATI.Open()
         SQ_CMD_DATI = New SQLiteCommand("SELECT * FROM PICCHI WHERE Picchi_Giorno = '" & DataOggi & "'", SQ_CON_DATI)
-        SQ_READ_DATI = SQ_CMD_DATI.ExecuteReader()
+        Try
+            SQ_READ_DATI = SQ_CMD_DATI.ExecuteReader()
+        Catch
+            SQ_CON_DATI.Close()
+            Throw
+        End Try
 
         Try
             ' If no row matches, the loop body never runs and the peak variables keep their
@@ -185,6 +192,7 @@ Partial Module Routines
         End Try
 
         ' Runs after the Try whether or not reading failed, because the Catch does not rethrow.
+        If Not IsNothing(SQ_READ_DATI) Then SQ_READ_DATI.Close()
         If Not IsNothing(SQ_CON_DATI) Then
 
             SQ_CON_DATI.Close()
@@ -340,6 +348,7 @@ Partial Module Routines
                     ' A missing Type value reads as "", which falls to Case Else and counts as not
                     ' configured.
                     NTPflaggato = subKey.GetValue("Type", "").ToString()
+                    subKey.Close()
 
                     Select Case NTPflaggato
                         Case "NoSync"
