@@ -233,8 +233,9 @@ Partial Public Class frmBMV702
             End If
         Catch ex As Exception
             SCS("BMV_DrawValue - " + ex.Message)
+            If Me.InvokeRequired Then Exit Sub
         End Try
-        ' This runs even when the refresh above threw. The wait label is always cleared and the
+        ' On the UI thread this runs even when the refresh above threw. The wait label is always cleared and the
         ' panel matching BMV_GraNum is shown, so a failed refresh does not leave the wait message
         ' up.
         lblAttendere.Visible = False
@@ -308,7 +309,7 @@ Partial Public Class frmBMV702
         lblB1_TTG_Unit.Text = EticBMV(58)
         lblB1_TTG_bis_d_Unit.Text = EticBMV(59)
         lblB2_H2_Text_bis.Text = EticBMV(28)
-        lblB1_CE_Text_bis.Text = EticBMV(32)
+        lblB1_CE_Text_bis.Text = EticBMV(24)
         lblB1_AlarmON_Text_bis.Text = EticBMV(43)
         lblAutonomia_Text_bis.Text = EticBMV(52)
         lblB1_I_Scarica_Text_bis.Text = EticBMV(23)
