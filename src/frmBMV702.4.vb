@@ -505,14 +505,16 @@ Partial Public Class frmBMV702
 
     End Sub
 
+    Private ttVictron As New ToolTip()
+
     ''' <summary>
-    ''' A new ToolTip is built on every hover. InitialDelay 1 shows it at once, and AutoPopDelay
+    ''' One ToolTip is kept and reused on every hover. InitialDelay 1 shows it at once, and AutoPopDelay
     ''' 5000 hides it after 5 seconds. Any error, including a missing EticBMV entry, is swallowed.
     ''' </summary>
     Private Sub pctVictron_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pctVictron.MouseHover
         Try
             'Create the ToolTip and associate with the Form container.
-            Dim toolTip1 As New ToolTip()
+            Dim toolTip1 As ToolTip = ttVictron
 
             toolTip1.AutoPopDelay = 5000
             toolTip1.InitialDelay = 1
@@ -564,10 +566,11 @@ Partial Public Class frmBMV702
     ''' <summary>
     ''' B1_AR_Int is a bit set: 1 low voltage, 2 high voltage, 4 low SOC, 128 mid voltage. Listed
     ''' sums cover combinations, for example 133 = 128 + 4 + 1. A code with no text assigned here
-    ''' leaves BMV_AR_TESTO holding its previous value.
+    ''' leaves BMV_AR_TESTO empty.
     ''' </summary>
     Public Sub DECODIFICA_AR_BMV()
         '------------------------------Alarm Reason-----------------------------
+        BMV_AR_TESTO = ""
         Select Case B1_AR_Int
             Case 1
                 BMV_AR_TESTO = "LOW VOLTAGE"
