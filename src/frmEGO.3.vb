@@ -148,8 +148,9 @@ Partial Public Class frmEGO
 
             System.Threading.Thread.Sleep(50)
 
-            ' Read blocks until the unit sends data or closes the connection, and returns 0 when
-            ' it closes. Only the first chunk is read, at most the 1025 bytes of Buffer.
+            ' Read waits up to one second for the unit to send data or close the connection, and
+            ' returns 0 when it closes. Only the first chunk is read, at most the 1025 bytes of Buffer.
+            Stream.ReadTimeout = 1000
             len = Stream.Read(Buffer, 0, Buffer.Length)
 
 
@@ -173,6 +174,8 @@ Partial Public Class frmEGO
         Catch ex As Exception
             SCS("INVIA_WEB_INFO_EGO - " & ex.Message)
             SCS_EGO("frmEGO -  INVIA_WEB_INFO_EGO - " & ex.Message)
+        Finally
+            Client.Close()
         End Try
 
     End Sub
