@@ -75,6 +75,7 @@ Public Class frmIOT_Setup
         SQ_CON_CONF.Open()
         SQ_CMD_CONF = New SQLiteCommand(("SELECT * FROM SONOFF"), SQ_CON_CONF)
         SQ_READ_CONF = SQ_CMD_CONF.ExecuteReader
+        SQ_READ_CONF.Close()
         AlmenoUnSonoffAbilitato = False
         Try
             For N_Gruppo As Integer = 1 To 4
