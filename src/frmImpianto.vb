@@ -44,10 +44,11 @@ Public Class frmImpianto
         Variabili.Provenienza = "LEGGI_TIPOLOGIA_IMPIANTO"
 
         Variabili.SQ_CON_CONF = New SQLiteConnection(File_DB_CONF)
-        SQ_CON_CONF.Open()
-        Variabili.SQ_CMD_CONF = New SQLiteCommand("Select * FROM IMPIANTO WHERE Id = 1", SQ_CON_CONF)
-        Variabili.SQ_READ_CONF = SQ_CMD_CONF.ExecuteReader
+        Variabili.SQ_READ_CONF = Nothing
         Try
+            SQ_CON_CONF.Open()
+            Variabili.SQ_CMD_CONF = New SQLiteCommand("Select * FROM IMPIANTO WHERE Id = 1", SQ_CON_CONF)
+            Variabili.SQ_READ_CONF = SQ_CMD_CONF.ExecuteReader
             ' The return value of Read is not checked, so a missing row makes the column reads
             ' throw and the catch shows the message.
             SQ_READ_CONF.Read()
@@ -62,6 +63,9 @@ Public Class frmImpianto
         Catch ex As Exception
             MessageBox.Show("Errore su lettura LEGGI_TIPOLOGIA_IMPIANTO" & vbCrLf & Now & vbCrLf & ex.Message)
         Finally
+            If Not IsNothing(SQ_READ_CONF) Then
+                SQ_READ_CONF.Close()
+            End If
             If Not IsNothing(SQ_CON_CONF) Then
                 SQ_CON_CONF.Close()
             End If
@@ -78,12 +82,12 @@ Public Class frmImpianto
     Public Sub REGISTRA_TIPOLOGIA_IMPIANTO()
 
         Variabili.ImpiantoModelloInverter = txtImpiantoModelloInverter.Text
-        Variabili.ImpiantoTotWattPannelli = txtImpiantoTotWattPannelli.Text
-        Variabili.ImpiantoTotAmpBatterie = txtImpiantoTotAmpBatterie.Text
-        Variabili.ImpiantoNumBanchiBatteria = txtNumBanchiBatteria.Text
 
         Variabili.SQ_CON_CONF = New SQLiteConnection(File_DB_CONF)
         Try
+            Variabili.ImpiantoTotWattPannelli = txtImpiantoTotWattPannelli.Text
+            Variabili.ImpiantoTotAmpBatterie = txtImpiantoTotAmpBatterie.Text
+            Variabili.ImpiantoNumBanchiBatteria = txtNumBanchiBatteria.Text
             Variabili.SQ_CON_CONF.Open()
 
             Variabili.SQ_CMD_CONF = SQ_CON_CONF.CreateCommand
@@ -94,8 +98,8 @@ Public Class frmImpianto
             ' Each single quote is doubled inside the SQL literal, e.g. A'B is written as A''B.
             SQ_CMD_CONF.CommandText += "ImpiantoModelloInverter = '" & Replace(Variabili.ImpiantoModelloInverter, "'", "''") & "', "
             SQ_CMD_CONF.CommandText += "ImpiantoVoltInverter = '" & Replace(Variabili.ImpiantoVoltInverter, "'", "''") & "', "
-            ' Numeric columns are joined in unquoted, so these values must be numbers; empty or
-            ' non-numeric text makes the statement fail and the catch shows the message.
+            ' Numeric columns are joined in unquoted; they are Integers filled from the boxes above,
+            ' so empty or non-numeric text fails that conversion and the catch shows the message.
             SQ_CMD_CONF.CommandText += "ImpiantoTotWattPannelli = " & Variabili.ImpiantoTotWattPannelli & ", "
             SQ_CMD_CONF.CommandText += "ImpiantoQtyBatteriePerBanco = " & Variabili.ImpiantoQtyBatteriePerBanco & ", "
             SQ_CMD_CONF.CommandText += "ImpiantoNumBanchiBatteria = " & Variabili.ImpiantoNumBanchiBatteria & ", "
