@@ -49,8 +49,8 @@ Public Class frmInfo
       End If
 
       lblProcessore_TEXT.Text = InfoProcessore
-      ' Example: 8589934592 bytes / 10600 gives 810371, / 100000 gives 8 Gb.
-      MemTotale = CInt(CInt(My.Computer.Info.TotalPhysicalMemory / 10600) / 100000).ToString & " Gb"
+      ' Example: 8589934592 bytes / 1073741824 gives 8 Gb.
+      MemTotale = CInt(My.Computer.Info.TotalPhysicalMemory / 1073741824).ToString & " Gb"
       lblMemoria_TEXT.Text = MemTotale
 
       ' The size of your screen.
