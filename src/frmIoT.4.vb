@@ -149,7 +149,7 @@ Partial Public Class frmIoT
         ' Padding with 20 spaces lets Substring(0, 12) work for names shorter than 12 characters;
         ' longer names are cut to 12.
         Dim SerialeInverterSuMain As String = WebNome & StrDup(20, " ")
-        VIATOR_Stringa_DISPLAY = VIATOR_Stringa_DISPLAY & "KK" & Format("{0,-12}", SerialeInverterSuMain.Substring(0, 12))
+        VIATOR_Stringa_DISPLAY = VIATOR_Stringa_DISPLAY & "KK" & String.Format("{0,-12}", SerialeInverterSuMain.Substring(0, 12))
 
         Dim SerialeInverterSuMainLibero As String
 
@@ -158,7 +158,7 @@ Partial Public Class frmIoT
 
             ' Right-aligns the label in a 12-character field by prefixing spaces.
             SerialeInverterSuMainLibero = StrDup(12 - Len(EticSetup(32)), " ") & EticSetup(32)
-            VIATOR_Stringa_DISPLAY = VIATOR_Stringa_DISPLAY & "SS" & Format("{0,-12}", SerialeInverterSuMainLibero.Substring(0, 12))
+            VIATOR_Stringa_DISPLAY = VIATOR_Stringa_DISPLAY & "SS" & String.Format("{0,-12}", SerialeInverterSuMainLibero.Substring(0, 12))
 
         Else
 
@@ -328,6 +328,8 @@ Partial Public Class frmIoT
 
         Catch ex As Exception
             SCS("INVIA_WEB_INFO_VIATOR - " & ex.Message)
+        Finally
+            clientc.Close()
         End Try
 
         ' Also reached after an exception, because the Catch only logs.
@@ -479,9 +481,11 @@ Partial Public Class frmIoT
         If clientc.Connected = True Then
             MsgBox(Index3.ToString & " " & EticIOT(55), vbInformation, "Info")
             ClientStreamc = clientc.GetStream()
+            clientc.Close()
             Exit Sub
 
         End If
+        clientc.Close()
 
     End Sub
 
@@ -552,6 +556,7 @@ Partial Public Class frmIoT
                 SonoffInRete(NumeroSonoffDaComandare) = True
             End If
         Catch ex As Exception
+            RIACCENDE_COMANDI_DOPO_CONNESSIONE()
             Exit Sub
         End Try
 
