@@ -51,6 +51,10 @@ Partial Public Class frmIoT
 
         Catch ex As Exception
 
+            VIATOR_RispostaPing(NumeroViatorDaComandare) = False
+            ViatorInRete(NumeroViatorDaComandare) = False
+            SCS("TEST_PRESENZA_IN_RETE_DI_VIATOR - " & NumeroViatorDaComandare & " - " & ex.Message)
+
             ' On an exception the method returns without calling
             ' RIACCENDE_COMANDI_DOPO_CONNESSIONE.
             Exit Sub
@@ -102,6 +106,8 @@ Partial Public Class frmIoT
         Dim SonoffClient As New TcpClient()
 
         SPEGNE_COMANDI_DURANTE_DI_CONNESSIONE()
+
+        SONOFF_RispostaComando(Index4) = 0
 
         Try
 
@@ -229,6 +235,7 @@ Partial Public Class frmIoT
             serverStream.Close()
 
         Catch ex As Exception
+            SonoffClient.Close()
             SCS("INVIA_WEB_INFO_SONOFF - " & ex.Message)
         End Try
 
