@@ -9,10 +9,15 @@ Partial Public Class frmIoT
         SQ_CON_CONF = New SQLiteConnection(File_DB_CONF)
 
         SQ_CON_CONF.Open()
-        'Abilitato,IP,Porta,ON/OFF,Commando,Commando
-        SQ_CMD_CONF = New SQLiteCommand("SELECT * FROM SONOFF", SQ_CON_CONF)
+        Try
+            'Abilitato,IP,Porta,ON/OFF,Commando,Commando
+            SQ_CMD_CONF = New SQLiteCommand("SELECT * FROM SONOFF", SQ_CON_CONF)
 
-        SQ_READ_CONF = SQ_CMD_CONF.ExecuteReader()
+            SQ_READ_CONF = SQ_CMD_CONF.ExecuteReader()
+        Catch
+            SQ_CON_CONF.Close()
+            Throw
+        End Try
         ' Reset before reading. Only ABIL_DISABIL_FRM_SONOFF sets this back to True, once for each
         ' enabled relay.
         AlmenoUnSonoffAbilitato = False
@@ -91,6 +96,7 @@ Partial Public Class frmIoT
             MessageBox.Show("Errore su leggi configurazione SONOFF" + ControlChars.NewLine + "" & Now & "" + ControlChars.NewLine + "" & ex.Message & "")
 
         Finally
+            If Not IsNothing(SQ_READ_CONF) Then SQ_READ_CONF.Close()
             If Not IsNothing(SQ_CON_CONF) Then SQ_CON_CONF.Close()
         End Try
 
