@@ -155,13 +155,14 @@ Partial Public Class frmIoT
     Public Sub REGISTRA_CONFIGURAZIONE_SONOFF()
         SQ_CON_CONF = New SQLite.SQLiteConnection(File_DB_CONF)
         SQ_CON_CONF.Open()
-        SQ_CMD_CONF = New SQLite.SQLiteCommand("SELECT * FROM SONOFF", SQ_CON_CONF)
-        SQ_READ_CONF = SQ_CMD_CONF.ExecuteReader()
-        AlmenoUnSonoffAbilitato = False
-        '------------------------------------------------------------------------------------------------------
-        '----------------- GESTIONE SPEGNIMENTI ------------------------------------------------------------------
-        ' ---------------------------------------------------------------------------------------------------------
         Try
+            SQ_CMD_CONF = New SQLite.SQLiteCommand("SELECT * FROM SONOFF", SQ_CON_CONF)
+            SQ_READ_CONF = SQ_CMD_CONF.ExecuteReader()
+            SQ_READ_CONF.Close()
+            AlmenoUnSonoffAbilitato = False
+            '------------------------------------------------------------------------------------------------------
+            '----------------- GESTIONE SPEGNIMENTI ------------------------------------------------------------------
+            ' ---------------------------------------------------------------------------------------------------------
             For Z = 1 To 4
                 ' The enable flag is whatever CheckState stored: 0 or 1, or 2 if the box is
                 ' indeterminate.
@@ -204,13 +205,14 @@ Partial Public Class frmIoT
     Private Sub REGISTRA_CONFIGURAZIONE_VIATOR_LED()
         SQ_CON_CONF = New SQLite.SQLiteConnection(File_DB_CONF)
         SQ_CON_CONF.Open()
-        SQ_CMD_CONF = New SQLite.SQLiteCommand("SELECT * FROM VIATOR", SQ_CON_CONF)
-        SQ_READ_CONF = SQ_CMD_CONF.ExecuteReader()
-        AlmenoUnViatorAbilitato = False
-        '------------------------------------------------------------------------------------------------------
-        '----------------- GESTIONE SPEGNIMENTI ------------------------------------------------------------------
-        ' ---------------------------------------------------------------------------------------------------------
         Try
+            SQ_CMD_CONF = New SQLite.SQLiteCommand("SELECT * FROM VIATOR", SQ_CON_CONF)
+            SQ_READ_CONF = SQ_CMD_CONF.ExecuteReader()
+            SQ_READ_CONF.Close()
+            AlmenoUnViatorAbilitato = False
+            '------------------------------------------------------------------------------------------------------
+            '----------------- GESTIONE SPEGNIMENTI ------------------------------------------------------------------
+            ' ---------------------------------------------------------------------------------------------------------
             For Z = 1 To 3
                 SQ_CMD_CONF.CommandText = "UPDATE VIATOR SET" & " " &
         "VIATOR_Abilitato = '" & VIATOR_Abilitato(Z) & "'" & ", " &
@@ -243,12 +245,13 @@ Partial Public Class frmIoT
     Private Sub REGISTRA_CONFIGURAZIONE_VIATOR_DISPLAY()
         SQ_CON_CONF = New SQLite.SQLiteConnection(File_DB_CONF)
         SQ_CON_CONF.Open()
-        SQ_CMD_CONF = New SQLite.SQLiteCommand("SELECT * FROM VIATOR", SQ_CON_CONF)
-        SQ_READ_CONF = SQ_CMD_CONF.ExecuteReader()
-        '------------------------------------------------------------------------------------------------------
-        '----------------- GESTIONE SPEGNIMENTI ------------------------------------------------------------------
-        ' ---------------------------------------------------------------------------------------------------------
         Try
+            SQ_CMD_CONF = New SQLite.SQLiteCommand("SELECT * FROM VIATOR", SQ_CON_CONF)
+            SQ_READ_CONF = SQ_CMD_CONF.ExecuteReader()
+            SQ_READ_CONF.Close()
+            '------------------------------------------------------------------------------------------------------
+            '----------------- GESTIONE SPEGNIMENTI ------------------------------------------------------------------
+            ' ---------------------------------------------------------------------------------------------------------
             SQ_CMD_CONF.CommandText = String.Empty
             SQ_CMD_CONF.CommandText = SQ_CMD_CONF.CommandText & "UPDATE VIATOR SET" & " "
             SQ_CMD_CONF.CommandText = SQ_CMD_CONF.CommandText & "ViatorDisplayLum = '" & chkVIATOR_Lum.CheckState & "'" & ", "
