@@ -39,7 +39,7 @@ Partial Public Class frmMain
             lblQPIGS_2_V.Visible = True
 
             lblQPIGS_3.Visible = True
-            lblQPIGS_3.Text = Replace(Format(QPIGS_3, "##0#.0").ToString, ",", ".")
+            lblQPIGS_3.Text = Replace(Format(QPIGS_3, "###0.0").ToString, ",", ".")
             lblQPIGS_3_Hz.Left = 77
             lblQPIGS_3_Hz.Top = 40
             lblQPIGS_3_Hz.Visible = True
