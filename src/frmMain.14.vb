@@ -148,6 +148,8 @@ Partial Public Class frmMain
             pctNoCarica.Visible = False
             pctSole.Visible = False
             pctSpina.Visible = False
+            pctSoleSpina.Visible = False
+            CaricaDaRete = False
             pctCarica2e3.Top = sole_top
             pctCarica2e3.Left = sole_left
             pctCarica2e3.Visible = True
@@ -159,6 +161,7 @@ Partial Public Class frmMain
             frmOrologio.pctNoCarica.Visible = False
             frmOrologio.pctSole.Visible = False
             frmOrologio.pctSpina.Visible = False
+            frmOrologio.pctSoleSpina.Visible = False
             frmOrologio.pctCarica2e3.Top = sole_top_lux
             frmOrologio.pctCarica2e3.Left = sole_left_lux
             frmOrologio.pctCarica2e3.Visible = True
@@ -325,6 +328,7 @@ Partial Public Class frmMain
         Dim serverIp As String = "www.server.example"
         Dim serverPort As Integer = 80
 
+        Try
         client.Connect(serverIp, serverPort)
 
         Dim stream As NetworkStream = client.GetStream()
@@ -338,6 +342,7 @@ Partial Public Class frmMain
 
         Dim NumeroByteLetti As Int32
         Dim incomingData As Byte() = New Byte(1024) {}
+        Do
         NumeroByteLetti = stream.Read(incomingData, 0, incomingData.Length)
         If NumeroByteLetti > 0 Then
             For i = 0 To NumeroByteLetti - 1
@@ -345,6 +350,7 @@ Partial Public Class frmMain
                 Debug.WriteLine(Chr(CInt(incomingData(i).ToString)) & " --" & Asc(Chr(CInt(incomingData(i).ToString))))
             Next
         End If
+        Loop While NumeroByteLetti > 0 AndAlso Not RispostaCompleta(RispostaServer)
 
         RispostaServerVettore = RispostaServer.Split(vbCrLf)
         For i = 0 To RispostaServerVettore.Count - 1
@@ -353,6 +359,7 @@ Partial Public Class frmMain
             End If
         Next
 
+        If ComponenteMessaggio Is Nothing OrElse ComponenteMessaggio.Length < 7 Then Exit Sub
         Dim strTs As String = ""
         strTs = "00"
         strTs = strTs & ComponenteMessaggio(1)
@@ -377,6 +384,7 @@ Partial Public Class frmMain
         sendBytes = Encoding.ASCII.GetBytes(MessaggioDaInviare)
         If stream.CanWrite Then stream.BeginWrite(sendBytes, 0, sendBytes.Length, AddressOf GiveMeWriteCallBack, stream)
 
+        Do
         NumeroByteLetti = stream.Read(incomingData, 0, incomingData.Length)
         If NumeroByteLetti > 0 Then
             For i = 0 To NumeroByteLetti - 1
@@ -384,8 +392,16 @@ Partial Public Class frmMain
                 Debug.WriteLine(Chr(CInt(incomingData(i).ToString)) & " --" & Asc(Chr(CInt(incomingData(i).ToString))))
             Next
         End If
+        Loop While NumeroByteLetti > 0 AndAlso Not RispostaCompleta(RispostaServer)
 
         MsgBox("|||||| " & RispostaServer)
+        Catch ex As SocketException
+            Debug.WriteLine(ex.Message)
+        Catch ex As IOException
+            Debug.WriteLine(ex.Message)
+        Finally
+            client.Close()
+        End Try
     End Sub
 
 
@@ -401,6 +417,19 @@ Partial Public Class frmMain
             Risultato += b.ToString("x2")
         Next
         Return Risultato
+    End Function
+
+    Private Function RispostaCompleta(ByVal risposta As String) As Boolean
+        Dim fineHeader As Integer = risposta.IndexOf(vbCrLf & vbCrLf)
+        If fineHeader < 0 Then Return False
+        Dim intestazioni As String = risposta.Substring(0, fineHeader).ToLower()
+        Dim corpo As Integer = risposta.Length - fineHeader - 4
+        For Each riga As String In intestazioni.Split(New String() {vbCrLf}, StringSplitOptions.None)
+            If riga.StartsWith("content-length:") Then
+                Return corpo >= CInt(Val(riga.Substring(15)))
+            End If
+        Next
+        Return False
     End Function
 
     Private Sub GiveMeWriteCallBack(ByVal ar As IAsyncResult)
