@@ -14,13 +14,14 @@ Partial Public Class frmMain
 
         CloudLog = String.Empty
         Try
-            If LuciCloudAbilitato = 0 Then Exit Sub
-            If Rete_INTERNET_Disponibile = False Then Exit Sub
+            If LuciCloudAbilitato = 0 Then client.Close() : Exit Sub
+            If Rete_INTERNET_Disponibile = False Then client.Close() : Exit Sub
             client.Connect(server, port)
             CloudLog += "Connessione Lucicloud  - " & client.Connected & vbCrLf
         Catch ex As Exception
             CloudLog += "Errore connessione Lucicloud  - " & ex.Message & vbCrLf
             SCS("Errore connessione Lucicloud  - " & ex.Message)
+            client.Close()
             Exit Sub
         End Try
 
@@ -42,7 +43,7 @@ Partial Public Class frmMain
             If InStr(WebNome, " ") > 0 Then
                 WebNome = Replace(WebNome, " ", "_")
             End If
-            stringaCloud += "&webnome=" & WebNome
+            stringaCloud += "&webnome=" & Uri.EscapeDataString(WebNome & "")
             stringaCloud += "&user_time=" & isoDateTime
 
             stringaCloud += "&qvfw=" & FirmwareMAIN
@@ -58,7 +59,7 @@ Partial Public Class frmMain
 
             If ImpiantoParallelo = 0 Then stringaCloud += "&qpigs_8=" & QPIGS_8   'Volt
 
-            If ImpiantoParallelo = 1 Then stringaCloud += "&qpigs_8=" & (QPIGS_8 + QPGS_1_L) / 2 'Volt
+            If ImpiantoParallelo = 1 Then stringaCloud += "&qpigs_8=" & Replace(((QPIGS_8 + QPGS_1_L) / 2).ToString, ",", ".") 'Volt
 
             stringaCloud += "&qpigs_9=" & QPIGS_9_Minuto 'Potenza PV
 
@@ -69,7 +70,7 @@ Partial Public Class frmMain
             stringaCloud += "&qpigs_12=" & QPIGS_12   'Sorgente acuisto
 
             stringaCloud += "&qpigs_13=" & QPIGS_13  'SorgeNEnte carica batteria
-            stringaCloud += "&qpigs_14=" & QPIGS_14_TreRegolatori + QPGS_1_a  'Ampere
+            stringaCloud += "&qpigs_14=" & Replace((QPIGS_14_TreRegolatori + QPGS_1_a).ToString, ",", ".")  'Ampere
             stringaCloud += "&qpigs_15=" & QPIGS_15_Stringa
             stringaCloud += "&qpigs_17=" & QPIGS_17   'temperatura inverter
 
@@ -143,6 +144,7 @@ Partial Public Class frmMain
         Catch e As Exception
             SCS("LUCICLOUD - trasmetti  - " & e.Message)
             CloudLog += "LUCICLOUD - trasmetti  - " & e.Message
+            client.Close()
             Exit Sub
         End Try
 
@@ -150,9 +152,14 @@ Partial Public Class frmMain
         Try
             Dim ns As NetworkStream = client.GetStream()
             Dim ByteToReceive(client.ReceiveBufferSize) As Byte
-            ns.Read(ByteToReceive, 0, client.ReceiveBufferSize)
+            Dim risposta As New StringBuilder()
+            Dim letti As Integer = ns.Read(ByteToReceive, 0, client.ReceiveBufferSize)
+            Do While letti > 0
+                risposta.Append(Encoding.ASCII.GetString(ByteToReceive, 0, letti))
+                letti = ns.Read(ByteToReceive, 0, client.ReceiveBufferSize)
+            Loop
 
-            Dim StringaRicevutaRisposta As String = Encoding.ASCII.GetString(ByteToReceive)
+            Dim StringaRicevutaRisposta As String = risposta.ToString()
             RispostaLucicloud = StringaRicevutaRisposta
             CloudLog += RispostaLucicloud
         Catch e As Exception
@@ -161,6 +168,7 @@ Partial Public Class frmMain
         End Try
 
         QPIGS_9_Minuto = 0
+        client.Close()
 
     End Sub
 
@@ -208,6 +216,7 @@ Partial Public Class frmMain
             myData = MyWClient.OpenRead(IndirizzoRichiestaWeather)
         Catch ex As Exception
             SCS("LUCIWEATHER WeatherClient.OpenRead - " & ex.Message)
+            MyWClient.Dispose()
             Exit Sub
         End Try
 
@@ -287,6 +296,9 @@ Partial Public Class frmMain
         Catch ex As Exception
             SCS("LUCIWEATHER 2a parte - " & ex.Message)
             Exit Sub
+        Finally
+            myData.Close()
+            MyWClient.Dispose()
         End Try
     End Sub
 
