@@ -103,9 +103,9 @@ Partial Public Class frmMain
     Sub GIORNALE_DA_SERVER()
         Try
             Dim xx As String = "http://www.updates.example/download/versione_mivobex_disponibile.txt" & vbCrLf
-            Dim InfoClient As New WebClient()
-            Dim InfoStream As Stream = InfoClient.OpenRead(xx)
-            Dim InfoReader As New StreamReader(InfoStream)
+            Using InfoClient As New WebClient()
+            Using InfoStream As Stream = InfoClient.OpenRead(xx)
+            Using InfoReader As New StreamReader(InfoStream)
             NumeroVersioneRisposta = InfoReader.ReadToEnd()
             SCS("NumeroVersioneRisposta - " & Trim(NumeroVersioneRisposta))
             SCS("NumeroVersione         - " & NumeroVersione)
@@ -126,6 +126,9 @@ Partial Public Class frmMain
                 SCS("GIORNALE DA SERVER - Nessun update")
             End If
             InfoStream.Close()
+            End Using
+            End Using
+            End Using
         Catch ex2 As Exception
             lblInfoVersioneDaServer_VISIBILE = False
             ' A 404 is recognised only by that text in the exception message. Every failure leaves
@@ -142,9 +145,9 @@ Partial Public Class frmMain
         Try
             Dim xx As String = "http://www.updates.example/download/banner1.txt" & vbCrLf
 
-            Dim InfoClient As New WebClient()
-            Dim InfoStream As Stream = InfoClient.OpenRead(xx)
-            Dim InfoReader As New StreamReader(InfoStream)
+            Using InfoClient As New WebClient()
+            Using InfoStream As Stream = InfoClient.OpenRead(xx)
+            Using InfoReader As New StreamReader(InfoStream)
             Dim TestoBannerRisposta As String = InfoReader.ReadToEnd()
             ' An empty or whitespace-only banner hides the label and stops the scroll timer.
             If Trim(TestoBannerRisposta).Length <> 0 Then
@@ -157,6 +160,9 @@ Partial Public Class frmMain
                 SCS("GIORNALE DA SERVER - Nessun banner")
             End If
             InfoStream.Close()
+            End Using
+            End Using
+            End Using
         Catch ex2 As Exception
             lblBanner_VISIBILE = False
             TimerTS.Enabled = False
