@@ -342,15 +342,14 @@ Partial Public Class frmMain
                 frmPYLONTECH.shpPYLRunning.BorderColor = Color.LightBlue
                 Exit Sub
             End If
-            Dim ToldSoc1 As Integer = 0
+            Dim ToldSoc1 As Integer = CInt(Val(frmPYLONTECH.lblSOC01.Text))
             ' Module charges are found by walking the "%" signs in order. The first one belongs to
             ' module 1, and each later search starts just after the previous one. Any other "%" in
             ' the reply ahead of a module's value shifts every module after it.
             Dim TsocSOC1 As Integer = HexToString_PYL.IndexOf("%", 0)
             If TsocSOC1 > 0 Then
-                ' Only the two characters before "%" are taken, so a charge of 5 reads as " 5" and
-                ' values are limited to two digits.
-                Dim SOC_BATT1 As Integer = HexToString_PYL.Substring(TsocSOC1 - 2, 2)
+                ' The three characters before "%" are taken, so charges from 0 to 100 are read.
+                Dim SOC_BATT1 As Integer = HexToString_PYL.Substring(TsocSOC1 - 3, 3)
 
                 If SOC_BATT1 < 25 Then frmPYLONTECH.lblSOC01.ForeColor = Rosso
                 If SOC_BATT1 >= 25 And SOC_BATT1 < 50 Then frmPYLONTECH.lblSOC01.ForeColor = MarroneMedio
@@ -410,7 +409,7 @@ Partial Public Class frmMain
 
             Dim TsocSOC2 As Integer = HexToString_PYL.IndexOf("%", TsocSOC1 + 1)
             If TsocSOC2 > 0 Then
-                Dim SOC_BATT2 As Integer = HexToString_PYL.Substring(TsocSOC2 - 2, 2)
+                Dim SOC_BATT2 As Integer = HexToString_PYL.Substring(TsocSOC2 - 3, 3)
 
 
                 If SOC_BATT2 < 25 Then frmPYLONTECH.lblSOC02.ForeColor = Rosso
@@ -450,7 +449,7 @@ Partial Public Class frmMain
             '----------------------------------
             Dim TsocSOC3 As Integer = HexToString_PYL.IndexOf("%", TsocSOC2 + 1)
             If TsocSOC3 > 0 Then
-                Dim SOC_BATT3 As Integer = HexToString_PYL.Substring(TsocSOC3 - 2, 2)
+                Dim SOC_BATT3 As Integer = HexToString_PYL.Substring(TsocSOC3 - 3, 3)
                 '---------------------------------------------------------------------
                 If SOC_BATT3 < 25 Then frmPYLONTECH.lblSOC03.ForeColor = Rosso
                 If SOC_BATT3 >= 25 And SOC_BATT3 < 50 Then frmPYLONTECH.lblSOC03.ForeColor = MarroneMedio
@@ -492,7 +491,7 @@ Partial Public Class frmMain
 
             Dim TsocSOC4 As Integer = HexToString_PYL.IndexOf("%", TsocSOC3 + 1)
             If TsocSOC4 > 0 Then
-                Dim SOC_BATT4 As Integer = HexToString_PYL.Substring(TsocSOC4 - 2, 2)
+                Dim SOC_BATT4 As Integer = HexToString_PYL.Substring(TsocSOC4 - 3, 3)
 
                 '----------------------------------------------------------------------
 
@@ -534,7 +533,7 @@ Partial Public Class frmMain
 
             Dim TsocSOC5 As Integer = HexToString_PYL.IndexOf("%", TsocSOC4 + 1)
             If TsocSOC5 > 0 Then
-                Dim SOC_BATT5 As Integer = HexToString_PYL.Substring(TsocSOC5 - 2, 2)
+                Dim SOC_BATT5 As Integer = HexToString_PYL.Substring(TsocSOC5 - 3, 3)
 
                 '----------------------------------------------------------------------
 
@@ -578,7 +577,7 @@ Partial Public Class frmMain
 
             Dim TsocSOC6 As Integer = HexToString_PYL.IndexOf("%", TsocSOC5 + 1)
             If TsocSOC6 > 0 Then
-                Dim SOC_BATT6 As Integer = HexToString_PYL.Substring(TsocSOC6 - 2, 2)
+                Dim SOC_BATT6 As Integer = HexToString_PYL.Substring(TsocSOC6 - 3, 3)
                 '----------------------------------------------------------------------
 
                 If SOC_BATT6 < 25 Then frmPYLONTECH.lblSOC06.ForeColor = Rosso
@@ -621,7 +620,7 @@ Partial Public Class frmMain
             Dim TsocSOC7 As Integer = HexToString_PYL.IndexOf("%", TsocSOC6 + 1)
 
             If TsocSOC7 > 0 Then
-                Dim SOC_BATT7 As Integer = HexToString_PYL.Substring(TsocSOC7 - 2, 2)
+                Dim SOC_BATT7 As Integer = HexToString_PYL.Substring(TsocSOC7 - 3, 3)
 
                 '----------------------------------------------------------------------
 
@@ -657,6 +656,8 @@ Partial Public Class frmMain
                 If Mid3.IndexOf("SysErr") >= 0 Then
                     frmPYLONTECH.lbl_STATUS07.ForeColor = Bianco
                     frmPYLONTECH.lbl_STATUS07.BackColor = Rosso
+                Else
+                    frmPYLONTECH.lbl_STATUS07.ResetBackColor()
                 End If
             End If
             If PYL_PRESENT_NUM = 7 Then
@@ -669,7 +670,7 @@ Partial Public Class frmMain
             End If
             Dim TsocSOC8 As Integer = HexToString_PYL.IndexOf("%", TsocSOC7 + 1)
             If TsocSOC8 > 0 Then
-                Dim SOC_BATT8 As Integer = HexToString_PYL.Substring(TsocSOC8 - 2, 2)
+                Dim SOC_BATT8 As Integer = HexToString_PYL.Substring(TsocSOC8 - 3, 3)
                 '----------------------------------------------------------------------
 
                 If SOC_BATT8 < 25 Then frmPYLONTECH.lblSOC08.ForeColor = Rosso
