@@ -62,6 +62,7 @@ Partial Public Class frmMain
                     .DataBits = 8
                     .Parity = Parity.None
                     .StopBits = StopBits.One
+                    .ReadTimeout = 1000
                 End With
                 BMV.Open()
                 BMVSerialepronta = True
@@ -87,6 +88,7 @@ Partial Public Class frmMain
         ComandoDaInviareConCRC = ":7FEEE0062" & pAcapo
         ComandoDaInviareConCRC = ":78DED00D4" & pAcapo
 
+        If BMV.IsOpen = False Then Exit Sub
         BMV.Encoding = Encoding.Default
         BMV.Write(ComandoDaInviareConCRC)
         System.Threading.Thread.Sleep(30)
@@ -95,8 +97,8 @@ Partial Public Class frmMain
             ' At most seven lines are read. The first line containing ":" sets volte to 10, so the
             ' loop ends right after it.
             While volte <= 6
-                ' ReadLine waits for a newline with no timeout set here, so a silent monitor
-                ' blocks this click handler and the form. A line shorter than six characters makes
+                ' ReadLine waits for a newline only up to the read timeout set above, so a silent
+                ' monitor makes it throw into the catch. A line shorter than six characters makes
                 ' Substring throw, which the catch logs before leaving the loop.
                 BMV_Incoming = BMV.ReadLine
                 Debug.Print("BMV -------------- " & BMV_Incoming)
@@ -282,6 +284,7 @@ Partial Public Class frmMain
 
             stream.Close()
         Catch ex As Exception
+            CIO.Close()
             SCS_TEMPRUM("PLURITEMP TX_RX - Uscita generale " & ex.Message)
             Debug.Print("PLURITEMP TX-RX - Uscita generale " & ex.Message)
         End Try
@@ -478,6 +481,7 @@ Partial Public Class frmMain
             End If
             stream.Close()
         Catch ex As Exception
+            CIO.Close()
             SCS_TEMPRUM("TEMPRUM TX_RX - Uscita generale " & ex.Message)
             Debug.Print("TEMPRUM TX-RX - Uscita generale " & ex.Message)
         End Try
