@@ -555,8 +555,10 @@ Partial Public Class frmMain
         APRI_CON_SISTEMA(Indirizzo)
     End Sub
 
+    Private ttIcone As New ToolTip()
+
     Private Sub pctForum_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles pctForum.MouseHover
-        Dim tt As New ToolTip()
+        Dim tt As ToolTip = ttIcone
         tt.AutoPopDelay = 5000
         ' The tooltip appears after 1 ms and closes after 5000 ms, which is 5 seconds.
         tt.InitialDelay = 1
@@ -564,21 +566,21 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub pctInfo_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles pctInfo.MouseHover
-        Dim tt As New ToolTip()
+        Dim tt As ToolTip = ttIcone
         tt.AutoPopDelay = 5000
         tt.InitialDelay = 1
         tt.SetToolTip(pctInfo, "Info")
     End Sub
 
     Private Sub pctSetup_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles pctSetup.MouseHover
-        Dim tt As New ToolTip()
+        Dim tt As ToolTip = ttIcone
         tt.AutoPopDelay = 5000
         tt.InitialDelay = 1
         tt.SetToolTip(pctSetup, "Setup")
     End Sub
 
     Private Sub pctSCS_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles pctSCS.MouseHover
-        Dim tt As New ToolTip()
+        Dim tt As ToolTip = ttIcone
         tt.AutoPopDelay = 5000
         tt.InitialDelay = 1
         tt.SetToolTip(pctSCS, "SCS")
