@@ -124,7 +124,7 @@ Partial Public Class frmMain
             Select Case True
                 Case ts.TotalMinutes < 1
                     frmBannerReteMancante.lblTotaleOreMancanzaRete.Text = Int(ts.TotalSeconds) & " s"
-                Case ts.TotalMinutes >= 1 And ts.TotalMinutes <= 59
+                Case ts.TotalMinutes >= 1 And ts.TotalMinutes < 60
                     frmBannerReteMancante.lblTotaleOreMancanzaRete.Text = Int(ts.TotalMinutes) & " m " & Int(ts.TotalSeconds) - (Int(ts.TotalMinutes) * 60) & " s"
                 Case ts.TotalMinutes >= 60 And ts.TotalMinutes <= 1440
                     frmBannerReteMancante.lblTotaleOreMancanzaRete.Text = Int(ts.TotalHours) & " h " & Int(ts.TotalMinutes) - (Int(ts.TotalHours) * 60) & " m " & Int(ts.TotalSeconds) - (Int(ts.TotalMinutes) * 60) & " s"
@@ -155,7 +155,7 @@ Partial Public Class frmMain
                 Select Case True
                     Case ts.TotalMinutes < 1
                         frmBannerReteMancante.lblTotaleOreMancanzaRete.Text = Int(ts.TotalSeconds) & " s"
-                    Case ts.TotalMinutes >= 1 And ts.TotalMinutes <= 59
+                    Case ts.TotalMinutes >= 1 And ts.TotalMinutes < 60
                         frmBannerReteMancante.lblTotaleOreMancanzaRete.Text = Int(ts.TotalMinutes) & " m " & Int(ts.TotalSeconds) - (Int(ts.TotalMinutes) * 60) & " s"
                     Case ts.TotalMinutes >= 60 And ts.TotalMinutes <= 1440
                         frmBannerReteMancante.lblTotaleOreMancanzaRete.Text = Int(ts.TotalHours) & " h " & Int(ts.TotalMinutes) - (Int(ts.TotalHours) * 60) & " m " & Int(ts.TotalSeconds) - (Int(ts.TotalMinutes) * 60) & " s"
@@ -300,7 +300,7 @@ Partial Public Class frmMain
 
                         ' The equalisation indicator is re-armed only if the last equalisation was
                         ' not done today.
-                        If EqUltimaFatta.Day <> Now.Day Then
+                        If EqUltimaFatta.Date <> Now.Date Then
                             If EqCefaluTerminata = 1 Then
                                 EqCefaluTerminata = 0
                                 shpEqualizzazione.Visible = True
@@ -654,8 +654,8 @@ Partial Public Class frmMain
                 End If
 
                 Try
-                    ' If the counter fails, it is pointed at the other process instance name and
-                    ' tried again on the next tick.
+                    ' If the counter fails, N.A. is shown and the same total is tried again on the
+                    ' next tick.
                     pb_CPU.Value = pc_CPU.NextValue()
                     If pb_CPU.Value > 100 Then
                         Debugger.Break()
@@ -663,7 +663,6 @@ Partial Public Class frmMain
                     lbl_cpu.Text = pb_CPU.Value & "%"
                 Catch ex As Exception
                     lbl_cpu.Text = "N.A."
-                    pc_CPU.InstanceName = "mivobex.vshost"
                 End Try
 
                 Try
