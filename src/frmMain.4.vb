@@ -442,7 +442,7 @@ Partial Public Class frmMain
                     If Not PassatoPerChiedereFirmwareSEC Then
                         FirmwareSEC = ""
                         If TDI_Ibrido = 1 Then
-                            pctTDI_Ibrido.Visible = True
+                            Me.BeginInvoke(New Action(Sub() pctTDI_Ibrido.Visible = True))
                             NEW_PREPARA_INVIO_DATI_A_INVERTER("QVFW3")
                         Else
                             NEW_PREPARA_INVIO_DATI_A_INVERTER("QVFW2")
