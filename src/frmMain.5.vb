@@ -163,6 +163,8 @@ Partial Public Class frmMain
         ' The receive buffer is emptied before writing, so only this command's reply builds up in
         ' it.
         Variabili.txtDatiInOut_SER = String.Empty
+        ' The three sources that decode from RECEIVED_TEXT keep it: their reply arrives there after this send returns.
+        If Variabili.Provenienza <> "PARAMETRI_VOLT_LOAD" And Variabili.Provenienza <> "PARAMETRI_FLAG_LOAD" And Variabili.Provenienza <> "TOOL" Then Variabili.txtDatiInOut_VARIABILE = String.Empty
         ' Encoding.Default keeps the Chr-built CRC bytes as one byte each. The port's default
         ' ASCII encoding would send '?' for any value above &H7F.
         MSComm1.Encoding = System.Text.Encoding.Default
