@@ -74,8 +74,13 @@ Partial Public Class frmMain
             End If
         Else
             Variabili.TipoDiEQ = "CVS"
-            Variabili.QBEQI_1 = CInt(Variabili.txtDatiInOut_VARIABILE.Substring(0, 1))
-            Variabili.QBEQI_2 = CInt(Variabili.txtDatiInOut_VARIABILE.Substring(2, 3))
+            If InStr(Variabili.txtDatiInOut_VARIABILE, "NAK") > 0 Then
+                Variabili.QBEQI_1 = 0
+                Variabili.QBEQI_2 = 0
+            Else
+                Variabili.QBEQI_1 = CInt(Variabili.txtDatiInOut_VARIABILE.Substring(0, 1))
+                Variabili.QBEQI_2 = CInt(Variabili.txtDatiInOut_VARIABILE.Substring(2, 3))
+            End If
             Variabili.QBEQI_3 = 0
             Variabili.QBEQI_4 = 0
             Variabili.QBEQI_5 = 0
@@ -470,7 +475,7 @@ Partial Public Class frmMain
                 QPIGS_PAR_W_Aggiunto_A = Double.Parse(Variabili.txtDatiInOut_VARIABILE.Substring(19, 5), New CultureInfo("en-US"))
                 QPIGS_PAR_W_Aggiunto_Bit = Double.Parse(Variabili.txtDatiInOut_VARIABILE.Substring(36, 5), New CultureInfo("en-US"))
                 ' CInt rounds a decimal text to a whole number.
-                QPIGS_PAR_V_Letto = CInt(Variabili.txtDatiInOut_VARIABILE.Substring(9, 5))
+                QPIGS_PAR_V_Letto = CInt(Double.Parse(Variabili.txtDatiInOut_VARIABILE.Substring(9, 5), New CultureInfo("en-US")))
 
                 ' For example 100.0 + 200.0 + 50.0 gives 350.
                 Variabili.QPIGS_PAR_W = QPIGS_PAR_W_Aggiunto_V + QPIGS_PAR_W_Aggiunto_A + QPIGS_PAR_W_Aggiunto_Bit
@@ -484,8 +489,8 @@ Partial Public Class frmMain
     Public Sub DECODIFICA_QFLAG() ' stato dei flag
         Dim qflag_Jack As Integer = 0
 
-        ' The reply must not be empty: Substring throws and this routine has no Try.
-        Select Case Variabili.txtDatiInOut_VARIABILE.Substring(0, 1)
+        ' Mid returns an empty string for an empty reply, which falls to Case Else.
+        Select Case Mid(Variabili.txtDatiInOut_VARIABILE, 1, 1)
             Case "E"
                 qflag_Jack = 0
             Case "D"
@@ -506,7 +511,7 @@ Partial Public Class frmMain
             Variabili.QFLAGperParametriFlag = Variabili.txtDatiInOut_VARIABILE
         End If
 
-        If Variabili.txtDatiInOut_VARIABILE.Substring(0, 1) = "E" Or Variabili.txtDatiInOut_VARIABILE.Substring(0, 1) = "D" Then Variabili.QFLAGperParametriFlag = Variabili.txtDatiInOut_VARIABILE
+        If Mid(Variabili.txtDatiInOut_VARIABILE, 1, 1) = "E" Or Mid(Variabili.txtDatiInOut_VARIABILE, 1, 1) = "D" Then Variabili.QFLAGperParametriFlag = Variabili.txtDatiInOut_VARIABILE
 
     End Sub
 
