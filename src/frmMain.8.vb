@@ -198,7 +198,7 @@ Partial Public Class frmMain
 
             Select Case FirmwareMAIN ' problemi firmware 00082.xx perché non fanno uscire il 5 posto: appare solo il 4
                 ' For these firmware versions, fields 24 and 26 sit one character further right.
-                Case "00082.02", "00082.04"
+                Case "00082.01", "00082.04"
                     'Se il Firmware è 00082.xx va sottratto un carattere al valore del carattere dopo 43 e negli app successivi
                     QPIRI_24 = txtDatiInOut_VARIABILE.Substring(87, 4)
                     QPIRI_24_DOU = Double.Parse(txtDatiInOut_VARIABILE.Substring(87, 4), New CultureInfo("en-US"))
