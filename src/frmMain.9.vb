@@ -27,8 +27,12 @@ Partial Public Class frmMain
             Dim i As Integer = InStr(Variabili.txtDatiInOut_VARIABILE, "VERFW:")
             ' InStr is 1-based and Substring 0-based, so i + 5 is the first character after
             ' "VERFW:". The next 8 characters are taken, e.g. "00072.61"; a reply cut short after
-            ' the tag makes Substring throw.
-            Variabili.FirmwareMAIN = Variabili.txtDatiInOut_VARIABILE.Substring(i + 5, 8)
+            ' the tag leaves the version empty, so it counts as a bad read.
+            If Variabili.txtDatiInOut_VARIABILE.Length >= i + 13 Then
+                Variabili.FirmwareMAIN = Variabili.txtDatiInOut_VARIABILE.Substring(i + 5, 8)
+            Else
+                Variabili.FirmwareMAIN = ""
+            End If
         End If
 
         ' A NAK, a missing tag or a version not starting with "00" counts as a bad read. Reads 1
