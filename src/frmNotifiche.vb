@@ -30,8 +30,11 @@ Public Class frmNotifiche
         txtAllarmeQPIWS_54_SogliaBatteria.Text = Replace(txtAllarmeQPIWS_54_SogliaBatteria.Text, ",", ".")
         Dim SogliaBMMSToCheck As Double
         ' The comma was swapped for a dot, so parsing with en-US accepts both "11,5" and "11.5" as
-        ' 11.5. The text must be a number, or Double.Parse throws before anything is saved.
-        SogliaBMMSToCheck = Double.Parse(txtAllarmeQPIWS_54_SogliaBatteria.Text, New CultureInfo("en-US"))
+        ' 11.5. The text must be a number, or nothing is saved.
+        If Not Double.TryParse(txtAllarmeQPIWS_54_SogliaBatteria.Text, NumberStyles.Float Or NumberStyles.AllowThousands, New CultureInfo("en-US"), SogliaBMMSToCheck) Then
+            MsgBox(If(ImpiantoVoltInverter = 48, EticNotifiche(17), EticNotifiche(18)), MsgBoxStyle.OkOnly, EticNotifiche(19))
+            Exit Sub
+        End If
         ' Allowed thresholds include the lower bound and exclude the upper one: 48 V gives 40 to
         ' under 60, 24 V gives 20 to under 30, and 12 V gives 10 to under 15. For example, 15 is
         ' rejected on a 12 V system. Any other ImpiantoVoltInverter value skips the check.
@@ -79,7 +82,10 @@ Public Class frmNotifiche
         Dim SogliaBMMSToCheck As Double
         ' This is the same parse and range rules as when leaving the form. Keep the two handlers
         ' in step.
-        SogliaBMMSToCheck = Double.Parse(txtAllarmeQPIWS_54_SogliaBatteria.Text, New CultureInfo("en-US"))
+        If Not Double.TryParse(txtAllarmeQPIWS_54_SogliaBatteria.Text, NumberStyles.Float Or NumberStyles.AllowThousands, New CultureInfo("en-US"), SogliaBMMSToCheck) Then
+            MsgBox(If(ImpiantoVoltInverter = 48, EticNotifiche(17), EticNotifiche(18)), MsgBoxStyle.OkOnly, EticNotifiche(19))
+            Exit Sub
+        End If
         If ImpiantoVoltInverter = 48 Then
             If SogliaBMMSToCheck >= 60 Or SogliaBMMSToCheck < 40 Then
                 MsgBox(EticNotifiche(17), MsgBoxStyle.OkOnly, EticNotifiche(19))
@@ -101,11 +107,14 @@ Public Class frmNotifiche
             End If
         End If
 
+        If txtMailNormale.Text = String.Empty Then chkAllarmeQPIWS_Email.Checked = False
         REGISTRA_CONFIGURAZIONE_CHKINVIOABILITATO()
         INVIA_AL_CLOUD_CONFIGURAZIONE_CHKINVIOABILITATO()
         ' The test buttons come back only after a save, so tests always use saved settings.
-        cmdTestInvioNotificaApp.Enabled = True
-        cmdTestInvioNotificaMail.Enabled = True
+        If InverterOwner <> "unknown user" Then
+            cmdTestInvioNotificaApp.Enabled = True
+            cmdTestInvioNotificaMail.Enabled = True
+        End If
         cmdSalvaConfigurazioneNotifiche.Visible = False
     End Sub
 
@@ -140,8 +149,8 @@ Public Class frmNotifiche
         ' save button.
         If InStr(txtMailNormale.Text, "mail_normal@mailserver.com") <> 0 Then
             MsgBox(EticNotifiche(20))
-            chkAllarmeQPIWS_Email.Checked = False
             txtMailNormale.Text = String.Empty
+            chkAllarmeQPIWS_Email.Checked = False
             Exit Sub
         End If
     End Sub
