@@ -2,6 +2,13 @@ Public Class frmPYLONTECH
 
     Private Delegate Sub PYL_DrawValueDelegate(ByVal PYL_Lampadina As Integer)
 
+    Private PYL_TestoPWR As String = ""
+
+    Private Sub PYL_LampadinaSpenta()
+        shpPYLRunning.FillColor = Color.LightBlue
+        shpPYLRunning.BorderColor = Color.LightBlue
+    End Sub
+
 
     Private Sub frmPYLONTECH_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = VersioneCompleta & " - PYLONTECH - " & WebNome
@@ -14,7 +21,7 @@ Public Class frmPYLONTECH
 
         ' A saved position off the primary screen is replaced by a centred one, which is then
         ' stored again.
-        If FormLeftPYLONTECH > Screen.PrimaryScreen.Bounds.Width Or FormTopPYLONTECH > Screen.PrimaryScreen.Bounds.Height Or FormLeft < 0 Or FormTop < 0 Then
+        If FormLeftPYLONTECH > Screen.PrimaryScreen.Bounds.Width Or FormTopPYLONTECH > Screen.PrimaryScreen.Bounds.Height Or FormLeftPYLONTECH < 0 Or FormTopPYLONTECH < 0 Then
             Me.CenterToScreen()
             Threading.Thread.Sleep(200)
             REGISTRA_CONFIGURAZIONE_POSIZIONE_FORM()
@@ -88,8 +95,8 @@ Public Class frmPYLONTECH
                     .Parity = IO.Ports.Parity.None
                     .StopBits = IO.Ports.StopBits.One
                 End With
-                ' PYLSerialepronta is set only after Open succeeds. An open failure is just
-                ' printed and the loop still starts.
+                ' PYLSerialepronta is set only after Open succeeds. An open failure is
+                ' printed and the worker ends.
                 _SerialPortPYL.Open()
                 PYLSerialepronta = True
             End If
@@ -97,6 +104,7 @@ Public Class frmPYLONTECH
 
         Catch ex As Exception
             Debug.Print("PYL_SERIALE() - " & ex.ToString)
+            Exit Sub
         End Try
 
         PylError = ""
@@ -350,8 +358,7 @@ Public Class frmPYLONTECH
 
             If PYL_PRESENT_NUM = 0 Then
                 _SerialPortPYL.Close()
-                shpPYLRunning.FillColor = Color.LightBlue
-                shpPYLRunning.BorderColor = Color.LightBlue
+                Me.BeginInvoke(New MethodInvoker(AddressOf PYL_LampadinaSpenta))
                 Exit Sub
             End If
 
@@ -375,9 +382,12 @@ Public Class frmPYLONTECH
             End If
 
             ' It is reached only when every command in the cycle returned its prompt.
+            PYL_TestoPWR = HexToString_PYL
             PYL_AggiornaDatiConsentito = 1
 
         End While
+
+        _SerialPortPYL.Close()
 
     End Sub
     Private Sub TimerPYL_AGGIORNA_GRAFICA_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerPYL_AGGIORNA_GRAFICA.Tick
@@ -409,7 +419,7 @@ Public Class frmPYLONTECH
 
     End Sub
     Public Sub PYL_DrawValue(ByVal PYL_Lampadina As Integer)
-        If PYL_AggiornaDatiConsentito = 0 Then
+        If PYL_AggiornaDatiConsentito = 0 And PylError = "" Then
             Exit Sub
 
         End If
@@ -421,6 +431,7 @@ Public Class frmPYLONTECH
                 Dim d As New PYL_DrawValueDelegate(AddressOf PYL_DrawValue)
                 Me.Invoke(d, New Object() {PYL_Lampadina})
             Else
+                Dim PYL_Testo As String = PYL_TestoPWR
 
                 lblOrarioPYL.Text = Format(Date.Now.ToString("HH:mm", New Globalization.CultureInfo("it-IT")), "")
 
@@ -527,19 +538,19 @@ Public Class frmPYLONTECH
                 ' volt at 174, 332, 490 and 648. Current is 6 characters after volt and status is
                 ' 49 after it. Any change in the reply layout shifts every field.
                 VOLT01pos = 174
-                VOLT01str = HexToString_PYL.Substring(VOLT01pos, 5)
-                VOLT01val = HexToString_PYL.Substring(VOLT01pos, 4)
+                VOLT01str = PYL_Testo.Substring(VOLT01pos, 5)
+                VOLT01val = PYL_Testo.Substring(VOLT01pos, 4)
                 ' 4 volt characters divided by 100. For example, "3310" shows 33.1.
                 lblVOLT01.Text = (VOLT01val / 100).ToString
                 AMP01pos = 180
-                AMP01str = HexToString_PYL.Substring(AMP01pos, 5)
+                AMP01str = PYL_Testo.Substring(AMP01pos, 5)
                 ' 5 current characters are divided by 10 and then by 100 for display, so 1000 in
                 ' total.
-                AMP01val = HexToString_PYL.Substring(AMP01pos, 5) / 10
+                AMP01val = PYL_Testo.Substring(AMP01pos, 5) / 10
                 lblAMP01.Text = (AMP01val / 100).ToString
 
                 STATUS01pos = 223
-                STATUS01str = HexToString_PYL.Substring(STATUS01pos, 6)
+                STATUS01str = PYL_Testo.Substring(STATUS01pos, 6)
                 ' The status window is 6 characters, exactly the length of "Dischg" and "Charge".
                 ' "Dischg" must start the window, while "Idle" may sit anywhere in it.
                 If STATUS01str.IndexOf("Dischg") = 0 Then
@@ -577,16 +588,16 @@ Public Class frmPYLONTECH
                 lblSOC02.Text = SOC02val
 
                 VOLT02pos = 332
-                VOLT02str = HexToString_PYL.Substring(VOLT02pos, 5)
-                VOLT02val = HexToString_PYL.Substring(VOLT02pos, 4)
+                VOLT02str = PYL_Testo.Substring(VOLT02pos, 5)
+                VOLT02val = PYL_Testo.Substring(VOLT02pos, 4)
                 lblVOLT02.Text = (VOLT02val / 100).ToString
                 AMP02pos = 338
-                AMP02str = HexToString_PYL.Substring(AMP02pos, 5)
-                AMP02val = HexToString_PYL.Substring(AMP02pos, 5) / 10
+                AMP02str = PYL_Testo.Substring(AMP02pos, 5)
+                AMP02val = PYL_Testo.Substring(AMP02pos, 5) / 10
                 lblAMP02.Text = (AMP02val / 100).ToString
 
                 STATUS02pos = 381
-                STATUS02str = HexToString_PYL.Substring(STATUS02pos, 6)
+                STATUS02str = PYL_Testo.Substring(STATUS02pos, 6)
                 If STATUS02str.IndexOf("Dischg") = 0 Then
                     lbl_STATUS02.ForeColor = Rosso
 
@@ -619,16 +630,16 @@ Public Class frmPYLONTECH
                 lblSOC03.Text = SOC03val
 
                 VOLT03pos = 490
-                VOLT03str = HexToString_PYL.Substring(VOLT03pos, 5)
-                VOLT03val = HexToString_PYL.Substring(VOLT03pos, 4)
+                VOLT03str = PYL_Testo.Substring(VOLT03pos, 5)
+                VOLT03val = PYL_Testo.Substring(VOLT03pos, 4)
                 lblVOLT03.Text = (VOLT03val / 100).ToString
                 AMP03pos = 496
-                AMP03str = HexToString_PYL.Substring(AMP03pos, 5)
-                AMP03val = HexToString_PYL.Substring(AMP03pos, 5) / 10
+                AMP03str = PYL_Testo.Substring(AMP03pos, 5)
+                AMP03val = PYL_Testo.Substring(AMP03pos, 5) / 10
                 lblAMP03.Text = (AMP03val / 100).ToString
 
                 STATUS03pos = 539
-                STATUS03str = HexToString_PYL.Substring(STATUS03pos, 6)
+                STATUS03str = PYL_Testo.Substring(STATUS03pos, 6)
                 If STATUS03str.IndexOf("Dischg") = 0 Then
                     lbl_STATUS03.ForeColor = Rosso
 
@@ -660,16 +671,16 @@ Public Class frmPYLONTECH
                 lblSOC04.Text = SOC04val
 
                 VOLT04pos = 648
-                VOLT04str = HexToString_PYL.Substring(VOLT04pos, 5)
-                VOLT04val = HexToString_PYL.Substring(VOLT04pos, 4)
+                VOLT04str = PYL_Testo.Substring(VOLT04pos, 5)
+                VOLT04val = PYL_Testo.Substring(VOLT04pos, 4)
                 lblVOLT04.Text = (VOLT04val / 100).ToString
                 AMP04pos = 654
-                AMP04str = HexToString_PYL.Substring(AMP04pos, 5)
-                AMP04val = HexToString_PYL.Substring(AMP04pos, 5) / 10
+                AMP04str = PYL_Testo.Substring(AMP04pos, 5)
+                AMP04val = PYL_Testo.Substring(AMP04pos, 5) / 10
                 lblAMP04.Text = (AMP04val / 100).ToString
 
                 STATUS04pos = 697
-                STATUS04str = HexToString_PYL.Substring(STATUS04pos, 6)
+                STATUS04str = PYL_Testo.Substring(STATUS04pos, 6)
                 If STATUS04str.IndexOf("Dischg") = 0 Then
                     lbl_STATUS04.ForeColor = Rosso
 
