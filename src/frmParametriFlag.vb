@@ -58,12 +58,13 @@ Public Class frmParametriFlag
     ''' <summary>
     ''' Parses the flag reply: letters between "E" and "D" are enabled, letters after "D" are
     ''' disabled. Example "EabDjk": E at 1 and D at 4, so "a" and "b" are checked and "j" and "k"
-    ''' unchecked. With no "D", PosizioneD is 0, so the first loop does not run and every character
-    ''' is treated as disabled. Letters that are not listed below are ignored.
+    ''' unchecked. With no "D", every character after "E" is treated as enabled. Letters that are
+    ''' not listed below are ignored.
     ''' </summary>
     Sub METTI_TUTTI_I_VALORI_CHECK(ByVal QFLAGperParametriFlag As String)
         Dim PosizioneE As Integer = InStr(QFLAGperParametriFlag, "E")
         Dim PosizioneD As Integer = InStr(QFLAGperParametriFlag, "D")
+        If PosizioneD = 0 Then PosizioneD = Len(QFLAGperParametriFlag) + 1
 
 
         For i = PosizioneE + 1 To PosizioneD - 1
