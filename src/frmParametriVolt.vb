@@ -392,10 +392,10 @@ Public Class frmParametriVolt
         MoltiplicatoreCombo(12) = 10.0
         For n = StartCombo(12) To StopCombo(12) Step StepCombo(12)
             ' Adding 0.1 repeatedly leaves binary residue such as 48.300000000000004. The rounded
-            ' copy's length is used to cut n.ToString back to "48.3". Both strings use the current
-            ' culture, so their lengths agree.
-            DaScrivereNellaCombo = Math.Round(n, 2).ToString
-            cmbQPIRI(12).Items.Add(n.ToString.Substring(0, DaScrivereNellaCombo.Length))
+            ' copy, "48.3", is what goes in the list. It uses the en-US culture, so '.' is the
+            ' decimal point.
+            DaScrivereNellaCombo = Math.Round(n, 2).ToString(New Globalization.CultureInfo("en-US"))
+            cmbQPIRI(12).Items.Add(DaScrivereNellaCombo)
         Next
         If Val(txtQPIRI(12).Text) = 0 Then
             txtQPIRI(12).Text = Str(StartCombo(12))
@@ -418,8 +418,8 @@ Public Class frmParametriVolt
         End If
         MoltiplicatoreCombo(13) = 10.0
         For n = StartCombo(13) To StopCombo(13) Step StepCombo(13)
-            DaScrivereNellaCombo = Math.Round(n, 2).ToString
-            cmbQPIRI(13).Items.Add(n.ToString.Substring(0, DaScrivereNellaCombo.Length))
+            DaScrivereNellaCombo = Math.Round(n, 2).ToString(New Globalization.CultureInfo("en-US"))
+            cmbQPIRI(13).Items.Add(DaScrivereNellaCombo)
         Next
         If Val(txtQPIRI(13).Text) = 0 Then
             txtQPIRI(13).Text = Str(StartCombo(13))
