@@ -22,8 +22,8 @@ Public Class frmProCon
         ' the form is centred and the position is saved again.
         If FormLeftProCon > Screen.PrimaryScreen.Bounds.Width Or _
                 FormTopProCon > Screen.PrimaryScreen.Bounds.Height Or _
-                FormLeft < 0 Or _
-                FormTop < 0 Then
+                FormLeftProCon < 0 Or _
+                FormTopProCon < 0 Then
             Me.CenterToScreen()
             System.Threading.Thread.Sleep(200)
             REGISTRA_CONFIGURAZIONE_POSIZIONE_FORM()
