@@ -395,6 +395,7 @@ Partial Public Class frmSetup
         If AvviaConWindows = 1 Then RegKey.SetValue(NomeAppWindowsRunning, PathApp, RegistryValueKind.String)
         ' se la chiave esiste va eliminata
         If AvviaConWindows = 0 Then RegKey.DeleteValue(NomeAppWindowsRunning)
+        RegKey.Close()
 
     End Sub
 
@@ -435,6 +436,7 @@ Partial Public Class frmSetup
                 ' chiave presente e selezionata la spunta
                 chkAvviaConWindows.Checked = True
             End If
+            RegKey.Close()
 
         Catch ex As Exception
             MsgBox(EticSetup(58))
