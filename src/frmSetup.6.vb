@@ -125,11 +125,12 @@ Partial Public Class frmSetup
                 Catch ex As Exception
                     Debug.Print("seriale già utilizzata - non buona per BMV")
                     ok_MSComSeriale = False
-                    X += 1
-                    If X = QtySeriali - 1 Then
+                    If X >= QtySeriali - 1 Then
                         MsgBox("non ci sono seriali disponibili per BMV")
+                        btnBMW_Esci.Visible = True
                         Exit Sub
                     End If
+                    X += 1
 
                 End Try
             Loop
