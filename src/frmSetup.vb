@@ -65,10 +65,10 @@ Partial Public Class frmSetup
 
         ' If several rows match, the last one wins. If none match, NumeroLinguaggio is left
         ' unchanged.
-        SQ_CMD_CONF = New SQLiteCommand("SELECT * FROM CONF WHERE Id = 1", SQ_CON_CONF)
-        SQ_READ_CONF = SQ_CMD_CONF.ExecuteReader
-
         Try
+            SQ_CMD_CONF = New SQLiteCommand("SELECT * FROM CONF WHERE Id = 1", SQ_CON_CONF)
+            SQ_READ_CONF = SQ_CMD_CONF.ExecuteReader
+
             While SQ_READ_CONF.Read
                 NumeroLinguaggio = SQ_READ_CONF.Item("NumeroLinguaggio")
             End While
@@ -76,6 +76,7 @@ Partial Public Class frmSetup
         Catch ex As Exception
             MessageBox.Show("Errore su lettura LEGGI_VARIABILE_DI_LINGUA" & vbNewLine & Now & vbNewLine & ex.Message)
         Finally
+            If Not IsNothing(SQ_READ_CONF) Then SQ_READ_CONF.Close()
             If Not IsNothing(SQ_CON_CONF) Then
                 SQ_CON_CONF.Close()
             End If
@@ -119,10 +120,10 @@ Partial Public Class frmSetup
         SQ_CON_CONF = New SQLiteConnection(File_DB_CONF)
         SQ_CON_CONF.Open()
 
-        SQ_CMD_CONF = New SQLiteCommand("SELECT * FROM CONF WHERE Id = 1", SQ_CON_CONF)
-        SQ_READ_CONF = SQ_CMD_CONF.ExecuteReader
-
         Try
+            SQ_CMD_CONF = New SQLiteCommand("SELECT * FROM CONF WHERE Id = 1", SQ_CON_CONF)
+            SQ_READ_CONF = SQ_CMD_CONF.ExecuteReader
+
             ' If no row matches, every variable keeps its earlier value, and the screen below is
             ' still filled from those values.
             While SQ_READ_CONF.Read
@@ -173,6 +174,11 @@ Partial Public Class frmSetup
                 EqGestione = SQ_READ_CONF.Item("EqGestione")
 
             End While
+            ' The assignments below fire handlers that reuse SQ_CON_CONF and SQ_CMD_CONF, so this
+            ' routine's reader, command and connection are released here.
+            SQ_READ_CONF.Close()
+            SQ_CMD_CONF.Dispose()
+            SQ_CON_CONF.Close()
 
             cmbIndiceFineTuning.SelectedIndex = IndiceFineTuning
             ' This parses with the same en-US culture used to build the items. The list must be
@@ -271,6 +277,7 @@ Partial Public Class frmSetup
             SCS("Errore su lettura TUTTE LE VARIABILI DI CONF - " & ex.Message)
             MessageBox.Show("Errore su lettura TUTTE LE VARIABILI DI CONF" & vbNewLine & Now & vbNewLine & ex.Message)
         Finally
+            If Not IsNothing(SQ_READ_CONF) Then SQ_READ_CONF.Close()
             If Not IsNothing(SQ_CON_CONF) Then
                 SQ_CON_CONF.Close()
             End If
@@ -308,10 +315,9 @@ Partial Public Class frmSetup
         SQ_CON_CONF = New SQLiteConnection(File_DB_CONF)
         SQ_CON_CONF.Open()
 
-        SQ_CMD_CONF = New SQLiteCommand("SELECT * FROM CLOUD_LOGIN WHERE Id = 1", SQ_CON_CONF)
-        SQ_READ_CONF = SQ_CMD_CONF.ExecuteReader
-
         Try
+            SQ_CMD_CONF = New SQLiteCommand("SELECT * FROM CLOUD_LOGIN WHERE Id = 1", SQ_CON_CONF)
+            SQ_READ_CONF = SQ_CMD_CONF.ExecuteReader
             ' The result of Read is not checked. If there is no row with Id 1, Item throws and the
             ' catch shows the message.
             SQ_READ_CONF.Read()
@@ -323,6 +329,7 @@ Partial Public Class frmSetup
         Catch ex As Exception
             MessageBox.Show("Errore su lettura CLOUD_LOGIN" & vbNewLine & Now & vbNewLine & ex.Message)
         Finally
+            If Not IsNothing(SQ_READ_CONF) Then SQ_READ_CONF.Close()
             If Not IsNothing(SQ_CON_CONF) Then SQ_CON_CONF.Close()
         End Try
 
