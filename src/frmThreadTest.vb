@@ -8,6 +8,7 @@ Public Class frmThreadTest
     Dim Avanzo As String
     Dim Conto As Double
     Dim Palleggio As Integer = 1
+    Dim MainForm As frmMain ' -----> form principale mostrato, preso sul thread UI
 
     Private Sub frmThreadTest_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         TimerEseguiUSB.Interval = 250
@@ -28,6 +29,11 @@ Public Class frmThreadTest
     Private Sub btnStart_Click(sender As Object, e As EventArgs) Handles btnStart.Click
 
         TimerEseguiUSB.Enabled = True
+        If WorkerUNO IsNot Nothing AndAlso WorkerUNO.IsAlive Then
+            If STOPWorkerUNO = False Then Exit Sub
+            WorkerUNO.Join()
+        End If
+        MainForm = frmMain
         ' Cleared before starting, or a reader started after StopThread would exit at its first
         ' check.
         STOPWorkerUNO = False
@@ -48,7 +54,7 @@ Public Class frmThreadTest
         Do Until STOPWorkerUNO = True
 
             Conto = Conto + 0.1
-            frmMain.NEW_DECODIFICA_MESSAGGIO()
+            MainForm.NEW_DECODIFICA_MESSAGGIO()
 
 
 
@@ -73,6 +79,11 @@ Public Class frmThreadTest
 
         STOPWorkerUNO = True
 
+    End Sub
+
+    Private Sub frmThreadTest_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        TimerEseguiUSB.Enabled = False
+        STOPWorkerUNO = True
     End Sub
 
     ''' <summary>
