@@ -64,6 +64,8 @@ Partial Module hidmodule
         ' The form is kept for the whole session. Its Name goes into error messages and its Handle
         ' receives the device notifications.
         formx = formxxx
+        Shutdown()
+        deviceNotificationHandle = IntPtr.Zero
 
         Dim devicePathName() As String
         Dim functionSuccess As Boolean
@@ -368,7 +370,7 @@ Partial Module hidmodule
                     stringToDisplay = String.Format("{0:X2} ", readBuffer(index))
 
                     If Trim(stringToDisplay) <> "00" Then
-                        If (stringToDisplay <> "13") And index > 1 Then
+                        If (readBuffer(index) <> 13) And index > 1 Then
                             ' Each remaining byte becomes one character, for example 65 becomes
                             ' "A".
                             txtDatiInOut_USB &= Chr(Int(readBuffer(index)))
