@@ -361,7 +361,7 @@ Partial Module Language
         ' InverterOwner is joined into the greeting when the sub runs. An owner name set
         ' afterwards is not seen until the labels are filled again.
         EticNotifiche(10) = "Hi " & InverterOwner & " !!" & vbCrLf & vbCrLf
-        EticNotifiche(10) = EticNotifiche(10) & "If you receive this mail means that the"
+        EticNotifiche(10) = EticNotifiche(10) & "If you receive this mail means that the "
         EticNotifiche(10) = EticNotifiche(10) & "MAIL parameters configuration was correctly performed." & vbCrLf & vbCrLf
         EticNotifiche(10) = EticNotifiche(10) & "Have a nice work with MIVOBEX " & NumeroVersione
         ' The greeting restarts with = here, so the push-notification text never carries over the
