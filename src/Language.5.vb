@@ -394,7 +394,7 @@ Partial Module Language
         ' body therefore holds the owner name and version known at language load, not at send
         ' time.
         EticNotifiche(10) = "Hi " + InverterOwner + " !!" + vbNewLine + vbNewLine
-        EticNotifiche(10) += "If you receive this mail means that the"
+        EticNotifiche(10) += "If you receive this mail means that the "
         EticNotifiche(10) += "MAIL parameters configuration was correctly performed." + vbNewLine + vbNewLine
         EticNotifiche(10) += "Have a nice work with MIVOBEX " + NumeroVersione
         ' Same build order as index 10: assign with =, then append with +=. Both mail bodies read
