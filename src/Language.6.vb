@@ -449,7 +449,7 @@ Partial Module Language
         ' InverterOwner and NumeroVersione are captured when this routine runs. This line starts
         ' the entry with = and the next two append with &=, so running the routine again rebuilds
         ' the mail text instead of doubling it. Indexes 4 to 9 of this table are not written here.
-        EticNotifiche(10) = "Salut " & InverterOwner & " !!" & vbCrLf & vbCrLf & "Daca ai primit acest email, inseamna ca"
+        EticNotifiche(10) = "Salut " & InverterOwner & " !!" & vbCrLf & vbCrLf & "Daca ai primit acest email, inseamna ca "
         EticNotifiche(10) &= "parametrii MAIL au fost configurati corect." & vbCrLf & vbCrLf
         EticNotifiche(10) &= "Sa ai o munca frumoasa cu MIVOBEX " & NumeroVersione
 
