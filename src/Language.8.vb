@@ -345,7 +345,7 @@ Partial Module Language
         ' InverterOwner and NumeroVersione are captured when the sub runs. The test mail text
         ' reflects the owner name as it was at that moment, not when the mail is sent.
         EticNotifiche(10) = "Здравей  " & InverterOwner & "  !!" & CrLf & CrLf
-        EticNotifiche(10) += "Ако получите този имейл означава че"
+        EticNotifiche(10) += "Ако получите този имейл означава че "
         EticNotifiche(10) += "ИМЕЙЛ конфиг. е изпълнена правилно." & CrLf & CrLf
         EticNotifiche(10) += "Приятна работа с MIVOBEX " & NumeroVersione
         ' This is built the same way as EticNotifiche(10): one = then += lines, so repeated calls
