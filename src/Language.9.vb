@@ -354,15 +354,15 @@ Partial Module Language
         EticNotifiche(3) = "Se envió la prueba PUSH NOTIFICATION" + vbCrLf + "Si todo se realiza correctamente, recibirá una notificación de confirmación"
         ' InverterOwner and NumeroVersione are joined in when this routine runs. The message holds
         ' their values as of that call.
-        EticNotifiche(10) = "Hello" + InverterOwner + "!!" + vbCrLf + vbCrLf
+        EticNotifiche(10) = "Hello " + InverterOwner + " !!" + vbCrLf + vbCrLf
         EticNotifiche(10) &= "Si recibe esta comunicación significa que "
         EticNotifiche(10) &= "la configuración de los parámetros de MAIL se realizó correctamente" + vbCrLf + vbCrLf
-        EticNotifiche(10) &= "Buen trabajo con MIVOBEX" + NumeroVersione
+        EticNotifiche(10) &= "Buen trabajo con MIVOBEX " + NumeroVersione
         ' This is the same call-time capture as entry 10, with the version placed on its own line.
-        EticNotifiche(11) = "Hello" + InverterOwner + "!!" + vbCrLf + vbCrLf
+        EticNotifiche(11) = "Hello " + InverterOwner + " !!" + vbCrLf + vbCrLf
         EticNotifiche(11) &= "Si recibe esta comunicación significa que "
         EticNotifiche(11) &= "la configuración de los parámetros de PUSH NOTIFICATION se realizó correctamente." + vbCrLf + vbCrLf
-        EticNotifiche(11) &= "Buen trabajo con" + vbCrLf + "MIVOBEX" + NumeroVersione
+        EticNotifiche(11) &= "Buen trabajo con" + vbCrLf + "MIVOBEX " + NumeroVersione
         EticNotifiche(12) = "Destellos para la duración"
         EticNotifiche(13) = "Enviando correo electrónico"
         EticNotifiche(14) = "Enter Luciapp"
