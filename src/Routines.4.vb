@@ -105,6 +105,9 @@ Partial Module Routines
         Finally
             ' The connection is closed in Finally so it is released even when opening, reading or
             ' parsing fails.
+            If Not IsNothing(SQ_READ_CONF) Then
+                SQ_READ_CONF.Close()
+            End If
             If Not IsNothing(SQ_CON_CONF) Then
                 SQ_CON_CONF.Close()
             End If
