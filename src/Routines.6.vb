@@ -298,6 +298,8 @@ Partial Module Routines
                 DivisoreConsumo = SQ_READ_CONF("DivisoreConsumo")
 
             End While
+            ' Checking an option below saves through SQ_CON_CONF, so the reader is released first.
+            SQ_READ_CONF.Close()
 
             ' A divisor of 1 shows totals in Wh. A divisor of 1000 shows kWh, so 2500 Wh is shown
             ' as 2.5 kWh. Any other value leaves both options as they were.
@@ -313,6 +315,9 @@ Partial Module Routines
             SCS("Errore lettura campo DivisoreConsumo " & ex.Message)
 
         Finally
+            If Not IsNothing(SQ_READ_CONF) Then
+                SQ_READ_CONF.Close()
+            End If
             If Not IsNothing(SQ_CON_CONF) Then
                 SQ_CON_CONF.Close()
             End If
