@@ -130,6 +130,7 @@ Partial Public Class frmSetup
         SQ_CON_DATI.Open()
         SQ_CMD_DATI = New SQLiteCommand("SELECT COUNT(*) FROM DATI", SQ_CON_DATI)
         SQ_READ_DATI = SQ_CMD_DATI.ExecuteReader
+        SQ_READ_DATI.Close()
         RecCount = SQ_CMD_DATI.ExecuteScalar()
         ' With no rows, the first available date is taken as now, so the picker range starts at
         ' today.
@@ -172,6 +173,7 @@ Partial Public Class frmSetup
             Catch ex As Exception
                 MessageBox.Show("Errore su lettura prima data disponibile del DB" & vbCrLf & Now() & vbCrLf & ex.Message)
             Finally
+                If Not IsNothing(SQ_READ_DATI) Then SQ_READ_DATI.Close()
                 If Not IsNothing(SQ_CON_DATI) Then SQ_CON_DATI.Close()
             End Try
 
@@ -612,6 +614,7 @@ Partial Public Class frmSetup
         Catch ex As Exception
             MessageBox.Show("Errore su lettura CONFIGURAZIONE_BACKUP" & vbCrLf & Now() & vbCrLf & ex.Message)
         Finally
+            If Not IsNothing(SQ_READ_CONF) Then SQ_READ_CONF.Close()
             If Not IsNothing(SQ_CON_CONF) Then SQ_CON_CONF.Close()
         End Try
 
