@@ -18,6 +18,7 @@ Partial Public Class frmSetup
         SQ_CON_CONF.Open()
         SQ_CMD_CONF = New SQLiteCommand("SELECT * FROM CLOUD_LOGIN WHERE Id = 1", SQ_CON_CONF)
         SQ_READ_CONF = SQ_CMD_CONF.ExecuteReader
+        SQ_READ_CONF.Close()
         Try
             SQ_CMD_CONF.CommandText = "UPDATE CLOUD_LOGIN SET LuciCloudAbilitato = " & LuciCloudAbilitato & ", "
             ' Single quotes are doubled so the value stays inside the SQL string literal, for
@@ -80,6 +81,7 @@ Partial Public Class frmSetup
         Catch ex As Exception
             MessageBox.Show("Errore su lettura WEATHER_LOGIN" & vbCrLf & Now & vbCrLf & ex.Message)
         Finally
+            If Not IsNothing(SQ_READ_CONF) Then SQ_READ_CONF.Close()
             If Not IsNothing(SQ_CON_CONF) Then
                 SQ_CON_CONF.Close()
             End If
@@ -100,6 +102,7 @@ Partial Public Class frmSetup
 
         SQ_CMD_CONF = New SQLiteCommand("SELECT * FROM WEATHER_LOGIN WHERE Id = 1", SQ_CON_CONF)
         SQ_READ_CONF = SQ_CMD_CONF.ExecuteReader
+        SQ_READ_CONF.Close()
         Try
             SQ_CMD_CONF.CommandText = "UPDATE WEATHER_LOGIN SET "
             SQ_CMD_CONF.CommandText &= "LuciWeatherAbilitato = " & LuciWeatherAbilitato & ", "
@@ -134,6 +137,8 @@ Partial Public Class frmSetup
                 TipoCom = SQ_READ_CONF.Item("TipoCom")
                 NumeroComStringa = SQ_READ_CONF.Item("NumeroComStringa")
             Loop
+            ' Checking a button below saves through SQ_CON_CONF, so the reader is released first.
+            SQ_READ_CONF.Close()
 
             cmbSerialiDisponibili.Visible = False
             ' Red means the port was not found. SERIALI_DISPONIBILI turns it dark blue only when
@@ -151,6 +156,7 @@ Partial Public Class frmSetup
         Catch ex As Exception
             MessageBox.Show("Errore su leggi configurazione seriale" & vbCrLf & Now & vbCrLf & ex.Message)
         Finally
+            If Not IsNothing(SQ_READ_CONF) Then SQ_READ_CONF.Close()
             If Not IsNothing(SQ_CON_CONF) Then
                 SQ_CON_CONF.Close()
             End If
@@ -171,6 +177,8 @@ Partial Public Class frmSetup
                 BMV_NumeroComStringa = SQ_READ_CONF.Item("BMV_NumeroComStringa")
                 BMV_GraNum = SQ_READ_CONF.Item("BMV_GraNum")
             Loop
+            ' Checking the box below saves through SQ_CON_CONF, so the reader is released first.
+            SQ_READ_CONF.Close()
 
             cmbBMV_SerialiDisponibili.Visible = False
             txtBMV_NumeroComStringa.ForeColor = Rosso
@@ -183,6 +191,7 @@ Partial Public Class frmSetup
         Catch ex As Exception
             MessageBox.Show("Errore su BMV leggi configurazione seriale" & vbCrLf & Now & vbCrLf & ex.Message)
         Finally
+            If Not IsNothing(SQ_READ_CONF) Then SQ_READ_CONF.Close()
             If Not IsNothing(SQ_CON_CONF) Then
                 SQ_CON_CONF.Close()
             End If
@@ -203,6 +212,8 @@ Partial Public Class frmSetup
                 LITIO_NumeroComStringa = SQ_READ_CONF.Item("LITIO_NumeroComStringa")
                 LitioLucIP = SQ_READ_CONF.Item("LITIO_IP")
             Loop
+            ' Checking the box below saves through SQ_CON_CONF, so the reader is released first.
+            SQ_READ_CONF.Close()
 
             cmbLITIO_SerialiDisponibili.Visible = False
             txtLITIO_NumeroComStringa.ForeColor = Rosso
@@ -215,6 +226,7 @@ Partial Public Class frmSetup
         Catch ex As Exception
             MessageBox.Show("Errore su LITIO leggi configurazione seriale" & vbCrLf & Now & vbCrLf & ex.Message)
         Finally
+            If Not IsNothing(SQ_READ_CONF) Then SQ_READ_CONF.Close()
             If Not IsNothing(SQ_CON_CONF) Then
                 SQ_CON_CONF.Close()
             End If
@@ -234,6 +246,8 @@ Partial Public Class frmSetup
                 PYL_Abilitato = SQ_READ_CONF.Item("PYL_Abilitato")
                 PYL_NumeroComStringa = SQ_READ_CONF.Item("PYL_NumeroComStringa")
             Loop
+            ' Checking the box below saves through SQ_CON_CONF, so the reader is released first.
+            SQ_READ_CONF.Close()
 
             cmbPYL_SerialiDisponibili.Visible = False
             txtPYL_NumeroComStringa.ForeColor = Rosso
@@ -246,6 +260,7 @@ Partial Public Class frmSetup
         Catch ex As Exception
             MessageBox.Show("Errore su PYLONTECH leggi configurazione seriale" & vbCrLf & Now & vbCrLf & ex.Message)
         Finally
+            If Not IsNothing(SQ_READ_CONF) Then SQ_READ_CONF.Close()
             If Not IsNothing(SQ_CON_CONF) Then
                 SQ_CON_CONF.Close()
             End If
@@ -276,6 +291,7 @@ Partial Public Class frmSetup
         Catch ex As Exception
             MessageBox.Show("Errore su TEMPRUM leggi configurazione" & vbCrLf & Now & vbCrLf & ex.Message)
         Finally
+            If Not IsNothing(SQ_READ_CONF) Then SQ_READ_CONF.Close()
             If Not IsNothing(SQ_CON_CONF) Then
                 SQ_CON_CONF.Close()
             End If
@@ -333,6 +349,7 @@ Partial Public Class frmSetup
         Catch ex As Exception
             MessageBox.Show("Errore su PLURITEMP leggi configurazione" & vbCrLf & Now & vbCrLf & ex.Message)
         Finally
+            If Not IsNothing(SQ_READ_CONF) Then SQ_READ_CONF.Close()
             If Not IsNothing(SQ_CON_CONF) Then
                 SQ_CON_CONF.Close()
             End If
