@@ -211,6 +211,7 @@ Public Class frmEQ
         SQ_CMD_CONF = New SQLiteCommand("SELECT EqGestione FROM CONF" & " WHERE Id = 1", SQ_CON_CONF)
 
         SQ_READ_CONF = SQ_CMD_CONF.ExecuteReader
+        SQ_READ_CONF.Close()
 
         Try
             SQ_CMD_CONF.CommandText = "UPDATE CONF SET "
