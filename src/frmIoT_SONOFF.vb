@@ -110,9 +110,14 @@ Partial Public Class frmIoT
         SQ_CON_CONF = New SQLiteConnection(File_DB_CONF)
 
         SQ_CON_CONF.Open()
-        'Abilitato,IP,Porta,Sogla Watt , Istesei,
-        SQ_CMD_CONF = New SQLiteCommand("SELECT * FROM VIATOR", SQ_CON_CONF)
-        SQ_READ_CONF = SQ_CMD_CONF.ExecuteReader()
+        Try
+            'Abilitato,IP,Porta,Sogla Watt , Istesei,
+            SQ_CMD_CONF = New SQLiteCommand("SELECT * FROM VIATOR", SQ_CON_CONF)
+            SQ_READ_CONF = SQ_CMD_CONF.ExecuteReader()
+        Catch
+            SQ_CON_CONF.Close()
+            Throw
+        End Try
 
 
         Try
@@ -142,6 +147,7 @@ Partial Public Class frmIoT
             MessageBox.Show("Errore su leggi configurazione viator" + ControlChars.NewLine + "" & Now & "" + ControlChars.NewLine + "" & ex.Message & "")
 
         Finally
+            If Not IsNothing(SQ_READ_CONF) Then SQ_READ_CONF.Close()
             If Not IsNothing(SQ_CON_CONF) Then SQ_CON_CONF.Close()
         End Try
 
@@ -187,9 +193,14 @@ Partial Public Class frmIoT
         SQ_CON_CONF = New SQLiteConnection(File_DB_CONF)
 
         SQ_CON_CONF.Open()
-        'Abilitato,IP,Porta,Sogla Watt , Istesei,
-        SQ_CMD_CONF = New SQLiteCommand("SELECT * FROM VIATOR", SQ_CON_CONF)
-        SQ_READ_CONF = SQ_CMD_CONF.ExecuteReader()
+        Try
+            'Abilitato,IP,Porta,Sogla Watt , Istesei,
+            SQ_CMD_CONF = New SQLiteCommand("SELECT * FROM VIATOR", SQ_CON_CONF)
+            SQ_READ_CONF = SQ_CMD_CONF.ExecuteReader()
+        Catch
+            SQ_CON_CONF.Close()
+            Throw
+        End Try
 
 
         Try
@@ -212,6 +223,7 @@ Partial Public Class frmIoT
             MessageBox.Show("Errore su leggi configurazione viator display" + ControlChars.NewLine + "" & Now & "" + ControlChars.NewLine + "" & ex.Message & "")
 
         Finally
+            If Not IsNothing(SQ_READ_CONF) Then SQ_READ_CONF.Close()
             If Not IsNothing(SQ_CON_CONF) Then SQ_CON_CONF.Close()
         End Try
 
