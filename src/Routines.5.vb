@@ -101,6 +101,7 @@ Partial Module Routines
                         ' A version key that has its own Version value has its children skipped.
                         ' Only keys without one are searched one level down.
                         If (VersioneDotNetComplete <> "") Then
+                            currentKey.Close()
                             Continue For
                         End If
 
@@ -113,6 +114,7 @@ Partial Module Routines
                                 CodiceSpDaregistro = SubKey.GetValue("SP", "").ToString()
                             End If
                             installa = SubKey.GetValue("Install", "").ToString()
+                            SubKey.Close()
                             If (installa = "") Then
                                 'NO INSTALATION Info; it must be a child subkey
                                 FrameworkInstallato &= VersioneDotNet & " " & VersioneDotNetComplete
@@ -122,6 +124,7 @@ Partial Module Routines
                                 FrameworkInstallato &= "E-" & SubKeyName & " " & VersioneDotNetComplete
                             End If
                         Next
+                        currentKey.Close()
                     End If
                 Next
             End Using
