@@ -11,7 +11,7 @@ Public Class frmGraDin
             Me.Text = VersioneCompleta & " - " & EticGraDin(1) & " - " & WebNome
             ' When the stored position lies beyond the primary screen, the window is centred and
             ' the new position is saved.
-            If FormLeftGraDin > System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width Or FormTopGraDin > System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height Or FormLeft < 0 Or FormTop < 0 Then
+            If FormLeftGraDin > System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width Or FormTopGraDin > System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height Or FormLeftGraDin < 0 Or FormTopGraDin < 0 Then
                 Me.CenterToScreen()
                 System.Threading.Thread.Sleep(200)
                 REGISTRA_CONFIGURAZIONE_POSIZIONE_FORM()
