@@ -162,6 +162,7 @@ Public Class frmGraDin
             End If
         Catch ex As Exception
             SCS("GRADIN - PlotValue Inizio - " & ex.Message)
+            If Me.InvokeRequired Then Exit Sub
         End Try
         '**************************************************************************************************************************** VARIABILI PRODUZIONE
         Try
