@@ -314,7 +314,8 @@ Partial Public Class frmIoT
                 ClientStreamc.BeginWrite(msg1, 0, msg1.Length, New AsyncCallback(AddressOf ViatorWriteCallBack), ClientStreamc)
             End If
 
-            ' Read blocks until the device sends data or closes the connection.
+            ' Read waits up to one second for the device to send data or close the connection.
+            ClientStreamc.ReadTimeout = 1000
             bytesRead = ClientStreamc.Read(Buffer, 0, Buffer.Length)
 
             If bytesRead > 0 Then

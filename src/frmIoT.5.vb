@@ -187,8 +187,9 @@ Partial Public Class frmIoT
             ' longer or arrives in several packets is cut to the first chunk.
             Dim receiveBytes(1024) As Byte
 
-            ' Read blocks until the device sends at least one byte or closes the connection. Any
-            ' exception is caught below and passed to SCS.
+            ' Read waits up to one second for the device to send at least one byte or close the
+            ' connection. Any exception is caught below and passed to SCS.
+            serverStream.ReadTimeout = 1000
             Dim bytesRead As Integer = serverStream.Read(receiveBytes, 0, receiveBytes.Length)
 
             If bytesRead > 0 Then

@@ -143,11 +143,12 @@ Public Class frmLitio
             Dim Temp_Byte() As Byte
             Temp_Byte = System.Text.Encoding.Default.GetBytes(richiesta)
             If stream.CanWrite Then
-                ' The request is written asynchronously while Read below blocks on the same stream
-                ' for the reply.
+                ' The request is written asynchronously while Read below waits up to one second on
+                ' the same stream for the reply.
                 stream.BeginWrite(Temp_Byte, 0, Temp_Byte.Length, AddressOf LitioLucWriteCallBack, stream)
                 Debug.Print("richiesta LitioLuc - " & richiesta)
             End If
+            stream.ReadTimeout = 1000
             RxLen = stream.Read(data, 0, data.Length)
 
             RispostaLITIO = ""

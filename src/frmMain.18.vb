@@ -196,8 +196,9 @@ Partial Public Class frmMain
             End If
             System.Threading.Thread.Sleep(50)
             ' Only a single Read is made, so anything the device sends after the first chunk is
-            ' never parsed and those fields keep their sentinels. NetworkStream.Read blocks until
-            ' data arrives or the connection closes.
+            ' never parsed and those fields keep their sentinels. NetworkStream.Read waits up to
+            ' one second for data to arrive or the connection to close.
+            stream.ReadTimeout = 1000
             bytes = stream.Read(data, 0, data.Length)
             Dim response2 As String = String.Empty
             ' If Read returns 0, the response stays empty, every InStr gives 0 and all fields keep
@@ -398,6 +399,7 @@ Partial Public Class frmMain
             End If
 
             System.Threading.Thread.Sleep(50)
+            stream.ReadTimeout = 1000
             bytes = stream.Read(data, 0, data.Length)
             Dim response2 As String = String.Empty
             If bytes > 0 Then
