@@ -159,6 +159,7 @@ Public Class frmLitio
             Debug.Print("risposta LitioLuc " & RispostaLITIO)
             stream.Close()
         Catch ex As Exception
+            tcp.Close()
             Debug.Print("LITIOLUC TX-RX - Uscita generale " & ex.Message)
         End Try
     End Sub
