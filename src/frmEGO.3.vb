@@ -51,8 +51,8 @@ Partial Public Class frmEGO
         If Variabili.Rete_LOCALE_Disponibile = False Then Exit Sub
 
         Try
-            ' The timeout is 1000 ms. If Ping throws instead of returning False, the flags and
-            ' colours are left unchanged and the catch below logs it.
+            ' The timeout is 1000 ms. If Ping throws instead of returning False, the catch below
+            ' clears the flags, leaves the colours unchanged and logs it.
             If My.Computer.Network.Ping(Variabili.EGO_IP, 1000) = False Then
                 Debug.Print("EGO ping FALLITO")
                 Variabili.Colore_InRete_EGO_Border = Variabili.Viola
@@ -77,6 +77,8 @@ Partial Public Class frmEGO
 
             End If
         Catch ex As Exception
+            Variabili.EGO_RispostaPing = False
+            Variabili.EGOInRete = False
             SCS("Manca la rete . non posso eseguire il TEST_PRESENZA_IN_RETE_DI_EGO")
             SCS_EGO("Manca la rete . non posso eseguire il TEST_PRESENZA_IN_RETE_DI_EGO")
             Exit Sub

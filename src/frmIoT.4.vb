@@ -557,6 +557,8 @@ Partial Public Class frmIoT
                 SonoffInRete(NumeroSonoffDaComandare) = True
             End If
         Catch ex As Exception
+            SONOFF_RispostaPing(NumeroSonoffDaComandare) = 0
+            SonoffInRete(NumeroSonoffDaComandare) = False
             RIACCENDE_COMANDI_DOPO_CONNESSIONE()
             Exit Sub
         End Try

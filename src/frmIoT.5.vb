@@ -55,8 +55,7 @@ Partial Public Class frmIoT
             ViatorInRete(NumeroViatorDaComandare) = False
             SCS("TEST_PRESENZA_IN_RETE_DI_VIATOR - " & NumeroViatorDaComandare & " - " & ex.Message)
 
-            ' On an exception the method returns without calling
-            ' RIACCENDE_COMANDI_DOPO_CONNESSIONE.
+            RIACCENDE_COMANDI_DOPO_CONNESSIONE()
             Exit Sub
 
         End Try
