@@ -520,6 +520,7 @@ Public Class frmPYLONTECH
                 If SOC01val >= 50 Then
                     lblSOC01.ForeColor = Verde
                 End If
+                SOC01val_old = CInt(Val(lblSOC01.Text))
                 lblSOC01.Text = SOC01val
                 lblSOC01_old.Text = SOC01val_old
 
