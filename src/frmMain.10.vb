@@ -29,9 +29,13 @@ Partial Public Class frmMain
         Dim Posizione As Integer = InStr(txtDatiInOut_VARIABILE, "VERFW2:")
         ' InStr is 1-based, so Posizione + 6 is the zero-based index just past the colon of
         ' "VERFW2:". For "(VERFW2:00000.59" InStr gives 2 and Substring(8, 8) returns "00000.59".
-        ' Fewer than 8 characters after the colon throws here, and nothing in this method catches
-        ' it.
-        FirmwareSEC = txtDatiInOut_VARIABILE.Substring(Posizione + 6, 8)
+        ' Fewer than 8 characters after the colon store "00009.99", as a reply with no readable
+        ' version does.
+        If txtDatiInOut_VARIABILE.Length >= Posizione + 14 Then
+            FirmwareSEC = txtDatiInOut_VARIABILE.Substring(Posizione + 6, 8)
+        Else
+            FirmwareSEC = "00009.99"
+        End If
 
 ESCI:
 
