@@ -437,7 +437,7 @@ Partial Public Class frmMain
         Else
             ' With other firmware values nothing is parsed or counted, and the slave PV values
             ' keep their previous readings.
-            If Variabili.FirmwareMAIN = "00082.02" Or Variabili.FirmwareMAIN = "00082.04" Then
+            If Variabili.FirmwareMAIN = "00082.01" Or Variabili.FirmwareMAIN = "00082.04" Then
                 If Variabili.txtDatiInOut_VARIABILE.Length <> 141 Then
                     Variabili.ErroriStringaErrata = Variabili.ErroriStringaErrata + 1
                     Variabili.lblErroriStringaErrata_VISIBILE = True

@@ -13,7 +13,7 @@ Partial Public Class frmMain
 
             ' These firmware versions send a short reply that carries only the second input. Every
             ' other version sends the full 70-character layout.
-            If Variabili.FirmwareMAIN = "00046.04" Or Variabili.FirmwareMAIN = "00046.05" Or Variabili.FirmwareMAIN = "00072.02" Or Variabili.FirmwareMAIN = "00082.02" Or Variabili.FirmwareMAIN = "00082.04" Then
+            If Variabili.FirmwareMAIN = "00046.04" Or Variabili.FirmwareMAIN = "00046.05" Or Variabili.FirmwareMAIN = "00072.02" Or Variabili.FirmwareMAIN = "00082.01" Or Variabili.FirmwareMAIN = "00082.04" Then
 
                 ' The length check keeps every Substring below in range, since the highest index
                 ' read here is 15. It exits before the connection-error counter is reset, so a
