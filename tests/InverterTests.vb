@@ -276,6 +276,18 @@ Public Class InverterTests
         Lavora(Function() Not TH_GRAF_DIN.IsAlive)
         Grafico.Close()
         Assert.Equal("500 W", Grafico.lblValoreGraficoConsumo.Text)
+
+        ' Charging from the grid, each reading adds its own charge power once: two readings of
+        ' 500 W plus 52.1 V x 5 A x 1.123 = 292.5 W average 792.5 W, stored per second as 13.2.
+        CaricaDaRete = True
+        FineTuning = 0
+        Principale.NEW_PREPARA_INVIO_DATI_A_INVERTER("QPIGS")
+        Principale.NEW_PREPARA_INVIO_DATI_A_INVERTER("QPIGS")
+        Principale.PRINCIPALE_PROCON_CLOUD()
+        CaricaDaRete = False
+        Connessione.Open()
+        Assert.Equal(13.2, CDbl(New SQLiteCommand("SELECT QPIGS_7_Min FROM DATI ORDER BY rowid DESC LIMIT 1", Connessione).ExecuteScalar()))
+        Connessione.Close()
     End Sub
 
     ' A QPIWS flag raises the alarm: the flag is decoded, the alarm round (seconds 20 and 50 of the
@@ -408,6 +420,18 @@ Public Class InverterTests
             Assert.Equal({"PEa", "QFLAG"}, Comandi())
             Assert.True(Flag.chkBypass.Checked)
             Assert.Equal(BluScuro, Flag.chkBuzzer.ForeColor)
+        Finally
+            Provenienza = ""
+            Flag.Close()
+        End Try
+
+        ' With every flag enabled the reply has no "D" part, and every flag shows ticked.
+        QFLAGperParametriFlag = "Eabjkuvxyz"
+        Flag = Global.mivobex.My.MyProject.Forms.frmParametriFlag
+        Flag.Show()
+        Try
+            Assert.True(Flag.chkBuzzer.Checked)
+            Assert.True(Flag.chkBypass.Checked)
         Finally
             Provenienza = ""
             Flag.Close()

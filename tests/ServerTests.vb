@@ -52,6 +52,7 @@ Public Class ServerTests
         LuciCloudAbilitato = 1
         QPIGS_22 = 1234
         QPIGS_9_Minuto = 567
+        WebNome = "Casa&Orto"
 
         Principale.LUCICLOUD()
 
@@ -61,6 +62,7 @@ Public Class ServerTests
         Assert.Contains(vbTab & "qid=11112222333344" & vbTab, Riga)
         Assert.Contains(vbTab & "qpigs_9=567" & vbTab, Riga)
         Assert.Contains(vbTab & "qpigs_22=1234" & vbTab, Riga)
+        Assert.Contains(vbTab & "webnome=Casa&Orto" & vbTab, Riga)
     End Sub
 
     <Fact>
