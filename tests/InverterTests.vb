@@ -8,7 +8,7 @@ Imports Finisar.SQLite
 
 Public Class InverterTests
 
-    ' Risposte di un inverter standard (GAPS §5.6): firmware 00074.20, un regolatore.
+    ' Risposte di un inverter standard: firmware 00074.20, un regolatore.
     Private Const RispostaQPIRI As String = "230.0 21.7 230.0 50.0 21.7 5000 4000 48.0 46.0 42.0 56.4 54.0 0 10 010 1 2 3 9 01 0 0 54.0 0 1"
     Private Const RispostaQPIGS As String = "230.0 50.0 230.0 50.0 0575 0500 011 368 52.10 005 100 0036 0002 120.0 51.90 00000 00110110 00 00 00140 010"
     Private Const RispostaQBEQI As String = "1 060 030 120 030 58.40 224 030 0 0234"

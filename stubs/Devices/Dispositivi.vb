@@ -1,4 +1,4 @@
-' Stand-in for the devices the program reaches on the local network (GAPS.md §6): Sonoff relays
+' Stand-in for the devices the program reaches on the local network: Sonoff relays
 ' (HTTP), SR-201 relays (raw TCP), Viator LED/display units, the EGO 8-relay board, the Temprum
 ' and PluriTemp sensors and the Litio LAN proxy in front of a JBD-style battery BMS.
 '
