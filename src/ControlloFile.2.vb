@@ -55,6 +55,8 @@ Partial Module ControlloFile
                 'PROCON_ADD
                 '-------------------------------
 
+                Variabili.SQ_CMD_DATI.CommandText = "BEGIN TRANSACTION;"
+                Variabili.SQ_CMD_DATI.ExecuteNonQuery()
                 Variabili.SQ_CMD_DATI.CommandText = "CREATE TABLE IF NOT EXISTS PROCON_ADD (Id integer primary key, "
                 Variabili.SQ_CMD_DATI.CommandText += "ProduzioneADD varchar(15), "
                 Variabili.SQ_CMD_DATI.CommandText += "ProduzioneADD_Aggiunto integer, "
@@ -92,8 +94,16 @@ Partial Module ControlloFile
                 Variabili.SQ_CMD_DATI.CommandText += "'0', 0, '01/01/2017' "
                 Variabili.SQ_CMD_DATI.CommandText += ");"
                 Variabili.SQ_CMD_DATI.ExecuteNonQuery()
+                Variabili.SQ_CMD_DATI.CommandText = "COMMIT;"
+                Variabili.SQ_CMD_DATI.ExecuteNonQuery()
             Catch ex As Exception
                 Debug.Print("CREAZIONE TABELLA PROCON_ADD " & ex.Message)
+                Try
+                    Variabili.SQ_CMD_DATI.CommandText = "ROLLBACK;"
+                    Variabili.SQ_CMD_DATI.ExecuteNonQuery()
+                Catch exRb As Exception
+                    Debug.Print("CREAZIONE TABELLA PROCON_ADD " & exRb.Message)
+                End Try
             Finally
                 ' Closes the connection on both success and failure of the creation.
                 If IsNothing(Variabili.SQ_CON_DATI) = False Then Variabili.SQ_CON_DATI.Close()
@@ -261,6 +271,8 @@ Partial Module ControlloFile
                 'BMV
                 '-------------------------------
 
+                Variabili.SQ_CMD_CONF.CommandText = "BEGIN TRANSACTION;"
+                Variabili.SQ_CMD_CONF.ExecuteNonQuery()
                 Variabili.SQ_CMD_CONF.CommandText = "CREATE TABLE IF NOT EXISTS BMV (Id integer primary key, "
                 Variabili.SQ_CMD_CONF.CommandText += "BMV_Abilitato integer, "
                 ' varchar(6) allows port names up to COM999.
@@ -279,8 +291,16 @@ Partial Module ControlloFile
                 Variabili.SQ_CMD_CONF.CommandText += "0,'COM1', 1"
                 Variabili.SQ_CMD_CONF.CommandText += ");"
                 Variabili.SQ_CMD_CONF.ExecuteNonQuery()
+                Variabili.SQ_CMD_CONF.CommandText = "COMMIT;"
+                Variabili.SQ_CMD_CONF.ExecuteNonQuery()
             Catch ex As Exception
                 Debug.Print("CREAZIONE TABELLA BMV " & ex.Message)
+                Try
+                    Variabili.SQ_CMD_CONF.CommandText = "ROLLBACK;"
+                    Variabili.SQ_CMD_CONF.ExecuteNonQuery()
+                Catch exRb As Exception
+                    Debug.Print("CREAZIONE TABELLA BMV " & exRb.Message)
+                End Try
             Finally
                 If IsNothing(Variabili.SQ_CON_CONF) = False Then Variabili.SQ_CON_CONF.Close()
             End Try
@@ -332,6 +352,8 @@ Partial Module ControlloFile
                 'LITIO
                 '-------------------------------
 
+                Variabili.SQ_CMD_CONF.CommandText = "BEGIN TRANSACTION;"
+                Variabili.SQ_CMD_CONF.ExecuteNonQuery()
                 Variabili.SQ_CMD_CONF.CommandText = "CREATE TABLE IF NOT EXISTS LITIO (Id integer primary key, "
                 Variabili.SQ_CMD_CONF.CommandText += "LITIO_Abilitato integer, "
                 Variabili.SQ_CMD_CONF.CommandText += "LITIO_IP varchar(15) DEFAULT '192.168.1.88', "
@@ -346,8 +368,16 @@ Partial Module ControlloFile
                 Variabili.SQ_CMD_CONF.CommandText += "0,'COM1' "
                 Variabili.SQ_CMD_CONF.CommandText += ");"
                 Variabili.SQ_CMD_CONF.ExecuteNonQuery()
+                Variabili.SQ_CMD_CONF.CommandText = "COMMIT;"
+                Variabili.SQ_CMD_CONF.ExecuteNonQuery()
             Catch ex As Exception
                 Debug.Print("CREAZIONE TABELLA LITIO " & ex.Message)
+                Try
+                    Variabili.SQ_CMD_CONF.CommandText = "ROLLBACK;"
+                    Variabili.SQ_CMD_CONF.ExecuteNonQuery()
+                Catch exRb As Exception
+                    Debug.Print("CREAZIONE TABELLA LITIO " & exRb.Message)
+                End Try
             Finally
                 If IsNothing(Variabili.SQ_CON_CONF) = False Then Variabili.SQ_CON_CONF.Close()
             End Try
@@ -394,6 +424,8 @@ Partial Module ControlloFile
                 'PYLONTECH
                 '-------------------------------
 
+                Variabili.SQ_CMD_CONF.CommandText = "BEGIN TRANSACTION;"
+                Variabili.SQ_CMD_CONF.ExecuteNonQuery()
                 Variabili.SQ_CMD_CONF.CommandText = "CREATE TABLE IF NOT EXISTS PYLONTECH (Id integer primary key, "
                 Variabili.SQ_CMD_CONF.CommandText += "PYL_Abilitato integer, "
                 Variabili.SQ_CMD_CONF.CommandText += "PYL_NumeroComStringa varchar(6) "
@@ -408,8 +440,16 @@ Partial Module ControlloFile
                 Variabili.SQ_CMD_CONF.CommandText += "0,'COM3' "
                 Variabili.SQ_CMD_CONF.CommandText += ");"
                 Variabili.SQ_CMD_CONF.ExecuteNonQuery()
+                Variabili.SQ_CMD_CONF.CommandText = "COMMIT;"
+                Variabili.SQ_CMD_CONF.ExecuteNonQuery()
             Catch ex As Exception
                 Debug.Print("CREAZIONE TABELLA PYLONTECH " & ex.Message)
+                Try
+                    Variabili.SQ_CMD_CONF.CommandText = "ROLLBACK;"
+                    Variabili.SQ_CMD_CONF.ExecuteNonQuery()
+                Catch exRb As Exception
+                    Debug.Print("CREAZIONE TABELLA PYLONTECH " & exRb.Message)
+                End Try
             Finally
                 If IsNothing(Variabili.SQ_CON_CONF) = False Then Variabili.SQ_CON_CONF.Close()
             End Try
