@@ -55,6 +55,8 @@ Partial Module ControlloFile
         Try
             ' The connection opened by the probe is still open and is reused here; the Finally
             ' block closes it on every path.
+            SQ_CMD_CONF.CommandText = "BEGIN TRANSACTION;"
+            SQ_CMD_CONF.ExecuteNonQuery()
             SQ_CMD_CONF.CommandText = "CREATE TABLE IF NOT EXISTS IMPIANTO (Id integer primary key, "
             SQ_CMD_CONF.CommandText += "ImpiantoModelloInverter varchar(20), "
             SQ_CMD_CONF.CommandText += "ImpiantoVoltInverter integer, "
@@ -79,9 +81,17 @@ Partial Module ControlloFile
             SQ_CMD_CONF.CommandText += "'MPP SOLAR 4048 MS', 48, 3000, 4, 1, 100"
             SQ_CMD_CONF.CommandText += ");"
             SQ_CMD_CONF.ExecuteNonQuery()
+            SQ_CMD_CONF.CommandText = "COMMIT;"
+            SQ_CMD_CONF.ExecuteNonQuery()
 
         Catch ex As Exception
             Debug.Print("CREAZIONE TABELLA IMPIANTO " & ex.Message)
+            Try
+                SQ_CMD_CONF.CommandText = "ROLLBACK;"
+                SQ_CMD_CONF.ExecuteNonQuery()
+            Catch exRb As Exception
+                Debug.Print("CREAZIONE TABELLA IMPIANTO " & exRb.Message)
+            End Try
         Finally
             If Not IsNothing(SQ_CON_CONF) Then
                 SQ_CON_CONF.Close()
