@@ -46,6 +46,8 @@ Partial Module ControlloFile
 
         If FlagErrore = True Then
             Try
+                Variabili.SQ_CMD_CONF.CommandText = "BEGIN TRANSACTION;"
+                Variabili.SQ_CMD_CONF.ExecuteNonQuery()
                 Variabili.SQ_CMD_CONF.CommandText = "CREATE TABLE IF NOT EXISTS TEMPRUM (Id integer primary key, "
                 Variabili.SQ_CMD_CONF.CommandText &= "TemprumAbilitato integer, "
                 Variabili.SQ_CMD_CONF.CommandText &= "TemprumIP varchar(15) "
@@ -61,9 +63,17 @@ Partial Module ControlloFile
                 Variabili.SQ_CMD_CONF.CommandText &= "0,'192.168.1.90'"
                 Variabili.SQ_CMD_CONF.CommandText &= ");"
                 Variabili.SQ_CMD_CONF.ExecuteNonQuery()
+                Variabili.SQ_CMD_CONF.CommandText = "COMMIT;"
+                Variabili.SQ_CMD_CONF.ExecuteNonQuery()
 
             Catch ex2 As Exception
                 Debug.Print("CREAZIONE TABELLA TEMPRUM " & ex2.Message)
+                Try
+                    Variabili.SQ_CMD_CONF.CommandText = "ROLLBACK;"
+                    Variabili.SQ_CMD_CONF.ExecuteNonQuery()
+                Catch exRb As Exception
+                    Debug.Print("CREAZIONE TABELLA TEMPRUM " & exRb.Message)
+                End Try
             Finally
                 ' SQ_CON_CONF is a shared connection that each method replaces. Every branch
                 ' closes it, so no method leaves the settings file open.
@@ -110,6 +120,8 @@ Partial Module ControlloFile
 
         If FlagErrore = True Then
             Try
+                Variabili.SQ_CMD_CONF.CommandText = "BEGIN TRANSACTION;"
+                Variabili.SQ_CMD_CONF.ExecuteNonQuery()
                 Variabili.SQ_CMD_CONF.CommandText = "CREATE TABLE IF NOT EXISTS PLURITEMP (Id integer primary key, "
                 Variabili.SQ_CMD_CONF.CommandText &= "PluriTempAbilitato integer, "
                 Variabili.SQ_CMD_CONF.CommandText &= "PluriTempIP varchar(15) "
@@ -123,9 +135,17 @@ Partial Module ControlloFile
                 Variabili.SQ_CMD_CONF.CommandText &= "0,'192.168.1.91'"
                 Variabili.SQ_CMD_CONF.CommandText &= ");"
                 Variabili.SQ_CMD_CONF.ExecuteNonQuery()
+                Variabili.SQ_CMD_CONF.CommandText = "COMMIT;"
+                Variabili.SQ_CMD_CONF.ExecuteNonQuery()
 
             Catch ex2 As Exception
                 Debug.Print("CREAZIONE TABELLA PLURITEMP " & ex2.Message)
+                Try
+                    Variabili.SQ_CMD_CONF.CommandText = "ROLLBACK;"
+                    Variabili.SQ_CMD_CONF.ExecuteNonQuery()
+                Catch exRb As Exception
+                    Debug.Print("CREAZIONE TABELLA PLURITEMP " & exRb.Message)
+                End Try
             Finally
                 If Not IsNothing(Variabili.SQ_CON_CONF) Then
                     Variabili.SQ_CON_CONF.Close()
