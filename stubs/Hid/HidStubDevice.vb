@@ -210,7 +210,7 @@ Public NotInheritable Class HidStubDevice
             Return Nothing
         End Try
         For Each line As String In lines
-            Dim tab As Integer = line.IndexOf(ChrW(9))
+            Dim tab As Integer = line.IndexOf(ControlChars.Tab)
             If tab > 0 AndAlso String.Equals(line.Substring(0, tab), command, StringComparison.Ordinal) Then
                 Return line.Substring(tab + 1)
             End If
