@@ -513,14 +513,11 @@ Partial Public Class frmBMV702
     ''' </summary>
     Private Sub pctVictron_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pctVictron.MouseHover
         Try
-            'Create the ToolTip and associate with the Form container.
-            Dim toolTip1 As ToolTip = ttVictron
-
-            toolTip1.AutoPopDelay = 5000
-            toolTip1.InitialDelay = 1
+            ttVictron.AutoPopDelay = 5000
+            ttVictron.InitialDelay = 1
 
             'Set up the ToolTip text for the Object.
-            toolTip1.SetToolTip(Me.pctVictron, EticBMV(57))
+            ttVictron.SetToolTip(Me.pctVictron, EticBMV(57))
         Catch ex As Exception
         End Try
 

@@ -558,32 +558,28 @@ Partial Public Class frmMain
     Private ttIcone As New ToolTip()
 
     Private Sub pctForum_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles pctForum.MouseHover
-        Dim tt As ToolTip = ttIcone
-        tt.AutoPopDelay = 5000
+        ttIcone.AutoPopDelay = 5000
         ' The tooltip appears after 1 ms and closes after 5000 ms, which is 5 seconds.
-        tt.InitialDelay = 1
-        tt.SetToolTip(pctForum, Variabili.EticMain(101))
+        ttIcone.InitialDelay = 1
+        ttIcone.SetToolTip(pctForum, Variabili.EticMain(101))
     End Sub
 
     Private Sub pctInfo_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles pctInfo.MouseHover
-        Dim tt As ToolTip = ttIcone
-        tt.AutoPopDelay = 5000
-        tt.InitialDelay = 1
-        tt.SetToolTip(pctInfo, "Info")
+        ttIcone.AutoPopDelay = 5000
+        ttIcone.InitialDelay = 1
+        ttIcone.SetToolTip(pctInfo, "Info")
     End Sub
 
     Private Sub pctSetup_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles pctSetup.MouseHover
-        Dim tt As ToolTip = ttIcone
-        tt.AutoPopDelay = 5000
-        tt.InitialDelay = 1
-        tt.SetToolTip(pctSetup, "Setup")
+        ttIcone.AutoPopDelay = 5000
+        ttIcone.InitialDelay = 1
+        ttIcone.SetToolTip(pctSetup, "Setup")
     End Sub
 
     Private Sub pctSCS_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles pctSCS.MouseHover
-        Dim tt As ToolTip = ttIcone
-        tt.AutoPopDelay = 5000
-        tt.InitialDelay = 1
-        tt.SetToolTip(pctSCS, "SCS")
+        ttIcone.AutoPopDelay = 5000
+        ttIcone.InitialDelay = 1
+        ttIcone.SetToolTip(pctSCS, "SCS")
     End Sub
 
     Private Sub pctSCS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pctSCS.Click
