@@ -45,7 +45,7 @@ Public Class Dispositivi
     Private ReadOnly Gate As New Object
     Private ReadOnly FileValori As String = "devices_values.txt"
     Private ReadOnly FileStato As String = "devices_state.txt"
-    Private Shared ReadOnly EN As CultureInfo = CultureInfo.InvariantCulture
+    Private Shared ReadOnly Invariante As CultureInfo = CultureInfo.InvariantCulture
 
     Public Shared Sub Main(args() As String)
         If args.Length = 0 Then
@@ -83,7 +83,7 @@ Public Class Dispositivi
             Next
         End If
         For Each d In Dispositivi
-            Dim Ascolto As New TcpListener(IPAddress.Parse(d(1)), Integer.Parse(d(2), EN))
+            Dim Ascolto As New TcpListener(IPAddress.Parse(d(1)), Integer.Parse(d(2), Invariante))
             ' A restart may bind again while the last connections are still in TIME_WAIT.
             Ascolto.Server.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.ReuseAddress, True)
             Ascolto.Start()
@@ -177,7 +177,7 @@ Public Class Dispositivi
 
     Private Shared Function Http(Codice As String, Corpo As String) As String
         Return "HTTP/1.1 " & Codice & vbCrLf & "Content-Type: text/plain" & vbCrLf & "Content-Length: " &
-            Encoding.UTF8.GetByteCount(Corpo).ToString(EN) & vbCrLf & "Connection: close" & vbCrLf & vbCrLf & Corpo
+            Encoding.UTF8.GetByteCount(Corpo).ToString(Invariante) & vbCrLf & "Connection: close" & vbCrLf & vbCrLf & Corpo
     End Function
 
     Private Function Rispondi(Tipo As String, Chiave As String, Richiesta As String) As String
@@ -259,20 +259,20 @@ Public Class Dispositivi
     Private Shared Function Litio(v As Dictionary(Of String, String)) As String
         Dim Numero = Function(k As String) As Double
                          Dim s As String = Nothing
-                         Return If(v.TryGetValue("litio." & k, s) AndAlso s <> "", Double.Parse(s, EN), 0)
+                         Return If(v.TryGetValue("litio." & k, s) AndAlso s <> "", Double.Parse(s, Invariante), 0)
                      End Function
         Dim Lista = Function(k As String) As List(Of Double)
                         Dim l As New List(Of Double), s As String = Nothing
                         If v.TryGetValue("litio." & k, s) Then
                             For Each x In s.Split({","c}, StringSplitOptions.RemoveEmptyEntries)
-                                l.Add(Double.Parse(x.Trim(), EN))
+                                l.Add(Double.Parse(x.Trim(), Invariante))
                             Next
                         End If
                         Return l
                     End Function
         Dim Celle = Lista("celle"), Ntc = Lista("ntc")
         Dim Data As Date = Date.Today, Testo As String = Nothing
-        If v.TryGetValue("litio.data", Testo) Then Data = Date.ParseExact(Testo, "yyyy-MM-dd", EN)
+        If v.TryGetValue("litio.data", Testo) Then Data = Date.ParseExact(Testo, "yyyy-MM-dd", Invariante)
 
         Dim Base As New List(Of Byte)
         Parola(Base, Numero("volt") * 100)

@@ -3,9 +3,8 @@
 ' gives a valid handle only for the simulated inverter's path (HidStubDevice.DevicePath)
 ' while the device is present. A VB Module in the global namespace, so the constants are
 ' usable unqualified and CreateFile as FileIO.CreateFile.
-' Note: a global type named FileIO hides the namespace Microsoft.VisualBasic.FileIO when
-' code writes just "FileIO.UIOption..." (src/Routines.3.vb:308-309); such code must write
-' Microsoft.VisualBasic.FileIO.UIOption instead.
+' Note: a global type named FileIO hides the namespace Microsoft.VisualBasic.FileIO, so code
+' must write Microsoft.VisualBasic.FileIO.UIOption, not FileIO.UIOption.
 
 Option Strict On
 Option Explicit On

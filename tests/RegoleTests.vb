@@ -1,6 +1,6 @@
-Public Class SlipTests
+Public Class RegoleTests
 
-    ' Decoding and drawing rules mended in place: the 12 V battery marks, the partial-charge flag,
+    ' Decoding and drawing rules: the 12 V battery marks, the partial-charge flag,
     ' the per-minute parallel averages and the alarm flag text.
     <Fact>
     Public Sub Regole_di_decodifica_e_grafica()
@@ -37,7 +37,7 @@ Public Class SlipTests
         Assert.Equal("1", FlagAllarmiTesto.Substring(98, 1))
     End Sub
 
-    ' Replies mended in place: a pressure under 1000 hPa is read up to its closing quote; a refused
+    ' Reply rules: a pressure under 1000 hPa is read up to its closing quote; a refused
     ' POP00 in threshold C ends the threshold request, counted once, and a refused QID counts
     ' towards the serial-number error.
     <Fact>
