@@ -423,10 +423,10 @@ Partial Public Class frmMain
         Dim fineHeader As Integer = risposta.IndexOf(vbCrLf & vbCrLf)
         If fineHeader < 0 Then Return False
         Dim intestazioni As String = risposta.Substring(0, fineHeader).ToLower()
-        Dim corpo As Integer = risposta.Length - fineHeader - 4
+        Dim lunghezzaCorpo As Integer = risposta.Length - fineHeader - 4
         For Each riga As String In intestazioni.Split(New String() {vbCrLf}, StringSplitOptions.None)
             If riga.StartsWith("content-length:") Then
-                Return corpo >= CInt(Val(riga.Substring(15)))
+                Return lunghezzaCorpo >= CInt(Val(riga.Substring(15)))
             End If
         Next
         Return False

@@ -218,13 +218,13 @@ Public Class DeviceTests
         Dim Scheda = Avvia("ego=127.0.0.50:8050")
         Try
             Dim Ego = CType(EGO_CheckSlot(0).FindForm(), frmEGO)
-            Dim Adesso = Now.Hour
+            Dim OraAttuale = Now.Hour
             Ego.LEGGI_CONFIGURAZIONE_EGO()
-            EGO_CheckSlot(Adesso).Checked = False
+            EGO_CheckSlot(OraAttuale).Checked = False
             For Rele = 1 To 8
-                EGO_CheckOra(Adesso * 8 + Rele).Checked = (Rele Mod 3 = 1)
+                EGO_CheckOra(OraAttuale * 8 + Rele).Checked = (Rele Mod 3 = 1)
             Next
-            EGO_CheckSlot(Adesso).Checked = True
+            EGO_CheckSlot(OraAttuale).Checked = True
 
             Dim Principale As frmMain = Global.mivobex.My.MyProject.Forms.frmMain
             EGO_RispostaInvio = ""
