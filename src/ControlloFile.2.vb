@@ -98,12 +98,7 @@ Partial Module ControlloFile
                 Variabili.SQ_CMD_DATI.ExecuteNonQuery()
             Catch ex As Exception
                 Debug.Print("CREAZIONE TABELLA PROCON_ADD " & ex.Message)
-                Try
-                    Variabili.SQ_CMD_DATI.CommandText = "ROLLBACK;"
-                    Variabili.SQ_CMD_DATI.ExecuteNonQuery()
-                Catch exRb As Exception
-                    Debug.Print("CREAZIONE TABELLA PROCON_ADD " & exRb.Message)
-                End Try
+                ANNULLA_TRANSAZIONE(Variabili.SQ_CMD_DATI, "CREAZIONE TABELLA PROCON_ADD")
             Finally
                 ' Closes the connection on both success and failure of the creation.
                 If IsNothing(Variabili.SQ_CON_DATI) = False Then Variabili.SQ_CON_DATI.Close()
@@ -295,12 +290,7 @@ Partial Module ControlloFile
                 Variabili.SQ_CMD_CONF.ExecuteNonQuery()
             Catch ex As Exception
                 Debug.Print("CREAZIONE TABELLA BMV " & ex.Message)
-                Try
-                    Variabili.SQ_CMD_CONF.CommandText = "ROLLBACK;"
-                    Variabili.SQ_CMD_CONF.ExecuteNonQuery()
-                Catch exRb As Exception
-                    Debug.Print("CREAZIONE TABELLA BMV " & exRb.Message)
-                End Try
+                ANNULLA_TRANSAZIONE(Variabili.SQ_CMD_CONF, "CREAZIONE TABELLA BMV")
             Finally
                 If IsNothing(Variabili.SQ_CON_CONF) = False Then Variabili.SQ_CON_CONF.Close()
             End Try
@@ -372,12 +362,7 @@ Partial Module ControlloFile
                 Variabili.SQ_CMD_CONF.ExecuteNonQuery()
             Catch ex As Exception
                 Debug.Print("CREAZIONE TABELLA LITIO " & ex.Message)
-                Try
-                    Variabili.SQ_CMD_CONF.CommandText = "ROLLBACK;"
-                    Variabili.SQ_CMD_CONF.ExecuteNonQuery()
-                Catch exRb As Exception
-                    Debug.Print("CREAZIONE TABELLA LITIO " & exRb.Message)
-                End Try
+                ANNULLA_TRANSAZIONE(Variabili.SQ_CMD_CONF, "CREAZIONE TABELLA LITIO")
             Finally
                 If IsNothing(Variabili.SQ_CON_CONF) = False Then Variabili.SQ_CON_CONF.Close()
             End Try
@@ -444,12 +429,7 @@ Partial Module ControlloFile
                 Variabili.SQ_CMD_CONF.ExecuteNonQuery()
             Catch ex As Exception
                 Debug.Print("CREAZIONE TABELLA PYLONTECH " & ex.Message)
-                Try
-                    Variabili.SQ_CMD_CONF.CommandText = "ROLLBACK;"
-                    Variabili.SQ_CMD_CONF.ExecuteNonQuery()
-                Catch exRb As Exception
-                    Debug.Print("CREAZIONE TABELLA PYLONTECH " & exRb.Message)
-                End Try
+                ANNULLA_TRANSAZIONE(Variabili.SQ_CMD_CONF, "CREAZIONE TABELLA PYLONTECH")
             Finally
                 If IsNothing(Variabili.SQ_CON_CONF) = False Then Variabili.SQ_CON_CONF.Close()
             End Try

@@ -86,12 +86,7 @@ Partial Module ControlloFile
 
         Catch ex As Exception
             Debug.Print("CREAZIONE TABELLA IMPIANTO " & ex.Message)
-            Try
-                SQ_CMD_CONF.CommandText = "ROLLBACK;"
-                SQ_CMD_CONF.ExecuteNonQuery()
-            Catch exRb As Exception
-                Debug.Print("CREAZIONE TABELLA IMPIANTO " & exRb.Message)
-            End Try
+            ANNULLA_TRANSAZIONE(SQ_CMD_CONF, "CREAZIONE TABELLA IMPIANTO")
         Finally
             If Not IsNothing(SQ_CON_CONF) Then
                 SQ_CON_CONF.Close()

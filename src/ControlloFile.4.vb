@@ -68,12 +68,7 @@ Partial Module ControlloFile
 
             Catch ex2 As Exception
                 Debug.Print("CREAZIONE TABELLA TEMPRUM " & ex2.Message)
-                Try
-                    Variabili.SQ_CMD_CONF.CommandText = "ROLLBACK;"
-                    Variabili.SQ_CMD_CONF.ExecuteNonQuery()
-                Catch exRb As Exception
-                    Debug.Print("CREAZIONE TABELLA TEMPRUM " & exRb.Message)
-                End Try
+                ANNULLA_TRANSAZIONE(Variabili.SQ_CMD_CONF, "CREAZIONE TABELLA TEMPRUM")
             Finally
                 ' SQ_CON_CONF is a shared connection that each method replaces. Every branch
                 ' closes it, so no method leaves the settings file open.
@@ -140,12 +135,7 @@ Partial Module ControlloFile
 
             Catch ex2 As Exception
                 Debug.Print("CREAZIONE TABELLA PLURITEMP " & ex2.Message)
-                Try
-                    Variabili.SQ_CMD_CONF.CommandText = "ROLLBACK;"
-                    Variabili.SQ_CMD_CONF.ExecuteNonQuery()
-                Catch exRb As Exception
-                    Debug.Print("CREAZIONE TABELLA PLURITEMP " & exRb.Message)
-                End Try
+                ANNULLA_TRANSAZIONE(Variabili.SQ_CMD_CONF, "CREAZIONE TABELLA PLURITEMP")
             Finally
                 If Not IsNothing(Variabili.SQ_CON_CONF) Then
                     Variabili.SQ_CON_CONF.Close()

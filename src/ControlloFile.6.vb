@@ -157,18 +157,26 @@ Partial Module ControlloFile
                 SQ_CMD_CONF.ExecuteNonQuery()
             Catch ex As Exception
                 Debug.Print("CREAZIONE TABELLA EGO " & ex.Message)
-                Try
-                    SQ_CMD_CONF.CommandText = "ROLLBACK;"
-                    SQ_CMD_CONF.ExecuteNonQuery()
-                Catch exRb As Exception
-                    Debug.Print("CREAZIONE TABELLA EGO " & exRb.Message)
-                End Try
+                ANNULLA_TRANSAZIONE(SQ_CMD_CONF, "CREAZIONE TABELLA EGO")
             Finally
                 If IsNothing(SQ_CON_CONF) = False Then SQ_CON_CONF.Close()
             End Try
         Else
             If IsNothing(SQ_CON_CONF) = False Then SQ_CON_CONF.Close()
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Undoes the open transaction of a table and its seed rows after a failed statement. A
+    ''' failure here is only printed, after the label of the table being created.
+    ''' </summary>
+    Private Sub ANNULLA_TRANSAZIONE(ByVal Comando As Finisar.SQLite.SQLiteCommand, ByVal Etichetta As String)
+        Try
+            Comando.CommandText = "ROLLBACK;"
+            Comando.ExecuteNonQuery()
+        Catch exRb As Exception
+            Debug.Print(Etichetta & " " & exRb.Message)
+        End Try
     End Sub
 
     ''' <summary>
