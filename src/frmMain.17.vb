@@ -39,6 +39,7 @@ Partial Public Class frmMain
                     .DataBits = 8
                     .Parity = Parity.None
                     .StopBits = StopBits.One
+                    .ReadTimeout = 1000
                 End With
                 PortUtilizzata.Open()
                 PYLSerialepronta = True
@@ -56,9 +57,9 @@ Partial Public Class frmMain
             PortUtilizzata.Write(KeyEnter, 0, 1)
             Dim letturaseriale As String
 
-            ' ReadByte waits as long as the port's read timeout, which is infinite by default.
-            ' This loop, like every read loop below, ends only when a 3E byte arrives or the port
-            ' raises an exception.
+            ' ReadByte waits up to the port's one-second read timeout. This loop, like every read
+            ' loop below, ends only when a 3E byte arrives or the port raises an exception, such as
+            ' that timeout.
             Do While True
                 letturaseriale = PortUtilizzata.ReadByte()
 

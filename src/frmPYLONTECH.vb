@@ -94,6 +94,7 @@ Public Class frmPYLONTECH
                     .DataBits = 8
                     .Parity = IO.Ports.Parity.None
                     .StopBits = IO.Ports.StopBits.One
+                    .ReadTimeout = 1000
                 End With
                 ' PYLSerialepronta is set only after Open succeeds. An open failure is
                 ' printed and the worker ends.
@@ -109,6 +110,8 @@ Public Class frmPYLONTECH
 
         PylError = ""
 
+        ' A battery that stops answering ends the worker at the read timeout.
+        Try
         While STARTandGO
             Threading.Thread.Sleep(PYL_Delay_LetturaDati)
 
@@ -386,6 +389,9 @@ Public Class frmPYLONTECH
             PYL_AggiornaDatiConsentito = 1
 
         End While
+        Catch ex As Exception
+            Debug.Print("PYL_SERIALE() - " & ex.ToString)
+        End Try
 
         _SerialPortPYL.Close()
 
