@@ -81,7 +81,7 @@ Public Class frmGraDin
                 old_y_CorScar = m_Y_CorScar
                 old_y_TreReg = m_Y_TreReg
             Loop
-            TH_GRAF_DIN.Abort() : TH_GRAF_DIN = Nothing
+            TH_GRAF_DIN = Nothing : System.Threading.Thread.CurrentThread.Abort()
             SCS("GRADIN - Thread terminato T2")
         Catch ex As Exception
             SCS("GRADIN - Thread terminato T3 - " & ex.Message)
@@ -240,7 +240,9 @@ Public Class frmGraDin
             lblValoreGraficoTemperatura.Text = Trim(QPIGS_13.ToString()) & "°"
             System.Threading.Thread.Sleep(MsDelayGraVar)
             ' The new bitmap becomes the source that the next tick shifts left.
+            Dim ImmaginePrecedente As Image = picGD_Consumo.Image
             picGD_Consumo.Image = bmp
+            ImmaginePrecedente.Dispose()
             picGD_Consumo.Refresh()
             gr.Dispose()
         Catch ex As Exception
@@ -277,8 +279,8 @@ Public Class frmGraDin
                         shpGrafRunning.FillColor = Color.LightBlue
                 End Select
             Catch ex As Exception
-                ' End stops the whole program at once, not just this chart.
-                SCS("GRADIN 5 - " & ex.Message) : End
+                ' A value that can't be read skips the marker for this tick.
+                SCS("GRADIN 5 - " & ex.Message)
             End Try
 
             ' A value of 0 draws the voltage trace in orange and 1 draws it in green. Any other
@@ -327,7 +329,9 @@ Public Class frmGraDin
                 System.Threading.Thread.Sleep(MsDelayGraVar)
             End If
             System.Threading.Thread.Sleep(MsDelayGraVar)
+            Dim ImmaginePrecedente As Image = picGD_Batteria.Image
             picGD_Batteria.Image = bmp
+            ImmaginePrecedente.Dispose()
             picGD_Batteria.Refresh()
             gr.Dispose()
             ' The en-US culture keeps '.' as the decimal separator, and F1 shows one decimal

@@ -266,16 +266,22 @@ Public Class InverterTests
         Assert.Equal("2.3", ProCon.lblQPROD_Giornaliera.Text)
         Totali.Close()
 
+        ' With no QPIRI reading yet the chart runs without the battery marker, and once stopped it
+        ' leaves no thread behind, so its next start starts it again.
         Dim Grafico As frmGraDin = Global.mivobex.My.MyProject.Forms.frmGraDin
+        Dim Qpiri10 As String = QPIRI_10
+        QPIRI_10 = ""
         TH_GRAF_DIN = Nothing
         MinutiGraficoDinamico = 5
         STARTandGO = True
         Principale.PREPARAZIONE_GRAFICO_DINAMICO()
         Lavora(Function() Grafico.lblValoreGraficoConsumo.Text = "500 W")
         STARTandGO = False
-        Lavora(Function() Not TH_GRAF_DIN.IsAlive)
+        Lavora(Function() TH_GRAF_DIN Is Nothing)
+        QPIRI_10 = Qpiri10
         Grafico.Close()
         Assert.Equal("500 W", Grafico.lblValoreGraficoConsumo.Text)
+        Assert.Null(TH_GRAF_DIN)
 
         ' Charging from the grid, each reading adds its own charge power once: two readings of
         ' 500 W plus 52.1 V x 5 A x 1.123 = 292.5 W average 792.5 W, stored per second as 13.2.
