@@ -127,9 +127,11 @@ Public Class frmOrologioSlot
             End If
         End Try
         ' CheckState takes the stored integer, where 0 means unchecked and 1 means checked. If the
-        ' check changes, CheckedChanged fires, rereads both boxes and writes them to row 1.
+        ' check changes, CheckedChanged fires, rereads both boxes and writes them to row 1, so slot
+        ' 2's stored value is kept aside before slot 1's box can overwrite it.
+        Dim Slot2Abilitato As Integer = POP_SLOT_2_Abilitato
         chkPOP_SLOT_1_Abilitato.CheckState = POP_SLOT_1_Abilitato
-        chkPOP_SLOT_2_Abilitato.CheckState = POP_SLOT_2_Abilitato
+        chkPOP_SLOT_2_Abilitato.CheckState = Slot2Abilitato
         If POP_SLOT_1_Abilitato = 0 Then
             gpbOraPOP_SLOT_1.Text = EticIOT(13)
             lblAM_POP_SLOT_1.ForeColor = Rosso

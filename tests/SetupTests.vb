@@ -117,11 +117,19 @@ Public Class SetupTests
         Assert.Contains(FileDbMivobex_DATI, Copiati)
     End Sub
 
-    ' An hour of slot 2 takes slot 2's button state and leaves slot 1's hour as it was.
+    ' An hour of slot 2 takes slot 2's button state and leaves slot 1's hour as it was; both slots
+    ' stored as enabled open enabled and stay so.
     <Fact>
     Public Sub Ora_dello_slot_2_registra_lo_stato_dello_slot_2()
+        Dim Connessione As New SQLiteConnection(File_DB_CONF)
+        Connessione.Open()
+        Dim Abilita As New SQLiteCommand("UPDATE POP_SLOT_CONF SET POP_SLOT_1_Abilitato = 1, POP_SLOT_2_Abilitato = 1 WHERE Id = 1", Connessione)
+        Abilita.ExecuteNonQuery()
+        Connessione.Close()
         DeviceTests.Premi(Principale.pctOrologioSlot)
         Dim Slot = Global.mivobex.My.MyProject.Forms.frmOrologioSlot
+        Assert.True(Slot.chkPOP_SLOT_2_Abilitato.Checked)
+        Assert.Equal(1L, Leggi("SELECT POP_SLOT_2_Abilitato FROM POP_SLOT_CONF WHERE Id = 1"))
         Dim Slot1Prima = Leggi("SELECT POP_SLOT_1_Stato FROM POP_SLOT_CONF WHERE Id = 5")
         PCP_Stato(5) = 1
         Slot.cmdPOP_SLOT_2.PerformClick()
