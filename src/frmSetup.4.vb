@@ -11,7 +11,7 @@ Partial Public Class frmSetup
     ' anche il colore di sfondo della label Web su Main
     '------------------------------------------------------------
 
-    Private Sub rcsColoreWeb1_Click(sender As Object, e As EventArgs) Handles rcsColoreWeb1.Click, rcsColoreWeb2.Click, rcsColoreWeb3.Click
+    Private Sub rcsColoreWeb1_Click(sender As Object, e As EventArgs) Handles rcsColoreWeb1.Click
         ' One swatch is drawn solid to mark the choice and the others are made transparent.
         rcsColoreWeb0.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Transparent
         rcsColoreWeb1.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
