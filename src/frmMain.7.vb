@@ -30,7 +30,7 @@ Partial Public Class frmMain
 
                 Dim PiccoTensione As Double = Double.Parse(Variabili.txtDatiInOut_VARIABILE.Substring(5, 6), New System.Globalization.CultureInfo("en-US"))
                 Variabili.txtPV2_V_int = CInt(Variabili.txtDatiInOut_VARIABILE.Substring(5, 4))
-                Variabili.txtPV2_V_dec = Variabili.txtDatiInOut_VARIABILE.Substring(9, 1)
+                Variabili.txtPV2_V_dec = Variabili.txtDatiInOut_VARIABILE.Substring(10, 1)
                 Variabili.QPIGS2_5 = CInt(Variabili.txtDatiInOut_VARIABILE.Substring(11, 5))
                 ' Any reading above 4500 is replaced by 10, so a daily power peak can never exceed
                 ' 4500.
@@ -66,7 +66,7 @@ Partial Public Class frmMain
 
                 Dim PiccoTensione As Double = Double.Parse(Variabili.txtDatiInOut_VARIABILE.Substring(5, 6), New System.Globalization.CultureInfo("en-US"))
                 Variabili.txtPV2_V_int = CInt(Variabili.txtDatiInOut_VARIABILE.Substring(5, 4))
-                Variabili.txtPV2_V_dec = Variabili.txtDatiInOut_VARIABILE.Substring(9, 1)
+                Variabili.txtPV2_V_dec = Variabili.txtDatiInOut_VARIABILE.Substring(10, 1)
 
                 Dim PiccoTensione_bat As Double = Double.Parse(Variabili.txtDatiInOut_VARIABILE.Substring(46, 6), New System.Globalization.CultureInfo("en-US"))
                 Variabili.txtPV3_V_int = CInt(Variabili.txtDatiInOut_VARIABILE.Substring(46, 4))
