@@ -184,9 +184,9 @@ Public Class frmStart
             TipoCom = 2
         End If
 
-        ' In a single-line If, both statements after the colon belong to Then. They need a port
-        ' selected, because SelectedIndex -1 makes Items throw.
-        If QtySeriali > 0 Then Dim A% = cmbSerialiDisponibili.SelectedIndex : NumeroComStringa = cmbSerialiDisponibili.Items(A%)
+        ' In a single-line If, both statements after the colon belong to Then. A name typed in the
+        ' list selects no port (SelectedIndex -1), and then the stored port stays.
+        If QtySeriali > 0 And cmbSerialiDisponibili.SelectedIndex >= 0 Then Dim A% = cmbSerialiDisponibili.SelectedIndex : NumeroComStringa = cmbSerialiDisponibili.Items(A%)
 
         ' ----- registra configurazione seriale
         frmSetup.REGISTRA_CONFIGURAZIONE_SERIALE()
