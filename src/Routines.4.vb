@@ -22,7 +22,11 @@ Partial Module Routines
         ' The stream is passed as the state object of the asynchronous write. EndWrite completes
         ' that write, and any write error is raised here.
         Dim stream As NetworkStream = ar.AsyncState
-        stream.EndWrite(ar)
+        Try
+            stream.EndWrite(ar)
+        Catch ex As Exception
+            ' The server closed the connection during the write.
+        End Try
     End Sub
 
     ''' <summary>

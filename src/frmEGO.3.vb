@@ -187,6 +187,8 @@ Partial Public Class frmEGO
             Stream.EndWrite(ar)
         Catch ex As ObjectDisposedException
             ' The reply was already read and the stream closed.
+        Catch ex As IO.IOException
+            ' The device closed the connection during the write.
         End Try
     End Sub
     Private Sub btnEnd_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEnd.Click

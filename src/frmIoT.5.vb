@@ -92,6 +92,8 @@ Partial Public Class frmIoT
             n.EndWrite(ar)
         Catch ex As ObjectDisposedException
             ' The reply was already read and the stream closed.
+        Catch ex As IO.IOException
+            ' The device closed the connection during the write.
         End Try
     End Sub
     Public Sub INVIA_WEB_INFO_SONOFF(Index4 As Integer, AccesoSpento As Integer)
@@ -253,6 +255,8 @@ Partial Public Class frmIoT
             n.EndWrite(ar)
         Catch ex As ObjectDisposedException
             ' The reply was already read and the stream closed.
+        Catch ex As IO.IOException
+            ' The device closed the connection during the write.
         End Try
     End Sub
     Public Sub STATO_RELE_ON(ByVal Index5 As Integer)

@@ -169,6 +169,8 @@ Public Class frmLitio
             tempStream.EndWrite(ar)
         Catch ex As ObjectDisposedException
             ' The reply was already read and the stream closed.
+        Catch ex As IO.IOException
+            ' The device closed the connection during the write.
         End Try
     End Sub
 

@@ -302,7 +302,11 @@ Partial Public Class frmMain
 
     Private Sub LuciAppWriteCallBack(ByVal ar As IAsyncResult)
         Dim stream As NetworkStream = CType(ar.AsyncState, NetworkStream)
-        stream.EndWrite(ar)
+        Try
+            stream.EndWrite(ar)
+        Catch ex As Exception
+            ' The server closed the connection during the write.
+        End Try
 
     End Sub
 
@@ -434,7 +438,11 @@ Partial Public Class frmMain
 
     Private Sub GiveMeWriteCallBack(ByVal ar As IAsyncResult)
         Dim stream As NetworkStream = CType(ar.AsyncState, NetworkStream)
-        stream.EndWrite(ar)
+        Try
+            stream.EndWrite(ar)
+        Catch ex As Exception
+            ' The server closed the connection during the write.
+        End Try
     End Sub
 
 

@@ -174,7 +174,11 @@ Partial Public Class frmMain
 
     Private Sub LuciCloudWriteCallBack(ByVal ar As IAsyncResult)
         Dim ns As NetworkStream = ar.AsyncState
-        ns.EndWrite(ar)
+        Try
+            ns.EndWrite(ar)
+        Catch ex As Exception
+            ' The server closed the connection during the write.
+        End Try
     End Sub
 
     Public Sub LUCIWEATHER()

@@ -576,6 +576,8 @@ Partial Public Class frmMain
             stream.EndWrite(ar)
         Catch ex As ObjectDisposedException
             ' The reply was already read and the stream closed.
+        Catch ex As IO.IOException
+            ' The device closed the connection during the write.
         End Try
     End Sub
 
@@ -622,6 +624,8 @@ Partial Public Class frmMain
             stream.EndWrite(ar)
         Catch ex As ObjectDisposedException
             ' The reply was already read and the stream closed.
+        Catch ex As IO.IOException
+            ' The device closed the connection during the write.
         End Try
     End Sub
 
